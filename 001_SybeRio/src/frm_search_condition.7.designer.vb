@@ -1,0 +1,4 @@
+Partial Class frm_search_condition
+    Inherits System.Windows.Forms.Form
+
+End Class

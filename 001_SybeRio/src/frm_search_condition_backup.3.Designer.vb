@@ -1,0 +1,4 @@
+Partial Class frm_search_condition_backup
+	Inherits System.Windows.Forms.Form
+
+End Class
