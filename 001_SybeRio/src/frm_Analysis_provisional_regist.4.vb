@@ -85,7 +85,7 @@ Partial Public Class frm_Analysis_provisional_regist
             ' rolls back the whole registration.
             If ret = 1 Then
                 '作業情報を登録
-                ret = mdl_CunstomerSQL.insertJobInfo(sqlex, customerCd, "0")
+                ret = mdl_CunstomerSQL.insertJobInfo(sqlex, customerCd, "0", "", "", "", "", "", "", "", "", "", "", "", "")
                 If ret <> 1 Then GoTo L1
             Else
                 GoTo L1
@@ -149,7 +149,7 @@ Partial Public Class frm_Analysis_provisional_regist
                 '問い合わせメモ情報を登録
                 ret = mdl_businessSQL.insertMemo(sqlex, InquiryNo, _
                                                  cmb_reception_year.Text & "/" & cmb_reception_month.Text & "/" & _
-                                                 cmb_reception_day.Text, txt_inquiry_memo.Text)
+                                                 cmb_reception_day.Text, txt_inquiry_memo.Text, "")
                 If ret <> 1 Then GoTo L1
             End If
             receptionDate = cmb_receptionist_year.Text & "/" & cmb_receptionist_month.Text & "/" & cmb_receptionist_day.Text
@@ -160,7 +160,7 @@ Partial Public Class frm_Analysis_provisional_regist
 
             ret = mdl_businessSQL.insertEstimate(sqlex, InquiryNo, Me.txt_construction_name.Text, _
                                                  receptionDate, ReceptionistName, Deliverytext, "", "", txt_order_money.Text, _
-                                                 txt_cost.Text)
+                                                 txt_cost.Text, "", "", "")
             If ret <> 1 Then GoTo L1
 
             ''SQL文

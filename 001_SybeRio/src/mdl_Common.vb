@@ -17,9 +17,9 @@ Module mdl_Common
     ''' </summary>
     Public ROCK_OBJ As clsSQLEX
     ''' <summary>
-    ''' Returns the mdl_Constant file-type value for the installed Excel, or -1 when Excel is not
-    ''' registered or reports an unlisted version. It starts an Excel instance through COM only to
-    ''' read Version.
+    ''' Returns the mdl_Constant file-type value for the installed Excel, or -1 when Excel reports an
+    ''' unlisted version. It starts an Excel instance with CreateObject, as the outputs do, only to
+    ''' read Version; CreateObject raises an error when there is no Excel.
     ''' </summary>
     Public Function getExcelFileType() As Integer
 
@@ -28,12 +28,12 @@ Module mdl_Common
         Dim ExcelObj As Object
         Dim xlStr As String
 
-        Dim objExcel As Type = Type.GetTypeFromProgID(("Excel.Application"))
+        ExcelObj = CreateObject("Excel.Application")
+        Dim objExcel As Type = ExcelObj.GetType()
         If objExcel Is Nothing Then
             Return -1
 
         Else
-            ExcelObj = Activator.CreateInstance(objExcel)
 
 
             'エクセルのバージョンを取得（呼び出し時）

@@ -138,6 +138,13 @@ Module mdl_Constant
     Public Const STATUS_DEFERMENT As Integer = 6
 
     ''' <summary>
+    ''' 営業ステータス。CLOSE は引渡し済み（TBL_MST_STATUS の 3）。
+    ''' </summary>
+    Public Enum eBSTATUS
+        CLOSE = STATUS_DELIVERY
+    End Enum
+
+    ''' <summary>
     ''' DIV1 and DIV2 both start at 0, so a value alone does not tell which group it belongs to.
     ''' </summary>
     Public Const ANALYSIS_DIV1_TANTOUSYA As Integer = 0
@@ -309,5 +316,13 @@ Module mdl_Constant
 
     '続柄
     Public Const STR_NAME_ZKG As String = "続柄"
+
+    'システム管理メニューで使う番号・コード
+    Public Const TABLE_NO_0 As Integer = 0
+    Public Const ROW_NO_0 As Integer = 0
+    Public Const ATTRIBUTE_FIELD_NO_0 As Integer = 0
+    Public Const DATAGRIDVIEW_TARGET_FILED_NO_3 As Integer = 3
+    Public Const ERR_LEVEL_CODE_90001 As String = "90001"
+    Public Const NON_AUTO_GENERATE_COLUMNS As Boolean = False
 
 End Module

@@ -85,6 +85,33 @@ Public Class BaseQuery
 
     End Sub
 
+    'パラメータ付き参照用SQL実行
+    Public Sub SelectSqlParam(ByVal sql As String, ByRef ds As DataSet, ByVal ParamArray params() As SqlClient.SqlParameter)
+        Dim adapter As New SqlClient.SqlDataAdapter(sql, mConnection)
+        adapter.SelectCommand.Transaction = mTrans
+        adapter.SelectCommand.Parameters.AddRange(params)
+        adapter.Fill(ds)
+    End Sub
+
+    'パラメータ付き更新系SQL実行
+    Public Sub ExecSqlParam(ByVal sql As String, ByVal ParamArray params() As SqlClient.SqlParameter)
+        Try
+            mCommand.Parameters.Clear()
+            mCommand.Parameters.AddRange(params)
+            mCommand.CommandText = sql
+            mCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            If mLogPath <> "" Then
+                Dim writeLog As New Log
+                writeLog.writeLog(mLogPath, ex.Message)
+                writeLog.writeLog(mLogPath, sql)
+            End If
+            Throw
+        Finally
+            mCommand.Parameters.Clear()
+        End Try
+    End Sub
+
     '更新系SQL実行
     Public Sub ExecDdlSql(ByVal sql As String)
 

@@ -181,13 +181,13 @@ Partial Public Class ObberexDBAccess
             End If
 
             ' TELが合致するcustomer_cdを取得する
-            tel = csvRecords.Item(rowIdx).Item(1).ToString.Trim(""""c)
-            nm = csvRecords.Item(rowIdx).Item(0).ToString.Trim(""""c)
+            tel = csvRecords.Item(rowIdx)(1).ToString.Trim(""""c)
+            nm = csvRecords.Item(rowIdx)(0).ToString.Trim(""""c)
             customer_cd = GetCustomerCd(sqlCn, tel, nm)
             Dim ovpet_cd As New ArrayList
 
             '重複チェック
-            If Not OverlapPet(sqlCn, customer_cd, util.CheckTextEscape(csvRecords.Item(rowIdx).Item(2).ToString.Trim(""""c)), util.CheckTextEscape(csvRecords.Item(rowIdx).Item(3).ToString.Trim(""""c)), log, dirPath, rowIdx, ovpet_cd) Then
+            If Not OverlapPet(sqlCn, customer_cd, util.CheckTextEscape(csvRecords.Item(rowIdx)(2).ToString.Trim(""""c)), util.CheckTextEscape(csvRecords.Item(rowIdx)(3).ToString.Trim(""""c)), log, dirPath, rowIdx, ovpet_cd) Then
                 If import_proc_type = "2" Then
                     '上書き
                     For cnt As Integer = 0 To ovpet_cd.Count - 1
@@ -195,8 +195,8 @@ Partial Public Class ObberexDBAccess
 
                         sb.Append(" UPDATE TBL_CUSTOMER_PET ")
                         sb.Append(" SET ")
-                        sb.Append(" KIND" & " = '" & util.CheckTextEscape(csvRecords.Item(rowIdx).Item(2).ToString.Trim(""""c)) & "'")
-                        sb.Append(",MEMO" & " = '" & util.CheckTextEscape(csvRecords.Item(rowIdx).Item(3).ToString.Trim(""""c)) & "'")
+                        sb.Append(" KIND" & " = '" & util.CheckTextEscape(csvRecords.Item(rowIdx)(2).ToString.Trim(""""c)) & "'")
+                        sb.Append(",MEMO" & " = '" & util.CheckTextEscape(csvRecords.Item(rowIdx)(3).ToString.Trim(""""c)) & "'")
                         sb.Append(" WHERE ")
                         sb.Append(" CUSTOMER_CD = '" & customer_cd & "'")
                         sb.Append(" AND PET_CD = '" & CStr(ovpet_cd(cnt)) & "'")
@@ -220,8 +220,8 @@ Partial Public Class ObberexDBAccess
                     sb.Append(") values (")
                     sb.Append(" '" & customer_cd & "'")
                     sb.Append(",'" & pet_cd & "'")
-                    sb.Append(",'" & util.CheckTextEscape(csvRecords.Item(rowIdx).Item(2).ToString.Trim(""""c)) & "'")
-                    sb.Append(",'" & util.CheckTextEscape(csvRecords.Item(rowIdx).Item(3).ToString.Trim(""""c)) & "'")
+                    sb.Append(",'" & util.CheckTextEscape(csvRecords.Item(rowIdx)(2).ToString.Trim(""""c)) & "'")
+                    sb.Append(",'" & util.CheckTextEscape(csvRecords.Item(rowIdx)(3).ToString.Trim(""""c)) & "'")
                     sb.Append(")")
                     sqlCn.ExecSql(sb.ToString)
                     procCount = procCount + 1

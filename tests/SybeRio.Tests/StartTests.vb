@@ -1,0 +1,16 @@
+Public Class StartTests
+    <Fact>
+    Public Sub MainWindowShowsLoginWithServerFromConfIni()
+        Dim ini = IO.Path.Combine(Application.StartupPath, "conf.ini")
+        IO.File.WriteAllText(ini, "[ENV]" & vbLf & "server=srv-from-ini" & vbLf)
+        Dim main = StartMainWindow()
+        Try
+            Assert.True(main.frmLogin.Visible)
+            Assert.Same(main, main.frmLogin.MdiParent)
+            Assert.Equal("srv-from-ini", main.frmLogin.txt_server_name.Text)
+        Finally
+            main.Dispose()
+            IO.File.Delete(ini)
+        End Try
+    End Sub
+End Class
