@@ -11,7 +11,8 @@ dotnet build Suite.slnx -v q -nologo || { echo "0 passed, 1 failed"; exit 1; }
 log=$(mktemp)
 failed_runs=0
 run() {
-  xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test "$1" --no-build 2>&1 | tee -a "$log"
+  # a test that hangs (a modal window nobody answers) is stopped after 3 minutes and counts as failed
+  timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test "$1" --no-build --blame-hang-timeout 180s --blame-hang-dump-type none 2>&1 | tee -a "$log"
   [ "${PIPESTATUS[0]}" -eq 0 ] || failed_runs=$((failed_runs + 1))
 }
 run tests/Installers.Tests/Installers.Tests.vbproj

@@ -40,7 +40,7 @@ Public Class clsImputCheck
         strSQL = clsSql.SQLQuerys("SELECT ADMIN_FLAG " _
                                 & " FROM TBL_MST_USER WHERE USER_ID='" & Replace(login_Id, "'", "''") & "'")
         If strSQL.Tables.Count > 0 Then
-            Return strSQL.Tables(0).Rows(0)("ADMIN_FLAG")
+            Return convertDBNull_int(strSQL.Tables(0).Rows(0)("ADMIN_FLAG"))
         Else
             Return -1
         End If

@@ -49,16 +49,8 @@ Partial Class frm_Analysis
         Me.rdo_div2_order = New System.Windows.Forms.RadioButton
         Me.Label10 = New System.Windows.Forms.Label
         Me.cmb_salesman = New System.Windows.Forms.ComboBox
-        Me.Label11 = New System.Windows.Forms.Label
-        Me.cmb_group = New System.Windows.Forms.ComboBox
-        Me.Label12 = New System.Windows.Forms.Label
-        Me.txt_estimate_money = New System.Windows.Forms.TextBox
-        Me.Label13 = New System.Windows.Forms.Label
         Me.grp_output = New System.Windows.Forms.GroupBox
-        Me.btn_order_money = New System.Windows.Forms.Button
-        Me.btn_order_ratio = New System.Windows.Forms.Button
-        Me.btn_target = New System.Windows.Forms.Button
-        Me.btn_graph_div = New System.Windows.Forms.Button
+        Me.btn_graph = New System.Windows.Forms.Button
         Me.btn_repetition = New System.Windows.Forms.Button
         Me.btn_ob_report = New System.Windows.Forms.Button
         Me.btn_all_repet = New System.Windows.Forms.Button
@@ -67,7 +59,6 @@ Partial Class frm_Analysis
         Me.btn_rfm = New System.Windows.Forms.Button
         Me.btn_layer_sample = New System.Windows.Forms.Button
         Me.btn_provisional = New System.Windows.Forms.Button
-        Me.lbl_msg = New System.Windows.Forms.Label
         Me.sfd_output = New System.Windows.Forms.SaveFileDialog
         CType(Me.pic_rogo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.grp_period.SuspendLayout()
@@ -327,45 +318,6 @@ Partial Class frm_Analysis
         Me.cmb_salesman.Size = New System.Drawing.Size(150, 20)
         Me.cmb_salesman.TabIndex = 27
         '
-        'Label11
-        '
-        Me.Label11.Location = New System.Drawing.Point(250, 194)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(54, 12)
-        Me.Label11.TabIndex = 28
-        Me.Label11.Text = "グループ"
-        '
-        'cmb_group
-        '
-        Me.cmb_group.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb_group.Location = New System.Drawing.Point(310, 190)
-        Me.cmb_group.Name = "cmb_group"
-        Me.cmb_group.Size = New System.Drawing.Size(150, 20)
-        Me.cmb_group.TabIndex = 29
-        '
-        'Label12
-        '
-        Me.Label12.Location = New System.Drawing.Point(490, 194)
-        Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(54, 12)
-        Me.Label12.TabIndex = 30
-        Me.Label12.Text = "見積金額"
-        '
-        'txt_estimate_money
-        '
-        Me.txt_estimate_money.Location = New System.Drawing.Point(550, 190)
-        Me.txt_estimate_money.Name = "txt_estimate_money"
-        Me.txt_estimate_money.Size = New System.Drawing.Size(100, 19)
-        Me.txt_estimate_money.TabIndex = 31
-        '
-        'Label13
-        '
-        Me.Label13.Location = New System.Drawing.Point(656, 194)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(36, 12)
-        Me.Label13.TabIndex = 32
-        Me.Label13.Text = "円以上"
-        '
         'grp_output
         '
         Me.grp_output.Controls.Add(Me.btn_provisional)
@@ -376,10 +328,7 @@ Partial Class frm_Analysis
         Me.grp_output.Controls.Add(Me.btn_all_repet)
         Me.grp_output.Controls.Add(Me.btn_ob_report)
         Me.grp_output.Controls.Add(Me.btn_repetition)
-        Me.grp_output.Controls.Add(Me.btn_graph_div)
-        Me.grp_output.Controls.Add(Me.btn_target)
-        Me.grp_output.Controls.Add(Me.btn_order_ratio)
-        Me.grp_output.Controls.Add(Me.btn_order_money)
+        Me.grp_output.Controls.Add(Me.btn_graph)
         Me.grp_output.Location = New System.Drawing.Point(16, 224)
         Me.grp_output.Name = "grp_output"
         Me.grp_output.Size = New System.Drawing.Size(944, 170)
@@ -387,45 +336,15 @@ Partial Class frm_Analysis
         Me.grp_output.TabStop = False
         Me.grp_output.Text = "出力"
         '
-        'btn_order_money
+        'btn_graph
         '
-        Me.btn_order_money.BackColor = System.Drawing.Color.Gainsboro
-        Me.btn_order_money.Location = New System.Drawing.Point(12, 22)
-        Me.btn_order_money.Name = "btn_order_money"
-        Me.btn_order_money.Size = New System.Drawing.Size(210, 34)
-        Me.btn_order_money.TabIndex = 34
-        Me.btn_order_money.Text = "受注金額グラフ"
-        Me.btn_order_money.UseVisualStyleBackColor = False
-        '
-        'btn_order_ratio
-        '
-        Me.btn_order_ratio.BackColor = System.Drawing.Color.Gainsboro
-        Me.btn_order_ratio.Location = New System.Drawing.Point(242, 22)
-        Me.btn_order_ratio.Name = "btn_order_ratio"
-        Me.btn_order_ratio.Size = New System.Drawing.Size(210, 34)
-        Me.btn_order_ratio.TabIndex = 35
-        Me.btn_order_ratio.Text = "受注率グラフ"
-        Me.btn_order_ratio.UseVisualStyleBackColor = False
-        '
-        'btn_target
-        '
-        Me.btn_target.BackColor = System.Drawing.Color.Gainsboro
-        Me.btn_target.Location = New System.Drawing.Point(472, 22)
-        Me.btn_target.Name = "btn_target"
-        Me.btn_target.Size = New System.Drawing.Size(210, 34)
-        Me.btn_target.TabIndex = 36
-        Me.btn_target.Text = "目標対実績"
-        Me.btn_target.UseVisualStyleBackColor = False
-        '
-        'btn_graph_div
-        '
-        Me.btn_graph_div.BackColor = System.Drawing.Color.Gainsboro
-        Me.btn_graph_div.Location = New System.Drawing.Point(702, 22)
-        Me.btn_graph_div.Name = "btn_graph_div"
-        Me.btn_graph_div.Size = New System.Drawing.Size(210, 34)
-        Me.btn_graph_div.TabIndex = 37
-        Me.btn_graph_div.Text = "区分別グラフ"
-        Me.btn_graph_div.UseVisualStyleBackColor = False
+        Me.btn_graph.BackColor = System.Drawing.Color.Gainsboro
+        Me.btn_graph.Location = New System.Drawing.Point(12, 22)
+        Me.btn_graph.Name = "btn_graph"
+        Me.btn_graph.Size = New System.Drawing.Size(210, 34)
+        Me.btn_graph.TabIndex = 34
+        Me.btn_graph.Text = "グラフ出力"
+        Me.btn_graph.UseVisualStyleBackColor = False
         '
         'btn_repetition
         '
@@ -507,16 +426,6 @@ Partial Class frm_Analysis
         Me.btn_provisional.Text = "分析対象追加データ"
         Me.btn_provisional.UseVisualStyleBackColor = False
         '
-        'lbl_msg
-        '
-        Me.lbl_msg.BackColor = System.Drawing.Color.White
-        Me.lbl_msg.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lbl_msg.Location = New System.Drawing.Point(16, 404)
-        Me.lbl_msg.Name = "lbl_msg"
-        Me.lbl_msg.Size = New System.Drawing.Size(944, 19)
-        Me.lbl_msg.TabIndex = 46
-        Me.lbl_msg.Text = ""
-        '
         'sfd_output
         '
         Me.sfd_output.Filter = "Excelファイル(*.xls)|*.xls"
@@ -528,13 +437,7 @@ Partial Class frm_Analysis
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(974, 724)
         Me.ControlBox = False
-        Me.Controls.Add(Me.lbl_msg)
         Me.Controls.Add(Me.grp_output)
-        Me.Controls.Add(Me.Label13)
-        Me.Controls.Add(Me.txt_estimate_money)
-        Me.Controls.Add(Me.Label12)
-        Me.Controls.Add(Me.cmb_group)
-        Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.cmb_salesman)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.grp_div2)
@@ -591,16 +494,8 @@ Partial Class frm_Analysis
     Friend WithEvents rdo_div2_order As System.Windows.Forms.RadioButton
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents cmb_salesman As System.Windows.Forms.ComboBox
-    Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents cmb_group As System.Windows.Forms.ComboBox
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents txt_estimate_money As System.Windows.Forms.TextBox
-    Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents grp_output As System.Windows.Forms.GroupBox
-    Friend WithEvents btn_order_money As System.Windows.Forms.Button
-    Friend WithEvents btn_order_ratio As System.Windows.Forms.Button
-    Friend WithEvents btn_target As System.Windows.Forms.Button
-    Friend WithEvents btn_graph_div As System.Windows.Forms.Button
+    Friend WithEvents btn_graph As System.Windows.Forms.Button
     Friend WithEvents btn_repetition As System.Windows.Forms.Button
     Friend WithEvents btn_ob_report As System.Windows.Forms.Button
     Friend WithEvents btn_all_repet As System.Windows.Forms.Button
@@ -609,6 +504,5 @@ Partial Class frm_Analysis
     Friend WithEvents btn_rfm As System.Windows.Forms.Button
     Friend WithEvents btn_layer_sample As System.Windows.Forms.Button
     Friend WithEvents btn_provisional As System.Windows.Forms.Button
-    Friend WithEvents lbl_msg As System.Windows.Forms.Label
     Friend WithEvents sfd_output As System.Windows.Forms.SaveFileDialog
 End Class

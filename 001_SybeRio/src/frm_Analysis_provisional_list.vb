@@ -485,7 +485,7 @@ Public Class frm_Analysis_provisional_list
         Dim strPersonCd As String
         Dim personCd As Integer
 
-        personCd = (getPersonList_spAddName(convertDBNull(dr("RECEPTIONIST_NAME"))).Tables(0).Rows(1)("PERSON_CD"))
+        personCd = (getPersonList_spAddName(convertDBNull(dr("RECEPTIONIST_NAME"))).Tables(0).Select("NAME = '" & Replace(convertDBNull(dr("RECEPTIONIST_NAME")), "'", "''") & "'")(0)("PERSON_CD"))
 
 
         '引合登録
@@ -501,7 +501,7 @@ Public Class frm_Analysis_provisional_list
         End Select
 
         '使用機器１　登録
-        i = insertAppliance(regist, customerCd, convertDBNull(dr("BUI_NAME")), "", "", "", "", "", "")
+        i = insertAppliance(regist, strPersonCd, convertDBNull(dr("BUI_NAME")), "", "", "", "", "", "")
         Select Case i
             Case 1
             Case Else
@@ -511,7 +511,7 @@ Public Class frm_Analysis_provisional_list
 
 
         '見積登録
-        i = insertEstimate(regist, customerCd, convertDBNull(dr("CONSTRUCTION_NAME")), convertDBNull(dr("RECEPTIONIST_DATE")), personCd, convertDBNull(dr("RECEPTIONIST_NAME")), "", "", convertDBNull(dr("LAST_ORDER_MONEY")), convertDBNull(dr("COST")), "", "", "")
+        i = insertEstimate(regist, strPersonCd, convertDBNull(dr("CONSTRUCTION_NAME")), convertDBNull(dr("RECEPTIONIST_DATE")), personCd, convertDBNull(dr("RECEPTIONIST_NAME")), "", "", convertDBNull(dr("LAST_ORDER_MONEY")), convertDBNull(dr("COST")), "", "", "")
         Select Case i
             Case 1
             Case Else
@@ -520,7 +520,7 @@ Public Class frm_Analysis_provisional_list
         End Select
 
         '受注処理	登録
-        i = insertOrder(regist, customerCd, convertDBNull(dr("RECEPTIONIST_DATE")), "", "", "", "", "", "", "", "", "", "", "", "", convertDBNull(dr("LAST_ORDER_MONEY")), convertDBNull(dr("COST")), "", "", "")
+        i = insertOrder(regist, strPersonCd, convertDBNull(dr("RECEPTIONIST_DATE")), "", "", "", "", "", "", "", "", "", "", "", "", convertDBNull(dr("LAST_ORDER_MONEY")), convertDBNull(dr("COST")), "", "", "")
         Select Case i
             Case 1
             Case Else
@@ -530,7 +530,7 @@ Public Class frm_Analysis_provisional_list
 
 
         '納品　＜未納品より＞	登録
-        i = updateInquiryDelivery(regist, customerCd, strPersonCd, strPersonCd, convertDBNull(dr("RECEPTIONIST_DATE")), convertDBNull(dr("DELIVERY_DATE")), "", 3)
+        i = updateInquiryDelivery(regist, strPersonCd, personCd, personCd, convertDBNull(dr("RECEPTIONIST_DATE")), convertDBNull(dr("DELIVERY_DATE")), "", 3)
         Select Case i
             Case 1
             Case Else

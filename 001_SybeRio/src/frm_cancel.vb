@@ -236,10 +236,10 @@ Public Class frm_cancel
             If ret <> 1 Then
                 sql.RollbackTransaction()
             Else
-                sql.CommitTransaction()
                 If statusCd = 1 Then
                     ret = deleteCancel(sql, select_business_cd)
                 End If
+                sql.CommitTransaction()
                 ' OK is returned only on the path where the inquiry update was committed.
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()

@@ -296,7 +296,7 @@ Partial Class frm_customer_family
         'cmb_living
         '
         Me.cmb_living.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb_living.Items.AddRange(New Object() {"", "同居", "別居"})
+        Me.cmb_living.Items.AddRange(New Object() {"", "無", "有"})
         Me.cmb_living.Location = New System.Drawing.Point(490, 90)
         Me.cmb_living.Name = "cmb_living"
         Me.cmb_living.Size = New System.Drawing.Size(100, 20)

@@ -167,9 +167,7 @@ Partial Public Class frm_customer_info
 
                 '物件レコードの削除
                 deleteHouse(txt_customer_cd.Text, house_cd)
-                ' This uses Form.ActiveForm rather than Me.MdiParent, so the cast only succeeds
-                ' while the MainWindow is the active top-level form.
-                Dim frm_main As MainWindow = Form.ActiveForm
+                Dim frm_main As MainWindow = Me.MdiParent
                 '物件情報の取得
                 setHouseInfo(frm_main, txt_customer_cd.Text, "")
             End If

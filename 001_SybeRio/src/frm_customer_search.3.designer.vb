@@ -497,13 +497,12 @@ Partial Class frm_customer_search
         Me.grp_search_2.Controls.Add(Me.lbl_search_item_3)
         Me.grp_search_2.Controls.Add(Me.lbl_search_item_2)
         Me.grp_search_2.Controls.Add(Me.lbl_search_item_1)
-        Me.grp_search_2.Location = New System.Drawing.Point(359, 12)
+        Me.grp_search_2.Location = New System.Drawing.Point(16, 690)
         Me.grp_search_2.Name = "grp_search_2"
-        Me.grp_search_2.Size = New System.Drawing.Size(107, 16)
+        Me.grp_search_2.Size = New System.Drawing.Size(434, 220)
         Me.grp_search_2.TabIndex = 7
         Me.grp_search_2.TabStop = False
         Me.grp_search_2.Text = "登録条件検索"
-        Me.grp_search_2.Visible = False
         '
         'lbl_search_item_5
         '
@@ -663,7 +662,6 @@ Partial Class frm_customer_search
         Me.Label9.TabIndex = 8
         Me.Label9.Text = "この結果を出力した検索条件を「登録条件検索」に登録しますか？"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Label9.Visible = False
         '
         'btn_condition_regist
         '
@@ -674,7 +672,6 @@ Partial Class frm_customer_search
         Me.btn_condition_regist.TabIndex = 9
         Me.btn_condition_regist.Text = "登録する"
         Me.btn_condition_regist.UseVisualStyleBackColor = False
-        Me.btn_condition_regist.Visible = False
         '
         'Label10
         '
@@ -684,7 +681,6 @@ Partial Class frm_customer_search
         Me.Label10.Size = New System.Drawing.Size(192, 16)
         Me.Label10.TabIndex = 10
         Me.Label10.Text = "※検索条件は５つまで登録できます。"
-        Me.Label10.Visible = False
         '
         'btn_check
         '

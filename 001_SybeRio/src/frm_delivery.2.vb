@@ -301,12 +301,11 @@ Partial Public Class frm_delivery
                                         delivery_memo, _
                                         status)
             If cnt = 1 Then
+                ' Status 1 also removes the job's order (in this transaction, before the commit),
+                ' then its appliances and contractors (auto-commit).
+                If status = 1 Then cnt = deleteOrder(ses, select_business_cd)
                 ses.CommitTransaction()
-
-                ' Status 1 also removes the job's order, appliances and contractors, and these
-                ' calls run after the inquiry update has already been committed.
                 If status = 1 Then
-                    cnt = deleteOrder(ses, select_business_cd)
                     deleteAppliance(select_business_cd, "")
                     deleteTrader(select_business_cd, "")
                 End If

@@ -317,7 +317,7 @@ Partial Public Class frm_house_inquiry_new
     ''' Setting DialogResult closes a form that was opened with ShowDialog and returns Cancel to the
     ''' caller.
     ''' </summary>
-    Private Sub btn_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
     Private Sub btn_intr_zip_search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_intr_zip_search.Click
@@ -411,7 +411,7 @@ Partial Public Class frm_house_inquiry_new
     ''' No match shows a not-found message. One match fills the fields directly. Several matches
     ''' open frm_selectCustomer so staff can pick one.
     ''' </summary>
-    Private Sub btn_cus_search_name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cus_search_name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cus_search_name.Click, btn_intr_search_serch.Click
         Try
             Dim ds As DataSet
             Dim frm As New frm_selectCustomer
@@ -476,7 +476,7 @@ Partial Public Class frm_house_inquiry_new
     ''' Works the same way as the name search, but matches on the phonetic name and passes it to the
     ''' picker as customer_search_kana.
     ''' </summary>
-    Private Sub btn_cus_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cus_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cus_search_kana.Click, btn_intr_search_kana.Click
         Try
             Dim ds As DataSet
             Dim frm As New frm_selectCustomer

@@ -116,6 +116,71 @@ Partial Public Class frm_inquiry_new
 
     End Sub
 
+    '顧客氏名検索
+    Private Sub btn_cust_search_name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cust_search_name.Click
+        If txt_cust_customer_name.Text = "" Then
+            ErrMsgDialog("顧客氏名を入力して顧客氏名検索ボタンを押してください。")
+            Exit Sub
+        End If
+        Try
+            searchCustomer(selectCustomer_from_name(txt_cust_customer_name.Text), txt_cust_customer_name.Text, "")
+        Catch ex As Exception
+            Dim log As New clsLog
+            log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
+            ErrMsgDialog_2(getErrMsg("90001", ex))
+            End
+        End Try
+    End Sub
+
+    '顧客カナ検索
+    Private Sub btn_cust_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If txt_cust_customer_kana.Text = "" Then
+            ErrMsgDialog("顧客カナを入力して顧客カナ検索ボタンを押してください。")
+            Exit Sub
+        End If
+        Try
+            searchCustomer(selectCustomer_from_kana(txt_cust_customer_kana.Text), "", txt_cust_customer_kana.Text)
+        Catch ex As Exception
+            Dim log As New clsLog
+            log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
+            ErrMsgDialog_2(getErrMsg("90001", ex))
+            End
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 0件はメッセージ、1件はそのまま、複数件は frm_selectCustomer で選んだ顧客を表示し、物件を検索する
+    ''' </summary>
+    Private Sub searchCustomer(ByVal ds As DataSet, ByVal search_name As String, ByVal search_kana As String)
+        If ds.Tables(0).Rows.Count = 0 Then
+            ErrMsgDialog("顧客が見つかりませんでした。")
+            Exit Sub
+        End If
+        If ds.Tables(0).Rows.Count > 1 Then
+            Dim cusList As New frm_selectCustomer
+            cusList.customer_search_name = search_name
+            cusList.customer_search_kana = search_kana
+            Dim ret As DialogResult = cusList.ShowDialog()
+            Dim cd As String = cusList.select_customer_cd
+            cusList.Dispose()
+            If ret = Windows.Forms.DialogResult.Cancel Then
+                Exit Sub
+            End If
+            ds = selectCustomer_from_cd(cd)
+        End If
+        clearHouseValue()
+        setCustomerSearchData(ds)
+        txt_cust_name.Enabled = False
+        txt_cust_name_kana.Enabled = False
+        Call setHomeData()
+    End Sub
+
+    'トップへ
+    Private Sub btn_top_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_top.Click
+        Dim oMainWindow As MainWindow = Me.MdiParent
+        oMainWindow.Event_topへ()
+    End Sub
+
     ''' <summary>
     ''' Each click runs a fresh search for the current customer code, so repeated clicks can replace
     ''' a property the user picked before.

@@ -364,7 +364,7 @@ L1:
     ''' Zero matches shows a message. One match fills the introducer boxes directly. Several open
     ''' frm_select_introducer with the typed name, and Cancel leaves every box untouched.
     ''' </summary>
-    Private Sub btn_intr_search_serch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_intr_search_serch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_intr_search_serch.Click
         Try
             Dim ds As DataSet
             Dim introducer As frm_select_introducer = New frm_select_introducer
@@ -449,7 +449,7 @@ L1:
     ''' <summary>
     ''' Same flow as the name search, keyed on kana.
     ''' </summary>
-    Private Sub btn_intr_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_intr_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_intr_search_kana.Click
         Try
             Dim ds As DataSet
             Dim introducer As frm_select_introducer = New frm_select_introducer
@@ -526,7 +526,7 @@ L1:
     ''' <summary>
     ''' The code must be non-empty and pass checkSuuji, which must return 0, before any query runs.
     ''' </summary>
-    Private Sub btn_intr_search_cd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_intr_search_cd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_intr_search_cd.Click
         Try
             Dim ds As DataSet
 

@@ -186,7 +186,7 @@ Partial Public Class frm_inquiry_new
 
 #Region "共通部品"
 
-    Private Sub btn_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cancel.Click
+    Private Sub btn_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cancel.Click, btn_business_list.Click
 
         Try
             Dim objParentForm As MainWindow
@@ -430,7 +430,7 @@ Partial Public Class frm_inquiry_new
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btn_cust_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cust_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cust_clear.Click
         ' A customer clear also clears the property, and the name fields are re-enabled for new
         ' input.
         clearCustomerValue()
@@ -446,7 +446,7 @@ Partial Public Class frm_inquiry_new
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btn_house_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_house_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_house_clear.Click
         ' The same text stays on lbl_msg after the box closes, until clearCustomerValue blanks it.
         MsgBox("物件情報を新規の物件情報として登録します。", MsgBoxStyle.Information, "物件新規登録")
         clearHouseValue()
@@ -460,7 +460,7 @@ Partial Public Class frm_inquiry_new
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btn_intr_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_intr_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_intr_clear.Click
         clearIntroducerValue()
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class frm_inquiry_new
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btn_address_copy_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_address_copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_address_copy.Click
 
         ' The customer's postal code and address overwrite the property fields without
         ' confirmation.
@@ -505,7 +505,7 @@ Partial Public Class frm_inquiry_new
 #End Region
 
 #Region "検索ボタン"
-    Private Sub btn_cus_search_name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cus_search_name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cus_search_name.Click
         Try
 
             Dim selectDs As DataSet
@@ -578,7 +578,7 @@ Partial Public Class frm_inquiry_new
             End
         End Try
     End Sub
-    Private Sub btn_cus_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cus_search_kana_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cus_search_kana.Click
         Try
 
             Dim selectDs As DataSet
@@ -645,7 +645,7 @@ Partial Public Class frm_inquiry_new
             End
         End Try
     End Sub
-    Private Sub btn_cus_search_cd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cus_search_cd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cus_search_cd.Click
         Try
 
             Dim selectDs As DataSet

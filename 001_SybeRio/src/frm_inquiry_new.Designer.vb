@@ -221,6 +221,7 @@ Partial Class frm_inquiry_new
         btn_cust_search_kana.TabIndex = 3
         btn_cust_search_kana.Text = "顧客カナ検索"
         btn_cust_search_kana.UseVisualStyleBackColor = False
+        AddHandler btn_cust_search_kana.Click, AddressOf Me.btn_cust_search_kana_Click
         '
         'btn_cust_clear
         '

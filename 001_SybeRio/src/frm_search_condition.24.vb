@@ -55,6 +55,9 @@ Partial Public Class frm_search_condition
             Dim lsql As String = ""
             Dim ds As DataSet = SearchCustomerByCustomerIdList(mCustomerIdList, lsql)
             mf.frmCustomerSearch.lbl_searchSQL.Text = lsql
+            '検索条件の保存（frm_condition_regist）に渡す条件と保存ボタン
+            mf.frmCustomerSearch.lbl_SearchCondition.Text = txt_SearchCondition.Text
+            mf.frmCustomerSearch.btn_condition_regist.Enabled = True
             mf.frmCustomerSearch.dg_search.AutoGenerateColumns = False
             If ds.Tables.Count > 0 Then
                 mf.frmCustomerSearch.dg_search.DataSource = ds.Tables(0)

@@ -482,6 +482,7 @@ Partial Public Class frm_search_condition
             mCustomerIdList.Clear()
             mSearchConditionListEn.Clear()
             mSearchConditionListJp.Clear()
+            mSearchConditionNoList.Clear()
             SetBtnSearchEnabled(True)
 
             txt_SearchCondition.Text = "すべての条件を満たして検索" + vbCrLf
@@ -505,6 +506,7 @@ Partial Public Class frm_search_condition
             mCustomerIdList.Clear()
             mSearchConditionListEn.Clear()
             mSearchConditionListJp.Clear()
+            mSearchConditionNoList.Clear()
             SetBtnSearchEnabled(True)
 
             txt_SearchCondition.Text = "いずれかの条件を満たして検索" + vbCrLf

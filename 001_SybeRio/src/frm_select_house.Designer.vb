@@ -84,7 +84,7 @@ Partial Class frm_select_house
         '
         'col_address1
         '
-        Me.col_address1.DataPropertyName = "ADDRESS1"
+        Me.col_address1.DataPropertyName = "ADDRESS"
         Me.col_address1.HeaderText = "住所"
         Me.col_address1.Name = "col_address1"
         Me.col_address1.ReadOnly = True

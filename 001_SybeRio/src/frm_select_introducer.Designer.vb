@@ -70,7 +70,7 @@ Partial Class frm_select_introducer
         '
         'col_customer_cd
         '
-        Me.col_customer_cd.DataPropertyName = "CUSTOMER_CD"
+        Me.col_customer_cd.DataPropertyName = "INTRODUCER_CUSTOMER_CD"
         Me.col_customer_cd.HeaderText = "顧客コード"
         Me.col_customer_cd.Name = "col_customer_cd"
         Me.col_customer_cd.ReadOnly = True

@@ -303,15 +303,14 @@ Public Class frm_stop
                 'ロールバック
                 obj_SQLEX.RollbackTransaction()
             Else
-                'コミット
-                obj_SQLEX.CommitTransaction()
-
-                ' Deleting the stop record for status code 1 happens after the commit, and its
-                ' result is not checked before the dialog closes with OK.
+                ' The stop record for status code 1 is deleted in the same transaction before the
+                ' commit; its result is not checked before the dialog closes with OK.
                 If CDbl(STS) = 1 Then
                     '中止情報を削除
                     Ret = deleteStop(obj_SQLEX, select_business_cd)
                 End If
+                'コミット
+                obj_SQLEX.CommitTransaction()
 
                 ' OK tells the caller that the records were saved.
                 Me.DialogResult = DialogResult.OK

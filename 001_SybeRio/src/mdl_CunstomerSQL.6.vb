@@ -15,6 +15,8 @@ Partial Module mdl_CunstomerSQL
 
         If dtresult.Tables(0).Rows.Count = 1 Then
             StrSQL = dtresult.Tables(0).Rows(0).Item(0)
+            ' 条件検索から保存した条件は検索SQL全体（frm_customer_search.lbl_searchSQL）なので、そのまま実行する
+            If StrSQL.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then Return sqlclass.SQLQuerys(StrSQL)
             Dim strSqlMain As String
 
             strSqlMain = "SELECT "

@@ -7,6 +7,7 @@ Public Class Engine
     Friend ReadOnly Sync As New Object              ' master data, open sessions, row locks
     Friend ReadOnly RowLocks As New Dictionary(Of String, Session)
     Friend ReadOnly Sessions As New List(Of Session)
+    Friend ReadOnly WriteGate As New Object         ' one write at a time over all sessions (row-lock check, undo record and write together)
     Private ReadOnly Master As SqliteConnection
 
     Public Sub New(dataFolder As String, windowsUser As String)
@@ -246,28 +247,43 @@ Public Class Engine
     End Sub
 
     ' ---- row locks (UPDLOCK reads and writes inside transactions) ----
-    ''' <summary>Waits until no other session holds any of keys (1222 after the session's LOCK_TIMEOUT); takes them when take.</summary>
-    Friend Sub LockRows(s As Session, keys As List(Of String), take As Boolean)
-        If keys.Count = 0 Then Return
+    ''' <summary>Waits until no other session holds any of the rows keys() names, read anew each try (1222 after the session's LOCK_TIMEOUT);
+    ''' takes them when take. With work: runs it under WriteGate right after the check, so that no other write comes between
+    ''' (gated = False: the session's own SQLite transaction keeps the others out already).</summary>
+    Friend Sub LockRows(s As Session, keys As Func(Of List(Of String)), take As Boolean, Optional work As Action = Nothing, Optional gated As Boolean = True)
         Dim deadline = Date.UtcNow.AddMilliseconds(If(s.LockTimeout < 0, 30000, s.LockTimeout))
         Do
-            SyncLock Sync
-                Dim busy = keys.Any(Function(k)
-                                        Dim o As Session = Nothing
-                                        Return RowLocks.TryGetValue(k, o) AndAlso o IsNot s
-                                    End Function)
-                If Not busy Then
-                    If take Then
-                        For Each k In keys
+            SyncLock If(work IsNot Nothing AndAlso gated, WriteGate, New Object)
+                Dim ks = keys()
+                Dim free As Boolean
+                SyncLock Sync
+                    free = Not ks.Any(Function(k)
+                                          Dim o As Session = Nothing
+                                          Return RowLocks.TryGetValue(k, o) AndAlso o IsNot s
+                                      End Function)
+                    If free AndAlso take Then
+                        For Each k In ks
                             RowLocks(k) = s
                         Next
                     End If
+                End SyncLock
+                If free Then
+                    If work IsNot Nothing Then work()
                     Return
                 End If
             End SyncLock
             If Date.UtcNow >= deadline Then Throw New TsqlException(1222, "Lock request time out period exceeded.")
             Thread.Sleep(20)
         Loop
+    End Sub
+
+    ''' <summary>Rows a transaction inserted: locked for it (no other session holds them yet).</summary>
+    Friend Sub AddLocks(s As Session, keys As IEnumerable(Of String))
+        SyncLock Sync
+            For Each k In keys
+                If Not RowLocks.ContainsKey(k) Then RowLocks(k) = s
+            Next
+        End SyncLock
     End Sub
 
     Friend Function AnyLocksOn(prefix As String) As Boolean

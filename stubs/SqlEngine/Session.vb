@@ -1,4 +1,7 @@
 ' Stand-in for SQL Server: one connection's session (current database, transaction, row locks) running batches on SQLite.
+' Writes run in SQLite's autocommit, one at a time (Engine.WriteGate), so sessions writing other rows never block each other;
+' the engine keeps the transaction: row locks, and an undo record (old rows, inserted rowids) that ROLLBACK puts back.
+' Other sessions' plain reads see uncommitted rows (as READ UNCOMMITTED would). DDL in a transaction holds SQLite's own.
 Public Class Session
     Implements ISqlSession
 
@@ -8,7 +11,9 @@ Public Class Session
     Private Conn As SqliteConnection
     Private ReadOnly Attached As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private TranCount As Integer
-    Private SqlTx As Boolean                   ' SQLite write transaction open (taken at the first write)
+    Private SqlTx As Boolean                   ' SQLite write transaction open (taken at the first DDL in a transaction)
+    Private ReadOnly Undo As New List(Of UndoStep) ' what ROLLBACK puts back, oldest first
+    Private UndoMark As Integer                ' Undo's length when SqlTx began: SQLite's ROLLBACK undoes the steps after it
     Friend LockTimeout As Integer = -1
     Private Canceled As Boolean
     Private ReadOnly Gate As New Object
@@ -57,11 +62,68 @@ Public Class Session
     End Sub
 
     Private Sub EndTx(word As String)
-        If SqlTx Then
-            SqlTx = False
-            Engine.Run(Conn, word)
-        End If
-        Eng.ReleaseLocks(Me)
+        Try
+            If SqlTx Then
+                SqlTx = False
+                Engine.Run(Conn, word)
+                If word = "ROLLBACK" Then Undo.RemoveRange(UndoMark, Undo.Count - UndoMark)
+            End If
+            If word = "ROLLBACK" AndAlso Undo.Count > 0 Then ApplyUndo()
+        Finally
+            Undo.Clear()
+            Eng.ReleaseLocks(Me)
+        End Try
+    End Sub
+
+    ''' <summary>One write of a transaction: the rowids it inserted (Cols Nothing), or its rows as they were before (rowid first, then Cols).</summary>
+    Private Class UndoStep
+        Public Db, Table As String
+        Public Cols As String()
+        Public Rows As New List(Of Object())
+    End Class
+
+    ''' <summary>Reads the rows (or rowids) a write is about to change (or has inserted) into u.</summary>
+    Private Sub ReadRows(u As UndoStep, sql As String, params As List(Of SqlParam), withCols As Boolean)
+        Using c = Cmd(sql, params)
+            Using r = c.ExecuteReader()
+                If withCols Then u.Cols = Enumerable.Range(1, r.FieldCount - 1).Select(Function(k) r.GetName(k)).ToArray()
+                While r.Read()
+                    Dim row(r.FieldCount - 1) As Object
+                    r.GetValues(row)
+                    u.Rows.Add(row)
+                End While
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>ROLLBACK: puts back what the transaction's writes changed, newest first, in one SQLite transaction.</summary>
+    Private Sub ApplyUndo()
+        Dim metas = Undo.Select(Function(u) Lookup(u.Db, u.Table)).ToList()   ' before BEGIN: Lookup may ATTACH
+        SyncLock Eng.WriteGate
+            Engine.Run(Conn, "BEGIN IMMEDIATE")
+            Try
+                For i = Undo.Count - 1 To 0 Step -1
+                    Dim u = Undo(i), m = metas(i)
+                    If m Is Nothing Then Continue For
+                    Using c = Conn.CreateCommand()
+                        c.CommandText = If(u.Cols Is Nothing, "DELETE FROM " & m.SqlName & " WHERE rowid = $0",
+                            "INSERT OR REPLACE INTO " & m.SqlName & " (rowid, " & String.Join(", ", u.Cols.Select(AddressOf Emitter.Qi)) & ") VALUES (" &
+                            String.Join(", ", Enumerable.Range(0, u.Cols.Length + 1).Select(Function(k) "$" & k)) & ")")
+                        For Each row In u.Rows
+                            c.Parameters.Clear()
+                            For k = 0 To row.Length - 1
+                                c.Parameters.AddWithValue("$" & k, row(k))
+                            Next
+                            c.ExecuteNonQuery()
+                        Next
+                    End Using
+                Next
+                Engine.Run(Conn, "COMMIT")
+            Catch
+                Engine.Run(Conn, "ROLLBACK")
+                Throw
+            End Try
+        End SyncLock
     End Sub
 
     Public Sub Cancel() Implements ISqlSession.Cancel
@@ -236,11 +298,13 @@ Public Class Session
         Conn.DefaultTimeout = Math.Max(1, (ms + 999) \ 1000)
     End Sub
 
-    ''' <summary>Inside a transaction, the first write takes SQLite's write lock (1222 when another session holds it past LOCK_TIMEOUT).</summary>
+    ''' <summary>Inside a transaction, the first DDL takes SQLite's write lock (1222 when another session holds it past LOCK_TIMEOUT).</summary>
     Private Sub BeforeWrite()
         If TranCount > 0 AndAlso Not SqlTx Then
-            Engine.Run(Conn, "BEGIN IMMEDIATE")
-            SqlTx = True
+            SyncLock Eng.WriteGate
+                Engine.Run(Conn, "BEGIN IMMEDIATE")
+            End SyncLock
+            SqlTx = True : UndoMark = Undo.Count
         End If
     End Sub
 
@@ -268,7 +332,8 @@ Public Class Session
                 For Each s In st.Sel.From.Where(Function(f) f.Sub_ Is Nothing AndAlso f.Hints.Contains("UPDLOCK"))
                     Dim meta = em.Table(s.Db, s.Name)
                     Dim dummy As List(Of OutCol) = Nothing
-                    Eng.LockRows(Me, RowKeys(meta, em.SelectSql(st.Sel, Nothing, dummy, s), params), TranCount > 0)
+                    Dim probe = em.SelectSql(st.Sel, Nothing, dummy, s)
+                    Eng.LockRows(Me, Function() RowKeys(meta, probe, params), TranCount > 0)
                 Next
                 res.Columns = cols.Select(Function(c) c.T.ToColumn(c.Name)).ToList()
                 Using c = Cmd(text, params)
@@ -296,13 +361,30 @@ Public Class Session
                 Else
                     text = em.WriteSql(st, meta, probe)
                 End If
-                If probe IsNot Nothing AndAlso (TranCount > 0 OrElse Eng.AnyLocksOn((meta.Db & "|" & meta.Name & "|").ToLowerInvariant())) Then
-                    Eng.LockRows(Me, RowKeys(meta, probe, params), TranCount > 0)
-                End If
-                BeforeWrite()
-                Using c = Cmd(text, params)
-                    res.RowCount = c.ExecuteNonQuery()
-                End Using
+                Dim pre = (meta.Db & "|" & meta.Name & "|").ToLowerInvariant()
+                Dim u = If(TranCount > 0, New UndoStep With {.Db = meta.Db, .Table = meta.Name}, Nothing)
+                Dim m = meta
+                Eng.LockRows(Me, Function() If(probe IsNot Nothing AndAlso (u IsNot Nothing OrElse Eng.AnyLocksOn(pre)), RowKeys(m, probe, params), New List(Of String)), u IsNot Nothing,
+                             Sub()
+                                 Dim last As Object = Nothing
+                                 If u IsNot Nothing AndAlso probe Is Nothing Then
+                                     Using c = Cmd("SELECT ifnull(max(rowid), 0) FROM " & m.SqlName, Nothing)
+                                         last = c.ExecuteScalar()
+                                     End Using
+                                 ElseIf u IsNot Nothing Then
+                                     ReadRows(u, "SELECT rowid, * FROM " & m.SqlName & " WHERE rowid IN (" & probe & ")", params, True)
+                                 End If
+                                 Using c = Cmd(text, params)
+                                     res.RowCount = c.ExecuteNonQuery()
+                                 End Using
+                                 If u IsNot Nothing Then
+                                     If last IsNot Nothing Then
+                                         ReadRows(u, "SELECT rowid FROM " & m.SqlName & " WHERE rowid > " & CLng(last), Nothing, False)
+                                         Eng.AddLocks(Me, u.Rows.Select(Function(r) pre & r(0).ToString()))
+                                     End If
+                                     Undo.Add(u)
+                                 End If
+                             End Sub, Not SqlTx)
                 If st.Kind = "TRUNCATE" Then
                     res.RowCount = -1
                     Try
