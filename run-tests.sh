@@ -4,7 +4,7 @@
 # the others get a database made by the installers (keyword in GARRIBEX_KEYWORD).
 set -uo pipefail
 cd "$(dirname "$0")"
-export MONO_IOMAP=all GARRIBEX_SERVER=localhost GARRIBEX_KEYWORD=${GARRIBEX_KEYWORD:-testkey}
+export DOTNET_CLI_UI_LANGUAGE=en VSLANG=1033 LANG=ja_JP.UTF-8 MONO_IOMAP=all GARRIBEX_SERVER=localhost GARRIBEX_KEYWORD=${GARRIBEX_KEYWORD:-testkey}
 export SQLSTUB_DATA=${SQLSTUB_DATA:-$(mktemp -d)}
 dotnet build Suite.slnx -v q -nologo || { echo "0 passed, 1 failed"; exit 1; }
 . stubs/start-sqlserver.sh >/dev/null

@@ -169,7 +169,7 @@ Public Class frm_file_select
                 ' Only the last segment after a backslash is kept. For example, "C:\docs\plan.pdf"
                 ' gives "plan.pdf". An empty text box, or a path ending in "\", gives "" and is
                 ' rejected below.
-                Dim strFileName As String() = tmp_filepath.Split("\")
+                Dim strFileName As String() = tmp_filepath.Split("\"c, "/"c)
                 tmp_file_name = strFileName(strFileName.Length - 1)
 
                 If tmp_file_name = "" Then
@@ -564,7 +564,7 @@ Public Class frm_file_select
                 Return -1
             End Try
 
-            Dim strFilepath As String() = file_name.Split("\")
+            Dim strFilepath As String() = file_name.Split("\"c, "/"c)
             Dim tmp_filepath As String = strFilepath(strFilepath.Length - 1)
 
             Try

@@ -102,7 +102,8 @@ Friend Class TdsWriter
                 Case SqlType.NVarChar, SqlType.NChar, SqlType.NText
                     B(If(c.Type = SqlType.NChar AndAlso Not IsMax(c), &HEF, &HE7)) : U16(If(IsMax(c), &HFFFF, c.Length * 2)) : Bytes(Collation)
                 Case Else ' VarChar, Char, Text
-                    B(If(c.Type = SqlType.Char AndAlso Not IsMax(c), &HAF, &HA7)) : U16(If(IsMax(c), &HFFFF, c.Length)) : Bytes(Collation)
+                    ' lengths are in bytes: a Japanese character takes two in code page 932
+                    B(If(c.Type = SqlType.Char AndAlso Not IsMax(c), &HAF, &HA7)) : U16(If(IsMax(c), &HFFFF, Math.Min(8000, c.Length * 2))) : Bytes(Collation)
             End Select
             BVarChar(If(c.Name, ""))
         Next
