@@ -60,6 +60,7 @@ Public Class AnalysisTests
 
     ''' <summary>The analysis screen as the business menu opens it.</summary>
     Private Shared Function OpenAnalysis(ByVal main As MainWindow) As frm_Analysis
+        UseTestDatabase()   ' the login screen has read conf.ini of the (shared) test host folder
         main.Event_営業情報メニューへ()
         main.fromBusinessMenu.btn_analysis.PerformClick()
         Return main.frmAnalysis
@@ -257,6 +258,11 @@ Public Class AnalysisTests
             OpenAnalysis(main).btn_layer_sample.PerformClick()
             Dim ls = main.frmLayerSample
             Assert.True(ls.Visible)
+            name = "layers.xls"
+            ls.btn_output.PerformClick()
+            Dim all = Sheet(Path.Combine(Dir, name))
+            Dim r As String = all.First(Function(kv) kv.Value = "分析一郎").Key.Substring(1)
+            Assert.Equal({"3", "2", "2", "よちよち現役客"}, {all("M" & r), all("N" & r), all("O" & r), all("P" & r)})
             ' 分析一郎: last delivery 2025/08 (within 3 years), 2 orders, 1,800,000 yen: layer 3 よちよち現役客
             ClickCell(ls.dg_list, "col_show", RowOf(ls.dg_list, "col_customer_name", "よちよち現役客"))
             Dim cl = main.frmCustomerLayerSample
