@@ -109,13 +109,6 @@ Partial Module mdl_businessSQL
     Public Function deleteAll_Inquiry(ByVal BUSINESS_CD As String) As Integer
         Dim sql As clsSQLEX = New clsSQLEX()
 
-        ' 自動コミットの削除（トランザクションの書き込みを待たないよう開始前に行う）
-        '家電情報を削除
-        mdl_CunstomerSQL.deleteAppliance(BUSINESS_CD, "")
-        '業者情報を削除
-        mdl_CunstomerSQL.deleteTrader(BUSINESS_CD, "")
-        deleteMemo(BUSINESS_CD, "")
-
         sql.BeginTransaction()
 
         Dim intRet As Integer
@@ -156,6 +149,12 @@ Partial Module mdl_businessSQL
         If rtn.Tables(0).Rows.Count > 0 Then
             execNum = deletePostponement(sql, BUSINESS_CD)
         End If
+
+        '家電情報を削除
+        mdl_CunstomerSQL.deleteAppliance(BUSINESS_CD, "")
+        '業者情報を削除
+        mdl_CunstomerSQL.deleteTrader(BUSINESS_CD, "")
+        deleteMemo(BUSINESS_CD, "")
 
         Call mdl_CunstomerSQL.deleteAttachedFile(sql, BUSINESS_CD, "")
         removeAllAttachedFile(BUSINESS_CD)
