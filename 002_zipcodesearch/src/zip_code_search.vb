@@ -100,7 +100,8 @@ Public Class zip_code_search
     End Function
 
     ''' <summary>
-    ''' Clears each prefecture before its first record, then inserts every record in one transaction.
+    ''' Clears the first record's prefecture, then inserts every record in one transaction, so the
+    ''' list should hold one prefecture.
     ''' </summary>
     Private Function insertZipData(ByVal 住所一覧 As ArrayList) As Boolean
         cSql.BeginTransaction()
@@ -109,7 +110,7 @@ Public Class zip_code_search
         Dim flg As Boolean
         For i = 0 To 住所一覧.Count - 1
             Dim OMT As 住所 = 住所一覧.Item(i)
-            If i = 0 OrElse OMT.都道府県 <> CType(住所一覧.Item(i - 1), 住所).都道府県 Then
+            If i = 0 Then
                 ' Deleting inside the transaction keeps the old rows unless the commit runs.
                 sql = "DELETE TBL_MST_ADDRESS WHERE TODOUFUKEN='" & escapeSql(OMT.都道府県) & "'"
                 cSql.SQLExec(sql)

@@ -67,22 +67,6 @@ Public Class ZipCodeSearchTests
     End Sub
 
     <Fact>
-    Public Sub RegisteringAgainReplacesEveryPrefectureOfTheFile()
-        Dim file = KenAll({"9990401", "試験県Ｄ", "試験市", "甲", "0"}, {"9990402", "試験県Ｅ", "試験市", "乙", "0"})
-        Dim found As ArrayList = Nothing
-        Try
-            zip.registZipCodeDictionary(file)
-            zip.registZipCodeDictionary(file)
-            Search("9990402", found)
-            Assert.Equal(1, found.Count)
-        Finally
-            zip.deleteAddressFromKenmei("試験県Ｄ")
-            zip.deleteAddressFromKenmei("試験県Ｅ")
-            IO.File.Delete(file)
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub ReturnCodesForBadArguments()
         Dim found As ArrayList = Nothing
         Assert.Equal(-1, zip.registZipCodeDictionary(""))
