@@ -31,13 +31,6 @@ Public Class frm_Own_Company
         End Try
     End Sub
 
-    Private Sub errEnd(ByVal ex As Exception)
-        Dim log As New clsLog
-        log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
-        mdl_Err.ErrMsgDialog_2(getErrMsg("90001", ex))
-        End
-    End Sub
-
     Private Function editBoxes() As TextBox()
         Return New TextBox() {txt_company, txt_zip_top, txt_zip_bottom, txt_address1, txt_address2, _
                               txt_phone_top, txt_phone_middle, txt_phone_bottom, txt_fax_top, txt_fax_middle, txt_fax_bottom, _

@@ -26,13 +26,6 @@ Public Class frm_name_manager
         End Try
     End Sub
 
-    Private Sub errEnd(ByVal ex As Exception)
-        Dim log As New clsLog
-        log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
-        mdl_Err.ErrMsgDialog_2(getErrMsg("90001", ex))
-        End
-    End Sub
-
     ''' <summary>
     ''' 選択中の名称区分の一覧を読み直し、入力欄と第二名称をクリアする
     ''' </summary>

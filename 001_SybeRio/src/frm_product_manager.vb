@@ -25,13 +25,6 @@ Public Class frm_product_manager
         End Try
     End Sub
 
-    Private Sub errEnd(ByVal ex As Exception)
-        Dim log As New clsLog
-        log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
-        mdl_Err.ErrMsgDialog_2(getErrMsg("90001", ex))
-        End
-    End Sub
-
     ''' <summary>
     ''' 表示のたびに登録欄の選択肢（メーカー・器具・部位）を読み直し、登録欄をクリアする
     ''' </summary>

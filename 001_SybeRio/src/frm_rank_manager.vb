@@ -24,13 +24,6 @@ Public Class frm_rank_manager
         End Try
     End Sub
 
-    Private Sub errEnd(ByVal ex As Exception)
-        Dim log As New clsLog
-        log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
-        mdl_Err.ErrMsgDialog_2(getErrMsg("90001", ex))
-        End
-    End Sub
-
 #Region " 営業ランク・お客様ランク "
     ''' <summary>
     ''' 両一覧を読み直し、入力欄をクリアする
