@@ -436,8 +436,8 @@ Partial Public Class frm_customer_info
             ' The address is URL-encoded so spaces and non-ASCII characters survive as the q
             ' parameter. Only the first address line is searched; txt_address2 is not included.
             Dim encodeString = System.Web.HttpUtility.UrlEncode(txt_address.Text)
-            ' Process.Start on a URL opens it in the default browser.
-            Process.Start("http://maps.google.co.jp/maps?hl=ja" & "&q=" & encodeString)
+            ' openWithShell on a URL opens it in the default browser.
+            openWithShell("http://maps.google.co.jp/maps?hl=ja" & "&q=" & encodeString)
         Catch ex As Exception
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)

@@ -369,8 +369,8 @@ Partial Public Class frm_customer_info
 
             'URLテキスト
             Dim txtAddress As String = HttpUtility.UrlEncode(txt_address_house.Text)
-            ' Process.Start with an http URL opens it in the user's default browser.
-            System.Diagnostics.Process.Start("http://maps.google.co.jp/maps?hl=ja&q=" & txtAddress)
+            ' openWithShell with an http URL opens it in the user's default browser.
+            openWithShell("http://maps.google.co.jp/maps?hl=ja&q=" & txtAddress)
 
         Catch ex As Exception
             Dim log As New clsLog

@@ -296,9 +296,8 @@ Public Class frm_file_select
                     ' must change together.
                     Dim strResult As String = "\\" & SERVER_NAME & "\SybeRio\DOC_FILES\" & select_business_cd & "\" & tmp_file_no
                     Try
-                        ' Process.Start opens the file with the application associated with it in
-                        ' Windows.
-                        System.Diagnostics.Process.Start(strResult & "\" & strFileName)
+                        ' openWithShell opens the file with the application associated with it.
+                        openWithShell(strResult & "\" & strFileName)
 
                     Catch ex As Exception
 

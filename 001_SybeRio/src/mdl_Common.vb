@@ -701,4 +701,17 @@ Module mdl_Common
     End Function
     '20180523要求：20180212_要求・不具合管理.xlsx №7 end
 
+    ''' <summary>
+    ''' Opens a file or URL with the desktop's own application for it, as Process.Start does on Windows.
+    ''' Mono's Process.Start never hands a document or URL on to xdg-open (it tries to run the file
+    ''' itself), so there xdg-open is started with the path in its Unix form.
+    ''' </summary>
+    Public Sub openWithShell(ByVal target As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & target.Replace("\", "/") & """")
+        Else
+            System.Diagnostics.Process.Start(target)
+        End If
+    End Sub
+
 End Module

@@ -417,4 +417,34 @@ Public Class BusinessTests
         Assert.Equal(highest + 1, getBusinessCd())
     End Sub
 
+    <Fact>
+    Public Sub Negotiating_FetchAttachment_OpensStoredFileWithDesktopApp()
+        ' the desktop's application for text: a desktop entry that copies the file it is handed
+        Dim home = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "xdg" & Guid.NewGuid().ToString("N"))).FullName
+        Dim opened = Path.Combine(home, "opened.txt")
+        Directory.CreateDirectory(Path.Combine(home, "applications"))
+        File.WriteAllText(Path.Combine(home, "applications", "copy.desktop"), String.Join(vbLf, "[Desktop Entry]", "Type=Application", "Name=copy", "MimeType=text/plain;", "Exec=cp %f " & opened, ""))
+        File.WriteAllText(Path.Combine(home, "mimeapps.list"), "[Default Applications]" & vbLf & "text/plain=copy.desktop" & vbLf)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", home)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", home)
+        ' the case's stored attachment, where the attachment screen saves it
+        Dim stored = Directory.CreateDirectory("\\" & SERVER_NAME & "\SybeRio\DOC_FILES\" & NEGO & "\1").FullName
+        File.WriteAllText(Path.Combine(stored, "見積書.txt"), "見積 9721")
+        Exec("DELETE FROM TBL_FILE WHERE BUSINESS_CD = ?", NEGO)
+        Exec("INSERT INTO TBL_FILE (BUSINESS_CD, FILE_NO, FILE_NAME) VALUES (?, 1, '見積書.txt')", NEGO)
+        EditNego(Sub(ed)
+                     ed.btn_file.PerformClick()
+                     ed.btn_cancel.PerformClick()
+                 End Sub,
+                 Once(Of frm_file_select)(Sub(fs)
+                                             fs.pnl_file.Controls.OfType(Of GroupBox)().Single().Controls.OfType(Of Button)().Single(Function(b) b.Text = "取得する").PerformClick()
+                                             Dim wait = Stopwatch.StartNew()
+                                             While Not (File.Exists(opened) AndAlso New FileInfo(opened).Length > 0) AndAlso wait.ElapsedMilliseconds < 10000
+                                                 Application.DoEvents()
+                                             End While
+                                             fs.Close()
+                                         End Sub))
+        Assert.Equal("見積 9721", File.ReadAllText(opened))
+    End Sub
+
 End Class
