@@ -268,7 +268,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_WrongInvestigationDay_Message()
+    Public Sub Negotiating_WrongInvestigationDay_Message_DemoCaseRegisters()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Once(Of frm_inquiry_edit)(Sub(ed)
                                                                                   ed.cmb_investigation_year.Text = "2025" : ed.cmb_investigation_month.Text = "02" : ed.cmb_investigation_day.Text = "30"
@@ -278,6 +278,15 @@ Public Class BusinessTests
             Dim l = OpenList(main)
             ClickCell(l, l.dg_negotiations, "col_detail", RowOf(l.dg_negotiations, "col_business_cd", NEGO))
             Assert.Contains(answer.Messages, Function(m) m.Contains("調査日が正しくありません"))
+            ' the installer's demo case (1) shows its 受付日, so 登録 goes through untouched
+            answer.OnDialog = Once(Of frm_inquiry_edit)(Sub(ed)
+                                                            ed.btn_regist.PerformClick()
+                                                            ed.btn_cancel.PerformClick()
+                                                        End Sub)
+            l.txt_item_1_value.Text = "デモ"
+            l.btn_serch.PerformClick()
+            ClickCell(l, l.dg_negotiations, "col_detail", RowOf(l.dg_negotiations, "col_business_cd", 1))
+            Assert.DoesNotContain(answer.Messages, Function(m) m.Contains("受付日"))
         End Using
         Assert.Equal(1, Status(NEGO))
         main.Dispose()
