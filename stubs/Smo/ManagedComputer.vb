@@ -1,6 +1,8 @@
 ' Stand-in for Microsoft.SqlServer.Management.Smo.Wmi (SMO WMI service control): the local machine's only
 ' SQL Server service is MSSQL$SQLEXPRESS, the SQL Server stand-in (stubs/SqlServer). It counts as Running
-' while the stand-in answers SQL Server Browser requests for SQLEXPRESS on UDP 1434 and was not stopped here.
+' while the stand-in answers SQL Server Browser requests for SQLEXPRESS on UDP 1434. Stop and Start send the
+' stand-in its service-control datagram there (0xF0/0xF1 + instance): stopped, it ends every client session and
+' takes no new connection until started again.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text
@@ -31,8 +33,6 @@ Public Class ServiceCollection
 End Class
 
 Public Class Service
-    ' Stop/Start act on the service for the whole process, as a real service's state is shared.
-    Private Shared stoppedHere As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly instance As String
     Private state As ServiceState
 
@@ -54,30 +54,30 @@ Public Class Service
     End Property
 
     Public Sub [Stop]()
-        SyncLock stoppedHere
-            stoppedHere.Add(instance)
-        End SyncLock
+        Send(&HF0)
     End Sub
 
     Public Sub Start()
-        SyncLock stoppedHere
-            stoppedHere.Remove(instance)
-        End SyncLock
+        Send(&HF1)
     End Sub
 
     Public Sub Refresh()
-        Dim stopped As Boolean
-        SyncLock stoppedHere
-            stopped = stoppedHere.Contains(instance)
-        End SyncLock
-        state = If(Not stopped AndAlso BrowserAnswers(), ServiceState.Running, ServiceState.Stopped)
+        state = If(BrowserAnswers(), ServiceState.Running, ServiceState.Stopped)
+    End Sub
+
+    Private Sub Send(ByVal code As Byte)
+        Using udp As New UdpClient()
+            Dim req As Byte() = Encoding.ASCII.GetBytes(Chr(0) & instance & Chr(0))
+            req(0) = code
+            udp.Send(req, req.Length, New IPEndPoint(IPAddress.Loopback, 1434))
+        End Using
     End Sub
 
     ' SQL Server Resolution Protocol: CLNT_UCAST_INST (0x04) + instance name; the answer is SVR_RESP (0x05).
     Private Function BrowserAnswers() As Boolean
         Try
             Using udp As New UdpClient()
-                udp.Client.ReceiveTimeout = 1000
+                udp.Client.ReceiveTimeout = 250
                 Dim req As Byte() = Encoding.ASCII.GetBytes(Chr(4) & instance & Chr(0))
                 udp.Send(req, req.Length, New IPEndPoint(IPAddress.Loopback, 1434))
                 Dim from As New IPEndPoint(IPAddress.Any, 0)

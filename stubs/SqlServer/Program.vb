@@ -1,5 +1,8 @@
 ' Stand-in for SQL Server: the program. Listens for TDS on 127.0.0.1/::1 and answers the SQL Browser (SSRP)
 ' instance query on UDP 1434; the statements run in stubs/SqlEngine (T-SQL on SQLite).
+' Service control (the SMO stand-in's Stop/Start, stubs/Smo): a datagram from loopback on UDP 1434, 0xF0 (stop) or
+' 0xF1 (start) + instance name. Stopped, it ends every client session (open transactions rolled back, as on a
+' disconnect), takes no new connection and the Browser stops answering, until started again; the data is kept.
 ' Settings (argument, else environment, else default):
 '   -port N        SQLSTUB_PORT       14330
 '   -data DIR      SQLSTUB_DATA       /var/tmp/sqlserver-stub
@@ -16,6 +19,8 @@ Module Program
     Public Trace As Boolean
     Public Cp932 As Encoding
     Private _spid As Integer = 50
+    Private ReadOnly Conns As New Dictionary(Of TdsConnection, Thread)
+    Private Stopped As Boolean
 
     Function Setting(args As String(), name As String, env As String, def As String) As String
         Dim i = Array.FindIndex(args, Function(a) String.Equals(a, "-" & name, StringComparison.OrdinalIgnoreCase))
@@ -63,8 +68,32 @@ Module Program
         Do
             Dim c = l.AcceptTcpClient()
             Dim conn As New TdsConnection(c, Interlocked.Increment(_spid))
-            Dim t As New Thread(AddressOf conn.Run) With {.IsBackground = True} : t.Start()
+            Dim t As New Thread(Sub()
+                                    conn.Run()
+                                    SyncLock Conns : Conns.Remove(conn) : End SyncLock
+                                End Sub) With {.IsBackground = True}
+            SyncLock Conns
+                If Stopped Then c.Close() : Continue Do
+                Conns.Add(conn, t)
+            End SyncLock
+            t.Start()
         Loop
+    End Sub
+
+    ''' <summary>Service stop: ends every session and waits until each has closed (rolled back); start: serves again.</summary>
+    Sub ServiceControl(stopping As Boolean)
+        Dim ended As List(Of KeyValuePair(Of TdsConnection, Thread))
+        SyncLock Conns
+            Stopped = stopping
+            ended = If(stopping, Conns.ToList(), New List(Of KeyValuePair(Of TdsConnection, Thread)))
+        End SyncLock
+        For Each c In ended
+            c.Key.Kill()
+        Next
+        For Each c In ended
+            c.Value.Join()
+        Next
+        Console.WriteLine("service " & If(stopping, "stopped, " & ended.Count & " sessions ended", "started"))
     End Sub
 
     ' SSRP: CLNT_BCAST_EX (2), CLNT_UCAST_EX (3), CLNT_UCAST_INST (4 + instance name) -> SVR_RESP (5).
@@ -74,6 +103,11 @@ Module Program
                 Dim remote As IPEndPoint = Nothing
                 Dim req = u.Receive(remote)
                 If req.Length = 0 Then Continue Do
+                If (req(0) = &HF0 OrElse req(0) = &HF1) AndAlso IPAddress.IsLoopback(remote.Address) AndAlso
+                   String.Equals(Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)), Instance, StringComparison.OrdinalIgnoreCase) Then
+                    ServiceControl(req(0) = &HF0) : Continue Do
+                End If
+                If Stopped Then Continue Do
                 If req(0) = 4 Then
                     Dim name = Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0))
                     If Not String.Equals(name, Instance, StringComparison.OrdinalIgnoreCase) Then Continue Do

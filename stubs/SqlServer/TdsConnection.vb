@@ -1,5 +1,6 @@
 ' Stand-in for SQL Server: one client connection speaking TDS 7.4 (PRELOGIN without encryption, LOGIN7,
-' SQL batches, RPC sp_executesql, transaction-manager requests, attention, packet splitting).
+' SQL batches, RPC sp_executesql, transaction-manager requests, attention, packet splitting); Kill ends it
+' as a service stop does (Program.ServiceControl).
 Friend Class TdsConnection
 
     Private Class Message
@@ -38,6 +39,15 @@ Friend Class TdsConnection
                 Console.WriteLine("spid " & _spid & " close: " & ex.Message)
             End Try
             _client.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Service stop: what runs is stopped and the connection shut; Run then closes the session.</summary>
+    Sub Kill()
+        If _session IsNot Nothing Then _session.Cancel()
+        Try
+            _client.Client.Shutdown(SocketShutdown.Both)
+        Catch ex As Exception
         End Try
     End Sub
 

@@ -42,6 +42,8 @@ Public Class InstalledDatabase
         inst.Context = New InstallContext()
         inst.Context.Parameters("installDir") = Dir
         If keyWord IsNot Nothing Then inst.Context.Parameters("keyWord") = keyWord
+        ' each host run is a process of its own: no pooled connection of an earlier run is left (004 restarts the service, which ends them)
+        SqlClient.SqlConnection.ClearAllPools()
         CallByName(inst, method, CallType.Method, New Hashtable())
     End Sub
 

@@ -25,12 +25,10 @@ Public Class InstallerTests
         inst.Context = New InstallContext()
         inst.Context.Parameters("installDir") = dir
         If keyWord IsNot Nothing Then inst.Context.Parameters("keyWord") = keyWord
-        If method = "Uninstall" Then
-            ' each host run is a process of its own: no pooled connection of an earlier run is left in
-            ' garribex_db, and the server has seen them close, when Uninstall drops it
-            SqlConnection.ClearAllPools()
-            Threading.Thread.Sleep(200)
-        End If
+        ' each host run is a process of its own: no pooled connection of an earlier run is left (004 restarts the
+        ' service, which ends them), and the server has seen them close when Uninstall drops garribex_db
+        SqlConnection.ClearAllPools()
+        If method = "Uninstall" Then Threading.Thread.Sleep(200)
         Dim state As New Hashtable()
         CallByName(inst, method, CallType.Method, state)
         ' as stubs/InstallerHost does: Mono's Installer.Commit does not raise Committed itself
@@ -91,12 +89,16 @@ Public Class InstallerTests
         Assert.False(File.Exists(Path.Combine(dir, "Uninstall.vbs")))
     End Sub
 
+    ' 004 restarts the service first, which ends a session still open (SybeRio signed in); 005 does not
     <Theory>
-    <InlineData(GetType(Server))>
-    <InlineData(GetType(UpGrade))>
-    Public Sub Uninstall_RemovesFilesDatabaseAndLogin(ByVal installer As Type)
+    <InlineData(GetType(Server), True)>
+    <InlineData(GetType(UpGrade), False)>
+    Public Sub Uninstall_RemovesFilesDatabaseAndLogin(ByVal installer As Type, ByVal signedIn As Boolean)
         Run(New Server(), "Install", KeyWord)
+        Dim session As New SqlConnection("Data Source=localhost\SQLEXPRESS;Initial Catalog=garribex_db;User ID=garribex;Password=" & KeyWord)
+        If signedIn Then session.Open()
         Run(Activator.CreateInstance(installer), "Uninstall")
+        session.Dispose()
         Assert.Empty(Directory.GetFileSystemEntries(dir))
         Assert.False(DatabaseExists())
         Assert.Throws(Of SqlException)(Function() Query("SELECT 1", "master"))
