@@ -497,9 +497,9 @@ Partial Class frm_customer_search
         Me.grp_search_2.Controls.Add(Me.lbl_search_item_3)
         Me.grp_search_2.Controls.Add(Me.lbl_search_item_2)
         Me.grp_search_2.Controls.Add(Me.lbl_search_item_1)
-        Me.grp_search_2.Location = New System.Drawing.Point(16, 690)
+        Me.grp_search_2.Location = New System.Drawing.Point(456, 271)
         Me.grp_search_2.Name = "grp_search_2"
-        Me.grp_search_2.Size = New System.Drawing.Size(434, 220)
+        Me.grp_search_2.Size = New System.Drawing.Size(498, 220)
         Me.grp_search_2.TabIndex = 7
         Me.grp_search_2.TabStop = False
         Me.grp_search_2.Text = "登録条件検索"
@@ -755,13 +755,13 @@ Partial Class frm_customer_search
         Me.GroupBox3.Margin = New System.Windows.Forms.Padding(0)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Padding = New System.Windows.Forms.Padding(0)
-        Me.GroupBox3.Size = New System.Drawing.Size(938, 323)
+        Me.GroupBox3.Size = New System.Drawing.Size(436, 323)
         Me.GroupBox3.TabIndex = 18
         Me.GroupBox3.TabStop = False
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(606, 8)
+        Me.Label6.Location = New System.Drawing.Point(296, 8)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(71, 19)
         Me.Label6.TabIndex = 23
@@ -770,7 +770,7 @@ Partial Class frm_customer_search
         '
         'lbl_search_num
         '
-        Me.lbl_search_num.Location = New System.Drawing.Point(683, 8)
+        Me.lbl_search_num.Location = New System.Drawing.Point(367, 8)
         Me.lbl_search_num.Name = "lbl_search_num"
         Me.lbl_search_num.Size = New System.Drawing.Size(68, 17)
         Me.lbl_search_num.TabIndex = 22
@@ -802,7 +802,7 @@ Partial Class frm_customer_search
         Me.dg_search.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.dg_search.RowHeadersVisible = False
         Me.dg_search.RowTemplate.Height = 21
-        Me.dg_search.Size = New System.Drawing.Size(903, 291)
+        Me.dg_search.Size = New System.Drawing.Size(401, 291)
         Me.dg_search.TabIndex = 13
         '
         'Column1

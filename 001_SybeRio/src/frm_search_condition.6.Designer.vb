@@ -665,7 +665,7 @@ Partial Class frm_search_condition
         '
         Me.Label9.AutoSize = True
         Me.Label9.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label9.Location = New System.Drawing.Point(91, 92)
+        Me.Label9.Location = New System.Drawing.Point(97, 92)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(24, 15)
         Me.Label9.TabIndex = 1

@@ -103,7 +103,7 @@ Partial Public Class frm_search_condition
                 NoExtractFlg = False
 
                 'AND検索
-                tmpArray = txt_SearchCondition.Text.Split(vbCrLf)
+                tmpArray = Split(txt_SearchCondition.Text, vbCrLf)
 
                 mSearchConditionListEn.Add(txt_searchSQL.Text)
                 mSearchConditionListJp.Add(tmpArray(tmpArray.Length - 2))
@@ -205,7 +205,7 @@ Partial Public Class frm_search_condition
                 'OR検索
                 tmpNoExtractFlg = False
 
-                tmpArray = txt_SearchCondition.Text.Split(vbCrLf)
+                tmpArray = Split(txt_SearchCondition.Text, vbCrLf)
 
                 mSearchConditionListEn.Add(txt_searchSQL.Text)
                 mSearchConditionListJp.Add(tmpArray(tmpArray.Length - 2))

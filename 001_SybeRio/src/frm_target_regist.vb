@@ -154,7 +154,7 @@ Public Class frm_target_regist
 
             ' All three values must be present to enter edit mode.
             If Not select_group_cd = "" And Not select_person_cd = "" And Not select_year = "" Then
-                cb_person.SelectedValue = select_person_cd
+                cb_person.SelectedValue = CInt(select_person_cd)
                 ' The combo is locked because the loaded target is keyed by this person, group and
                 ' year.
                 cb_person.Enabled = False

@@ -108,7 +108,7 @@ Public Class frm_trader
             If select_customer_cd <> "" And select_house_cd <> "" And select_business_cd <> "" And select_sequence_num <> "" Then
                 dsResult2 = selectTraderInfo(select_business_cd, select_sequence_num)
                 If dsResult2.Tables(0).Rows.Count > 0 Then
-                    cmb_construction.SelectedValue = select_business_cd
+                    cmb_construction.SelectedValue = CInt(select_business_cd)
                     cmb_gyousyu.Text = convertDBNull(dsResult2.Tables(0).Rows(0).Item("GYOUSYU"))
                     ' Trader and trade are picked by display text; the phone comes from the saved
                     ' entry, not from the subcontractor record.

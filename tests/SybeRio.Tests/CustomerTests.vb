@@ -241,8 +241,10 @@ Public Class CustomerTests
                 sc.btn_to_view.PerformClick()
             Next
         End Using
-        Dim flags = Query("SELECT NOT_FLG FROM TBL_NEW_SEARCH_CONDITION WHERE USER_ID = 'admin' ORDER BY SEARCH_NO").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)))
-        Assert.Equal({"1", "0"}, flags.ToArray())
+        Dim rows = Query("SELECT NOT_FLG, CONDITION_JP FROM TBL_NEW_SEARCH_CONDITION WHERE USER_ID = 'admin' ORDER BY SEARCH_NO").Rows.Cast(Of DataRow)()
+        Assert.Equal({"1", "0"}, rows.Select(Function(r) CStr(r(0))).ToArray())
+        ' the history grid shows the condition from its first character
+        Assert.All(rows, Sub(r) Assert.StartsWith("顧客基本情報：【", CStr(r(1))))
         main.Dispose()
     End Sub
 
@@ -491,6 +493,12 @@ Public Class CustomerTests
                                                             Dim sc = DirectCast(f, frm_select_subcontractor)
                                                             sc.dg_list.CurrentCell = sc.dg_list.Rows(RowOf(sc.dg_list, "col_name", "試験工務所")).Cells(1)
                                                             sc.btn_select.PerformClick()
+                                                        ElseIf TypeOf f Is frm_trader AndAlso DirectCast(f, frm_trader).select_sequence_num <> "" Then
+                                                            ' the edit: saved only when the case box shows the row's case (a refusal is closed)
+                                                            Dim t = DirectCast(f, frm_trader)
+                                                            If t.txt_person.Text = "試験担当" Then t.Close() : Return
+                                                            t.txt_person.Text = "試験担当"
+                                                            t.BeginInvoke(Sub() t.btn_regist.PerformClick())
                                                         ElseIf TypeOf f Is frm_trader AndAlso Not started Then
                                                             started = True
                                                             Dim t = DirectCast(f, frm_trader)
@@ -510,11 +518,13 @@ Public Class CustomerTests
             house.tab_house.SelectedTab = house.tab_trader
             house.btn_cooperation_new.PerformClick()
             Assert.Equal(1, house.dg_trader.RowCount)
+            ClickCell(house, house.dg_trader, "col_trader_edit", 0)
         End Using
         Assert.Equal("白", Query("SELECT COLOR FROM TBL_APPLIANCE WHERE BUSINESS_CD IN (9601, 9602)").Rows(0)(0))
-        Dim trader = Query("SELECT SUBCONTRACTOR_NAME, PHONE FROM TBL_SUBCONTRACTOR WHERE BUSINESS_CD IN (9601, 9602)").Rows(0)
+        Dim trader = Query("SELECT SUBCONTRACTOR_NAME, PHONE, PERSON FROM TBL_SUBCONTRACTOR WHERE BUSINESS_CD IN (9601, 9602)").Rows(0)
         Assert.Equal("試験工務所", trader("SUBCONTRACTOR_NAME"))
         Assert.Equal("022-222-2222", trader("PHONE"))
+        Assert.Equal("試験担当", trader("PERSON"))
         mdl_Common.unLockCustomer()
         main.Dispose()
     End Sub

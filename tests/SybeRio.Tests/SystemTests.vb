@@ -238,6 +238,16 @@ Public Class SystemTests
             Dim row = Query("SELECT * FROM TBL_MST_PERSONS_TARGET WHERE PERSON_CD=" & cd).Rows(0)
             Assert.Equal(Now.Year, CInt(row("TARGET_YEAR")))
             Assert.Equal(1500, CInt(row("SALES_4")))
+            ' edit: the person box shows the row's person, so the save goes through (a refusal is closed)
+            Using answer As New ModalAnswerer(onDialog:=Sub(f)
+                                                             Dim d = DirectCast(f, frm_target_regist)
+                                                             If d.txt_sale4.Text = "2500" Then d.Close() : Return
+                                                             d.txt_sale4.Text = "2500"
+                                                             d.BeginInvoke(Sub() d.btn_regist.PerformClick())
+                                                         End Sub)
+                SysClickCell(main.frmTargetManager.dg_list, "col_edit", "col_person_cd", cd)
+            End Using
+            Assert.Equal(2500, SysCount("SELECT SALES_4 FROM TBL_MST_PERSONS_TARGET WHERE PERSON_CD=" & cd))
         Finally
             deletePerson(cd)
             SysEnd(main)
