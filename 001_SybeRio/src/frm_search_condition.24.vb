@@ -169,7 +169,7 @@ Partial Public Class frm_search_condition
 
                     If mSearchMode = 1 Then
                         Dim NOTflg As Boolean = False
-                        Dim list_jp() As String = txt_SearchCondition.Text.Split(vbNewLine)
+                        Dim list_jp() As String = Split(txt_SearchCondition.Text, vbNewLine)
                         mSearchConditionListEn.Add(txt_searchSQL.Text)
                         mSearchConditionListJp.Add(list_jp(list_jp.Length - 2))
                         If list_jp(list_jp.Length - 2).EndsWith("ない") And sqlStr_en.IndexOf("WHERE") = -1 Then
@@ -249,7 +249,7 @@ Partial Public Class frm_search_condition
                         lbl_rc_count.Text = mCustomerIdList.Count
                     ElseIf mSearchMode = 2 Then
                         Dim NOTflg As Boolean = False
-                        Dim list_jp() As String = txt_SearchCondition.Text.Split(vbNewLine)
+                        Dim list_jp() As String = Split(txt_SearchCondition.Text, vbNewLine)
                         mSearchConditionListEn.Add(txt_searchSQL.Text)
                         mSearchConditionListJp.Add(list_jp(list_jp.Length - 2))
                         If list_jp(list_jp.Length - 2).EndsWith("ない") And sqlStr_en.IndexOf("WHERE") = -1 Then
