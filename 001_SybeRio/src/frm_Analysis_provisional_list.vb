@@ -130,6 +130,7 @@ Public Class frm_Analysis_provisional_list
             refreshAnalysisList()
 
         End If
+        obj.Dispose()
 
     End Sub
 
@@ -142,6 +143,7 @@ Public Class frm_Analysis_provisional_list
             ' 戻り地=OKの場合
             refreshAnalysisList()
         End If
+        obj.Dispose()
 
     End Sub
 
@@ -226,6 +228,7 @@ Public Class frm_Analysis_provisional_list
             refreshAnalysisList()
 
         End If
+        obj.Dispose()
 
     End Function
 

@@ -299,10 +299,12 @@ Public Class AnalysisTests
     <Fact>
     Public Sub Provisional_SingleEntryAndEdit_B22()
         Dim main = StartMainWindow()
+        Dim shown As New List(Of Form)
         Using answer As New ModalAnswerer(onDialog:=
             Sub(f)
                 Once(f, Sub()
                             Dim d = DirectCast(f, frm_Analysis_provisional_input)
+                            shown.Add(d)
                             If d.mode = 0 Then
                                 d.cmb_receptionist_year.Text = "2024" : d.cmb_receptionist_month.Text = "11" : d.cmb_receptionist_day.Text = "05"
                                 d.txt_name.Text = "分析三郎" : d.txt_phone_top.Text = "03" : d.txt_phone_middle.Text = "9813" : d.txt_phone_bottom.Text = "0001"
@@ -327,6 +329,8 @@ Public Class AnalysisTests
             ClickCell(list.dg_provisional, "col_update", RowOf(list.dg_provisional, "col_ID", row(0)))
         End Using
         If failure IsNot Nothing Then Throw failure
+        ' closed dialogs are disposed: one left to the finalizer with the message box it owns ends the program
+        Assert.All(shown, Sub(f) Assert.True(f.IsDisposed))
         Dim edited = Query("SELECT NAME_KANA, ZIP_CODE, RECEPTIONIST_NAME, COST FROM TBL_PROVISIONAL_DATA WHERE NAME = '分析三郎'").Rows(0)
         Assert.Equal({"ブンセキサブロウ", "100-0003", SALESMAN, "450000"}, {edited(0), edited(1), edited(2), CStr(edited(3))})
         main.Dispose()
@@ -336,6 +340,7 @@ Public Class AnalysisTests
     Public Sub Provisional_CsvUploadInTemplateFormat_B23()
         Dim main = StartMainWindow()
         Dim template As String = Path.Combine(Dir, "template.csv")
+        Dim shown As New List(Of Form)
         Using answer As New ModalAnswerer(onDialog:=
             Sub(f)
                 If IsFileDialog(f) Then
@@ -343,6 +348,7 @@ Public Class AnalysisTests
                 Else
                     Once(f, Sub()
                                 Dim u = DirectCast(f, frm_Analysis_provisional_upload)
+                                shown.Add(u)
                                 u.txt_file.Text = template
                                 u.btn_upload.PerformClick()   ' the amount of the second row is wrong
                                 File.WriteAllText(template, File.ReadAllText(template, Enc).Replace("９０万", "900000"), Enc)
@@ -360,6 +366,7 @@ Public Class AnalysisTests
             Assert.Contains("2件取り込みました。", answer.Messages)
         End Using
         If failure IsNot Nothing Then Throw failure
+        Assert.All(shown, Sub(f) Assert.True(f.IsDisposed))
         Dim rows = Query("SELECT DISP_NO, CONSTRUCTION_NAME, RECEPTIONIST_NAME, NAME_KANA, COST, JNK_NAME FROM TBL_PROVISIONAL_DATA WHERE NAME = '分析四郎' ORDER BY RECEPTIONIST_DATE")
         Assert.Equal(2, rows.Rows.Count)
         Assert.Equal(rows.Rows(0)(0), rows.Rows(1)(0))
