@@ -45,19 +45,6 @@ Public Class AnalysisTests
         Next
     End Sub
 
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values As Object())
-        Dim con As System.Data.Odbc.OdbcConnection = New clsDB().connectODBC(DRIVER, DATABASE)
-        Try
-            Dim cmd As New System.Data.Odbc.OdbcCommand(sql, con)
-            For Each v As Object In values
-                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
-            Next
-            cmd.ExecuteNonQuery()
-        Finally
-            con.Close()
-        End Try
-    End Sub
-
     ''' <summary>The analysis screen as the business menu opens it.</summary>
     Private Shared Function OpenAnalysis(ByVal main As MainWindow) As frm_Analysis
         UseTestDatabase()   ' the login screen has read conf.ini of the (shared) test host folder
@@ -111,26 +98,6 @@ Public Class AnalysisTests
         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
             .Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
     End Sub
-
-    Private Shared Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As Object) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = CStr(value)).Index
-    End Function
-
-    ''' <summary>One sheet of a saved workbook (Excel 2003 XML): "A1" → the cell's text, or its formula.</summary>
-    Private Shared Function Sheet(ByVal file As String) As Dictionary(Of String, String)
-        Dim ss As Xml.Linq.XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
-        Dim cells As New Dictionary(Of String, String)
-        Dim r As Integer = 0
-        For Each row As Xml.Linq.XElement In Xml.Linq.XDocument.Load(file).Root.Elements(ss + "Worksheet")(0).Descendants(ss + "Row")
-            r = If(row.Attribute(ss + "Index") Is Nothing, r + 1, CInt(row.Attribute(ss + "Index").Value))
-            Dim c As Integer = 0
-            For Each cell As Xml.Linq.XElement In row.Elements(ss + "Cell")
-                c = If(cell.Attribute(ss + "Index") Is Nothing, c + 1, CInt(cell.Attribute(ss + "Index").Value))
-                cells(ChrW(64 + c) & r) = If(cell.Attribute(ss + "Formula") IsNot Nothing, cell.Attribute(ss + "Formula").Value, cell.Value)
-            Next
-        Next
-        Return cells
-    End Function
 
     <Fact>
     Public Sub AnalysisScreen_MakesEachOutput_B19()

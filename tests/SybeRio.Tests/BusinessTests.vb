@@ -33,34 +33,12 @@ Public Class BusinessTests
         Next
     End Sub
 
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values As Object())
-        Dim con As System.Data.Odbc.OdbcConnection = New clsDB().connectODBC(DRIVER, DATABASE)
-        Try
-            Dim cmd As New System.Data.Odbc.OdbcCommand(sql, con)
-            For Each v As Object In values
-                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
-            Next
-            cmd.ExecuteNonQuery()
-        Finally
-            con.Close()
-        End Try
-    End Sub
-
     Private Shared Function Status(ByVal code As Integer) As Integer
         Return CInt(Query("SELECT STATUS FROM TBL_BUSINESS WHERE BUSINESS_CD = " & code).Rows(0)(0))
     End Function
 
     Private Shared Function Count(ByVal table As String, ByVal code As Integer) As Integer
         Return CInt(Query("SELECT COUNT(*) FROM " & table & " WHERE BUSINESS_CD = " & code).Rows(0)(0))
-    End Function
-
-    Private Shared Sub ClickCell(ByVal form As Form, ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
-        form.GetType().GetMethod(grid.Name & "_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(form, New Object() {grid, New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
-    End Sub
-
-    Private Shared Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As Object) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = CStr(value)).Index
     End Function
 
     Private Shared Function Codes(ByVal grid As DataGridView, ByVal column As String) As String()

@@ -41,29 +41,6 @@ Public Class CustomerTests
         Next
     End Sub
 
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values As Object())
-        Dim con As System.Data.Odbc.OdbcConnection = New clsDB().connectODBC(DRIVER, DATABASE)
-        Try
-            Dim cmd As New System.Data.Odbc.OdbcCommand(sql, con)
-            For Each v As Object In values
-                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
-            Next
-            cmd.ExecuteNonQuery()
-        Finally
-            con.Close()
-        End Try
-    End Sub
-
-    ''' <summary>Calls a grid's CellContentClick handler of a form as a click on (column, row) would.</summary>
-    Private Shared Sub ClickCell(ByVal form As Form, ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
-        form.GetType().GetMethod(grid.Name & "_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(form, New Object() {grid, New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
-    End Sub
-
-    Private Shared Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As Object) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = CStr(value)).Index
-    End Function
-
     ''' <summary>The search menu (the program shows My.Forms' default instance).</summary>
     Private Shared Function SearchMenu(ByVal main As MainWindow) As frm_SearchMenu
         Return main.MdiChildren.OfType(Of frm_SearchMenu)().First()

@@ -33,40 +33,10 @@ Public Class ExcelOutputTests
         Exec("INSERT INTO TBL_MEMO (BUSINESS_CD, SEQUENTIAL_NUM, INPUT_DATE, MEMO, NEXT_ACTION) VALUES (?, 1, ?, ?, ?)", NEGO, Delivered, "見積提出", "再訪問")
     End Sub
 
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values As Object())
-        Dim con As System.Data.Odbc.OdbcConnection = New clsDB().connectODBC(DRIVER, DATABASE)
-        Try
-            Dim cmd As New System.Data.Odbc.OdbcCommand(sql, con)
-            For Each v As Object In values
-                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
-            Next
-            cmd.ExecuteNonQuery()
-        Finally
-            con.Close()
-        End Try
-    End Sub
-
     Private Shared Function OutFile(ByVal name As String) As String
         Dim f As String = Path.Combine(Path.GetTempPath(), "excel-" & name & ".xls")
         File.Delete(f)
         Return f
-    End Function
-
-    ''' <summary>One sheet of a saved workbook (Excel 2003 XML): "A1" → the cell's text, or its formula.</summary>
-    Private Shared Function Sheet(ByVal file As String, Optional ByVal index As Integer = 1) As Dictionary(Of String, String)
-        Dim ss As Xml.Linq.XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
-        Dim cells As New Dictionary(Of String, String)
-        Dim r As Integer = 0
-        For Each row As Xml.Linq.XElement In Xml.Linq.XDocument.Load(file).Root.Elements(ss + "Worksheet")(index - 1).Descendants(ss + "Row")
-            r = If(row.Attribute(ss + "Index") Is Nothing, r + 1, CInt(row.Attribute(ss + "Index").Value))
-            Dim c As Integer = 0
-            For Each cell As Xml.Linq.XElement In row.Elements(ss + "Cell")
-                c = If(cell.Attribute(ss + "Index") Is Nothing, c + 1, CInt(cell.Attribute(ss + "Index").Value))
-                Dim col As String = If(c > 26, ChrW(64 + (c - 1) \ 26), "") & ChrW(65 + (c - 1) Mod 26)
-                cells(col & r) = If(cell.Attribute(ss + "Formula") IsNot Nothing, cell.Attribute(ss + "Formula").Value, cell.Value)
-            Next
-        Next
-        Return cells
     End Function
 
     Private Shared ReadOnly Property Ym As String

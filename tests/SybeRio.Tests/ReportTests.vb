@@ -12,21 +12,10 @@ Public Class ReportTests
 
     Public Sub New()
         UseTestDatabase()
-        Dim con As System.Data.Odbc.OdbcConnection = New clsDB().connectODBC(DRIVER, DATABASE)
-        Try
-            For Each c As Object() In Customers
-                Dim del As New System.Data.Odbc.OdbcCommand("DELETE FROM TBL_CUSTOMER WHERE CUSTOMER_CD = ?", con)
-                del.Parameters.AddWithValue("@cd", c(0))
-                del.ExecuteNonQuery()
-                Dim ins As New System.Data.Odbc.OdbcCommand("INSERT INTO TBL_CUSTOMER (CUSTOMER_CD, NAME, CORPORATION_KIND, ZIP_CODE, ADDRESS1, ADDRESS2) VALUES (?, ?, ?, ?, ?, ?)", con)
-                For i As Integer = 0 To 5
-                    ins.Parameters.AddWithValue("@p" & i, c(i))
-                Next
-                ins.ExecuteNonQuery()
-            Next
-        Finally
-            con.Close()
-        End Try
+        For Each c As Object() In Customers
+            Exec("DELETE FROM TBL_CUSTOMER WHERE CUSTOMER_CD = ?", c(0))
+            Exec("INSERT INTO TBL_CUSTOMER (CUSTOMER_CD, NAME, CORPORATION_KIND, ZIP_CODE, ADDRESS1, ADDRESS2) VALUES (?, ?, ?, ?, ?, ?)", c.Take(6).ToArray())
+        Next
     End Sub
 
     ''' <summary>Prints the customers found by the name search in the chosen layout; returns the PDF's text without spaces and line breaks.</summary>

@@ -15,6 +15,48 @@ Friend Module TestEnv
         Return New clsSQL().SQLQuerys(sql).Tables(0)
     End Function
 
+    ''' <summary>Runs a statement with ? parameters on the program's own ODBC connection (test data).</summary>
+    Friend Sub Exec(ByVal sql As String, ByVal ParamArray values As Object())
+        Dim con As System.Data.Odbc.OdbcConnection = New clsDB().connectODBC(DRIVER, DATABASE)
+        Try
+            Dim cmd As New System.Data.Odbc.OdbcCommand(sql, con)
+            For Each v As Object In values
+                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+            Next
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Calls a grid's CellContentClick handler of a form as a click on (column, row) would.</summary>
+    Friend Sub ClickCell(ByVal form As Form, ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
+        form.GetType().GetMethod(grid.Name & "_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(form, New Object() {grid, New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
+    End Sub
+
+    ''' <summary>The index of the grid row whose column holds value.</summary>
+    Friend Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As Object) As Integer
+        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = CStr(value)).Index
+    End Function
+
+    ''' <summary>One sheet of a saved workbook (Excel 2003 XML): "A1" → the cell's text, or its formula.</summary>
+    Friend Function Sheet(ByVal file As String, Optional ByVal index As Integer = 1) As Dictionary(Of String, String)
+        Dim ss As Xml.Linq.XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
+        Dim cells As New Dictionary(Of String, String)
+        Dim r As Integer = 0
+        For Each row As Xml.Linq.XElement In Xml.Linq.XDocument.Load(file).Root.Elements(ss + "Worksheet")(index - 1).Descendants(ss + "Row")
+            r = If(row.Attribute(ss + "Index") Is Nothing, r + 1, CInt(row.Attribute(ss + "Index").Value))
+            Dim c As Integer = 0
+            For Each cell As Xml.Linq.XElement In row.Elements(ss + "Cell")
+                c = If(cell.Attribute(ss + "Index") Is Nothing, c + 1, CInt(cell.Attribute(ss + "Index").Value))
+                Dim col As String = If(c > 26, ChrW(64 + (c - 1) \ 26), "") & ChrW(65 + (c - 1) Mod 26)
+                cells(col & r) = If(cell.Attribute(ss + "Formula") IsNot Nothing, cell.Attribute(ss + "Formula").Value, cell.Value)
+            Next
+        Next
+        Return cells
+    End Function
+
     ''' <summary>The main window as the program starts it (login screen shown as an MDI child).</summary>
     Friend Function StartMainWindow() As MainWindow
         Dim main As New MainWindow()
