@@ -17,8 +17,9 @@ Public Class MainWindow
 
     ''' <summary>
     ''' Each screen is created once, when this window is constructed, and the same instance is
-    ''' reused on every visit. A screen that gets closed instead of hidden cannot be shown again
-    ''' through these fields.
+    ''' reused on every visit. The login screen is closed after a successful login and is created
+    ''' again when it is next shown. Any other screen that gets closed instead of hidden cannot be
+    ''' shown again through these fields.
     ''' </summary>
     Public frmLogin As New frm_Login                            '初期画面（ログイン画面)
     Public frmTop As New frm_Top                                'トップメニュー
@@ -87,6 +88,9 @@ Public Class MainWindow
     'ログイン画面へイベント
     '================================
     Public Sub Event_ログイン画面へ()
+        If frmLogin.IsDisposed Then
+            frmLogin = New frm_Login
+        End If
         With frmLogin
             .MdiParent = Me
             .WindowState = FormWindowState.Normal
@@ -99,7 +103,7 @@ Public Class MainWindow
         With Me
             ' The title parts are separated by three full-width spaces, the same as on every other
             ' screen.
-            .Text = "トップメニュー" & "　　　" & getVersionInfo()
+            .Text = "ログイン画面" & "　　　" & getVersionInfo()
         End With
         frmLogin.Update()
     End Sub
