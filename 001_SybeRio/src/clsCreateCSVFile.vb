@@ -65,7 +65,7 @@ Public Class clsCreateCSVFile
         Dim dt As DataTable
         Dim rowCount, colCount, totalCount, outCount As Integer
         Dim i, k As Integer
-        Dim SR As System.IO.StreamWriter
+        Dim SR As System.IO.StreamWriter = Nothing
         Dim str2 As String
 
         Try
@@ -143,14 +143,15 @@ Public Class clsCreateCSVFile
             Return True
 
         Catch ex As Exception
+            If SR IsNot Nothing Then SR.Close()
             Return False
         End Try
     End Function
 
     Public Function createCSVFileForIntroducer(ByVal code_list As ArrayList, ByVal csvPath As String) As Boolean
+        Dim SR As System.IO.StreamWriter = Nothing
         Try
             'csv書込み定義
-            Dim SR As System.IO.StreamWriter
             Dim enc As Encoding = Encoding.GetEncoding("Shift_JIS")
 
             Dim ds As DataSet
@@ -288,6 +289,7 @@ Public Class clsCreateCSVFile
 
             Return True
         Catch ex As Exception
+            If SR IsNot Nothing Then SR.Close()
             Return False
         End Try
 
@@ -307,7 +309,7 @@ Public Class clsCreateCSVFile
         Dim dt As DataTable
         Dim rowCount, colCount, totalCount, outCount As Integer
         Dim i, k As Integer
-        Dim SR As System.IO.StreamWriter
+        Dim SR As System.IO.StreamWriter = Nothing
         Dim str2 As String
 
         Try
@@ -387,6 +389,7 @@ Public Class clsCreateCSVFile
             Return True
 
         Catch ex As Exception
+            If SR IsNot Nothing Then SR.Close()
             Return False
         End Try
     End Function
