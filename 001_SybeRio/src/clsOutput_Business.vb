@@ -506,10 +506,12 @@ Public Class clsOutput_Business
             Next line
 
             Dim line2 As Integer
+            Dim headRow As Integer = 0
 
             For line2 = 0 To headpara.Length - 1
                 If Not headpara(line2) = "" Then
-                    xlRange = xlSheet.Range("A" & CStr(line2 + 1))
+                    headRow = headRow + 1
+                    xlRange = xlSheet.Range("A" & CStr(headRow))
                     xlRange.Font.Bold = True
                     xlRange.Value = headpara(line2)
                 End If
@@ -555,7 +557,9 @@ Public Class clsOutput_Business
             MRComObject(xlSheet)
             MRComObject(xlSheets)
 
-            xlBook.Close(False)
+            If xlBook IsNot Nothing Then
+                xlBook.Close(False)
+            End If
             MRComObject(xlBook)
             MRComObject(xlBooks)
 
