@@ -80,7 +80,8 @@ Public Class clsOutput_CustomerInfo
                         customer_array(i, 11) = convertDBNull(dr(0)("BIRTHDAY"))
                         customer_array(i, 12) = convertDBNull(dr(0)("ZIP_CODE"))
                         ' ADDRESS2 follows a line break so both address parts show in one cell.
-                        customer_array(i, 13) = convertDBNull(dr(0)("ADDRESS1")) & convertDBNull(vbCrLf & dr(0)("ADDRESS2")) '一つのセルで改行する
+                        customer_array(i, 13) = convertDBNull(dr(0)("ADDRESS1")) '一つのセルで改行する
+                        If convertDBNull(dr(0)("ADDRESS2")) <> "" Then customer_array(i, 13) &= vbCrLf & convertDBNull(dr(0)("ADDRESS2"))
                         customer_array(i, 14) = convertDBNull(dr(0)("MAIL"))
                         customer_array(i, 15) = convertDBNull(dr(0)("PHONE"))
                         customer_array(i, 16) = convertDBNull(dr(0)("MOBILE"))
@@ -95,10 +96,13 @@ Public Class clsOutput_CustomerInfo
             range = xlSheet.Range("A" & 4 & ":S" & 4 + dt_cus.Rows.Count - 1)
             ' The range starts at row 4, below the heading row, with one row per table row. Its 19
             ' columns A to S match customer_array indexes 0 to 18, so 3 rows give A4:S6.
-            range.Borders.LineStyle = 1
+            Dim rangeBorders As Object = range.Borders
+            rangeBorders.LineStyle = 1
+            MRComObject(rangeBorders)
             ' Assigning the whole two-dimensional array writes every cell in one COM call instead
             ' of one call per cell.
             range.Value = customer_array
+            MRComObject(range)
 
             Dim mydt_attribute As DataSet = selectCustomerAttribute("")
 
@@ -119,6 +123,7 @@ Public Class clsOutput_CustomerInfo
                             range = xlSheet.Range("G3")
                             range.Value = mydt_attribute.Tables(0).Rows(i)(0)
                     End Select
+                    MRComObject(range)
                 Next
             End If
 
@@ -131,16 +136,22 @@ Public Class clsOutput_CustomerInfo
                 If condition(i) <> "" Then
                     range = xlSheet.Range("1:1")
                     range.Insert(-4121)
+                    MRComObject(range)
                 End If
             Next
 
-            ' Condition i goes to row i+1, counted from the top after the inserts. Blank entries
-            ' get no bold cell.
+            ' Each non-blank condition goes to the next row, counted from the top after the
+            ' inserts. Blank entries get no row and no bold cell.
+            Dim condition_row As Integer = 0
             For i = 0 To condition.Length - 1
                 If condition(i) <> "" Then
-                    range = xlSheet.Range("A" & i + 1)
-                    range.Font.Bold = True
+                    condition_row += 1
+                    range = xlSheet.Range("A" & condition_row)
+                    Dim rangeFont As Object = range.Font
+                    rangeFont.Bold = True
+                    MRComObject(rangeFont)
                     range.Value = condition(i)
+                    MRComObject(range)
                 End If
             Next
 
