@@ -90,15 +90,17 @@ Public Class clsOutput_LayerSample
                 Next
             End If
 
-            ' Data starts at row 2, and columns A to P match the 16 array columns 0 to 15. For
-            ' example, 3 rows gives A2:P4.
-            range = objWS.Range("A" & 2 & ":" & "P" & CStr(2 + dt.Rows.Count - 1))
+            If dt.Rows.Count > 0 Then
+                ' Data starts at row 2, and columns A to P match the 16 array columns 0 to 15. For
+                ' example, 3 rows gives A2:P4.
+                range = objWS.Range("A" & 2 & ":" & "P" & CStr(2 + dt.Rows.Count - 1))
 
-            range.Borders.LineStyle = 1   '線を引く
+                range.Borders.LineStyle = 1   '線を引く
 
-            ' Assigning the 2D array writes every cell in one COM call instead of one call per
-            ' cell.
-            range.Value = value
+                ' Assigning the 2D array writes every cell in one COM call instead of one call per
+                ' cell.
+                range.Value = value
+            End If
 
             MRComObject(range)
 
