@@ -56,12 +56,15 @@ Partial Public Class clsOutput_Order
                         Case 1
                             excelObject = objWorkSheet.Range("A1")
                             excelObject.Value = dsAttribute.Tables(0).Rows(cellIndex)(0)
+                            MRComObject(excelObject)
                         Case 2
                             excelObject = objWorkSheet.Range("B1")
                             excelObject.Value = dsAttribute.Tables(0).Rows(cellIndex)(0)
+                            MRComObject(excelObject)
                         Case 3
                             excelObject = objWorkSheet.Range("C1")
                             excelObject.Value = dsAttribute.Tables(0).Rows(cellIndex)(0)
+                            MRComObject(excelObject)
                     End Select
 
                 Next
@@ -131,6 +134,7 @@ Partial Public Class clsOutput_Order
             Next
 
 
+            MRComObject(objWorkSheet)
             objWorkSheet = objWorkSheets.Item(1)
             objWorkSheet.Select()
 
