@@ -62,6 +62,9 @@ Partial Public Class clsOutput_Order
             myWorkbook = Nothing
             myWorksheets = Nothing
             myWK = Nothing
+            myChartObjects = Nothing
+            myChartObject = Nothing
+            myChart = Nothing
 
             Try
 
@@ -112,6 +115,8 @@ Partial Public Class clsOutput_Order
                     myRange.Borders.LineStyle = 1
                     MRComObject(myRange)
 
+                Else
+                    MRComObject(myRange)
                 End If
 
                 '-----------------------------------------------------------------
@@ -355,6 +360,9 @@ Partial Public Class clsOutput_Order
                     MRComObject(yAxis)
                     MRComObject(myAxes)
                 End With
+                MRComObject(myChart)
+                MRComObject(myChartObject)
+                MRComObject(myChartObjects)
 
                 ' アラートを非表示にする
                 myXApplication.DisplayAlerts = False
@@ -381,9 +389,12 @@ Partial Public Class clsOutput_Order
 
                 objLog.outErrLog(ex.Message)
 
+                MRComObject(myChart)
+                MRComObject(myChartObject)
+                MRComObject(myChartObjects)
                 MRComObject(myWK)
                 MRComObject(myWorksheets)
-                myWorkbook.Close(False)
+                If myWorkbook IsNot Nothing Then myWorkbook.Close(False)
                 MRComObject(myWorkbook)
                 MRComObject(myWorkbooks)
                 myXApplication.Quit()
