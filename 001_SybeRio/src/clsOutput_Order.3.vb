@@ -133,10 +133,13 @@ Partial Public Class clsOutput_Order
                         .MaximumScale = 1
                     End With
                     MRComObject(xlAxis)
-                    MRComObject(xlAxis)
+                    MRComObject(xlAxes)
                 End If
 
             End With
+            MRComObject(xlchart2)
+            MRComObject(xlchart)
+            MRComObject(xlcharts)
 
             '警告メッセージを出さない設定
             xlApp.DisplayAlerts = False
