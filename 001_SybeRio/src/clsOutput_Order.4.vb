@@ -184,9 +184,12 @@ Partial Public Class clsOutput_Order
                     End With
                     MRComObject(objValueAxis)
 
-                    MRComObject(objValueAxis)
+                    MRComObject(objAxis)
                 End If
             End With
+            MRComObject(chrtobj)
+            MRComObject(chrt1)
+            MRComObject(graphs)
 
             ' Alerts are off so that SaveAs overwrites an existing file without a prompt.
             xlsApp.DisplayAlerts = False
