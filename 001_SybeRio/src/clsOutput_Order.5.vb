@@ -20,6 +20,9 @@ Partial Public Class clsOutput_Order
         Dim objBook As Object                'Excel.Workbook オブジェクト
         Dim objSheet As Object               'Excel.Worksheet オブジェクト
         Dim objSheets As Object               'Excel.Worksheet オブジェクト
+        Dim objs As Object
+        Dim Chart As Object
+        Dim objChart As Object
         Dim strarry(,) As String
         Dim y As Integer
         Dim excel_type As Integer
@@ -46,6 +49,9 @@ Partial Public Class clsOutput_Order
         objBook = Nothing
         objSheets = Nothing
         objSheet = Nothing
+        objs = Nothing
+        Chart = Nothing
+        objChart = Nothing
 
 
         Try
@@ -113,9 +119,7 @@ Partial Public Class clsOutput_Order
 
             End If
             MRComObject(rangeobj)
-            Dim objs As Object
             objs = objSheet.ChartObjects
-            Dim Chart As Object
             Chart = objs.Add(200, 90, 600, 400)
 
             '合計を算出
@@ -130,7 +134,6 @@ Partial Public Class clsOutput_Order
             rangeobj = objSheet.Range("A6:B" & 6 + ds_list.Tables(0).Rows.Count)
             rangeobj.Borders.LineStyle = 1
 
-            Dim objChart As Object
             objChart = Chart.Chart
             objChart.ChartArea.Font.Size = 9
 
@@ -176,8 +179,11 @@ Partial Public Class clsOutput_Order
                 End With
 
                 MRComObject(objChartAxis)
-                MRComObject(objChartAxis)
+                MRComObject(objChartAxes)
             End If
+            MRComObject(objChart)
+            MRComObject(Chart)
+            MRComObject(objs)
 
             '保存
 
@@ -207,6 +213,9 @@ Partial Public Class clsOutput_Order
             Dim objLog As New clsLog()
             '例外を出力する
             objLog.outErrLog(ex.Message)
+            MRComObject(objChart)
+            MRComObject(Chart)
+            MRComObject(objs)
 
             'オブジェクトを開放する
             MRComObject(objSheet)
