@@ -84,6 +84,7 @@ Partial Public Class clsOutput_Order
         obj_Book = Nothing
         obj_Sheets = Nothing
         obj_Sheet = Nothing
+        obj_Cell = Nothing
 
         Try
             '-------------------------------------------
@@ -133,8 +134,10 @@ Partial Public Class clsOutput_Order
             For targetRange = lTargetYearStart To lTargetYear
                 ' Row 2 holds the year, row 3 the returning amount and row 4 the new amount, with
                 ' one column per year starting at B.
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex, targetColIndex)
                 obj_Cell.value = targetRange
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex + 2, targetColIndex)
 
                 dr_SelectAllOBData = ds_AllOBData.Tables(0).Select("ORDER_YEAR = " & targetRange)
@@ -161,6 +164,7 @@ Partial Public Class clsOutput_Order
 
                 obj_Cell.value = itrNewOBLine
 
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex + 1, targetColIndex)
                 obj_Cell.value = itrOBLine
 
@@ -170,6 +174,7 @@ Partial Public Class clsOutput_Order
 
             '残りのデータが空の行をクリア
             For targetRange = 16 To 2 Step -1
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(9, targetRange)
                 strTemp = obj_Cell.value
                 If strTemp = "" Then
@@ -181,6 +186,7 @@ Partial Public Class clsOutput_Order
             Next
 
             '全体OBデータシート
+            MRComObject(obj_Sheet)
             obj_Sheet = obj_Sheets.Item(2)
 
             '-------------------------------------------
@@ -207,8 +213,10 @@ Partial Public Class clsOutput_Order
             End If
 
             For targetRange = lTargetYearStart To lTargetYear
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex, targetColIndex)
                 obj_Cell.value = targetRange
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex + 2, targetColIndex)
 
                 dr_SelectAllGrossMarginOBData = ds_AllOBData.Tables(0).Select("ORDER_YEAR = " & targetRange)
@@ -230,6 +238,7 @@ Partial Public Class clsOutput_Order
 
                 obj_Cell.value = itrNewGrossMarginOBLine
 
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex + 1, targetColIndex)
                 obj_Cell.value = itrGrossMarginOBLine
 
@@ -238,6 +247,7 @@ Partial Public Class clsOutput_Order
 
             '残りのデータが空の行をクリア
             For targetRange = 16 To 2 Step -1
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(9, targetRange)
                 strTemp2 = obj_Cell.value
                 If strTemp2 = "" Then
@@ -249,6 +259,7 @@ Partial Public Class clsOutput_Order
             Next
 
             '粗利率シート
+            MRComObject(obj_Sheet)
             obj_Sheet = obj_Sheets.Item(3)
 
             '-------------------------------------------
@@ -272,10 +283,12 @@ Partial Public Class clsOutput_Order
 
 
             For targetRange = lTargetYearStart To lTargetYear
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex, targetColIndex)
                 obj_Cell.value = targetRange
                 ' On this sheet row 3 takes the total order amount and row 4 the total gross
                 ' margin for the year.
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex + 1, targetColIndex)
 
                 dr_SelectGrossMarginRateData = ds_GrossMarginRateData.Tables(0).Select("ORDER_YEAR = " & targetRange)
@@ -290,6 +303,7 @@ Partial Public Class clsOutput_Order
 
                 obj_Cell.value = itrGrossMarginOBLine2
 
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(targetRowIndex + 2, targetColIndex)
                 obj_Cell.value = itrGrossMarginRateLine
                 targetColIndex += 1
@@ -298,6 +312,7 @@ Partial Public Class clsOutput_Order
             '残りのデータが空の行をクリア
             For targetRange = 16 To 2 Step -1
                 ' Here row 5 is the one checked when clearing trailing empty cells.
+                MRComObject(obj_Cell)
                 obj_Cell = obj_Sheet.Cells(5, targetRange)
                 strTemp3 = obj_Cell.value
                 If strTemp3 = "" Then
@@ -308,6 +323,8 @@ Partial Public Class clsOutput_Order
             Next
 
 
+            MRComObject(obj_Cell)
+            MRComObject(obj_Sheet)
             obj_Sheet = obj_Sheets.Item(1)
 
             obj_Excel.DisplayAlerts = False
@@ -337,6 +354,7 @@ Partial Public Class clsOutput_Order
             objLog = New clsLog
             Call objLog.outErrLog(ex.Message)
 
+            MRComObject(obj_Cell)
             MRComObject(obj_Sheet)
             MRComObject(obj_Sheets)
 
