@@ -219,10 +219,10 @@ Partial Public Class clsOutput_Order
 			
             MRComObject(objSheet)
             MRComObject(objExcelSheets)
-            objBook.Close(False)
+            If Not objBook Is Nothing Then objBook.Close(False)
             MRComObject(objBook)
             MRComObject(objBooks)
-            objExcel.Quit()
+            If Not objExcel Is Nothing Then objExcel.Quit()
             MRComObject(objExcel)
             System.GC.Collect()
 
