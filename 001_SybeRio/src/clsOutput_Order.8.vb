@@ -212,10 +212,10 @@ Partial Public Class clsOutput_Order
 
             MRComObject(xlRow)
             MRComObject(xlSheet)
-            xlTemplate.Close(False)
+            If Not xlTemplate Is Nothing Then xlTemplate.Close(False)
             MRComObject(xlTemplate)
             MRComObject(xlBook)
-            xlApp.Quit()
+            If Not xlApp Is Nothing Then xlApp.Quit()
             MRComObject(xlApp)
             System.GC.Collect()
             Return -1
