@@ -31,6 +31,9 @@ Partial Public Class clsOutput_Order
             CHT = Nothing
             WS = Nothing
             ChtObje = Nothing
+            ChtObjects = Nothing
+            ChtFrame = Nothing
+            ChtGraph = Nothing
             Try
                 ' ファイル作成
                 WB = DnObject.Workbooks
@@ -215,6 +218,9 @@ Partial Public Class clsOutput_Order
 
                     MRComObject(AxTitle)
                 End With
+                MRComObject(ChtGraph)
+                MRComObject(ChtFrame)
+                MRComObject(ChtObjects)
 
                 ' Alerts are off so SaveAs overwrites an existing file without prompting.
                 DnObject.DisplayAlerts = False
@@ -244,6 +250,9 @@ Partial Public Class clsOutput_Order
                 Dim clsLog As New clsLog
                 clsLog.outErrLog(ex.Message)
 
+                MRComObject(ChtGraph)
+                MRComObject(ChtFrame)
+                MRComObject(ChtObjects)
                 MRComObject(ChtObje)
 
                 MRComObject(WS)
