@@ -48,6 +48,11 @@ Public Class clsSQL
 
         connection = MySQL.connectODBC(DRIVER, DATABASE)
 
+        ' 接続エラーは connectODBC がログに出力済み
+        If connection Is Nothing Then
+            Throw New InvalidOperationException("データベースに接続できません。")
+        End If
+
         ' Connection オブジェクトの作成
         command = New System.Data.Odbc.OdbcCommand(sql, connection)
         odbcTran = connection.BeginTransaction()
@@ -89,6 +94,10 @@ Public Class clsSQL
         msg = ""
 
         connection = MySQL.connectODBC(DRIVER, DATABASE, msg)
+
+        If connection Is Nothing = False Then
+            MySQL.disConnectODBC(connection)
+        End If
 
         checkConnection = msg
 
