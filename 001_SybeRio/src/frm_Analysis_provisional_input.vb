@@ -708,7 +708,7 @@ Public Class frm_Analysis_provisional_input
     ''' <returns>Boolean型</returns>
     Private Function InsertInputData(ByVal csql As clsSQLEX) As Boolean
 
-        ' The result stays True (failure) until SQLExec has returned. RegistData rolls back on
+        ' The result stays True (failure) until SQLExec has inserted the row. RegistData rolls back on
         ' True.
         InsertInputData = True
 
@@ -844,7 +844,7 @@ Public Class frm_Analysis_provisional_input
 
         'SQL実行
 
-        csql.SQLExec(sqlstr)
+        If csql.SQLExec(sqlstr) = 0 Then Exit Function
 
         InsertInputData = False
 
@@ -919,7 +919,7 @@ Public Class frm_Analysis_provisional_input
         sqlstr = sqlstr + " WHERE ID = " & Me.RowNum
 
         'SQL実行
-        csql.SQLExec(sqlstr)
+        If csql.SQLExec(sqlstr) = 0 Then Exit Function
 
         UpdateInputData = False
 

@@ -153,13 +153,13 @@ Public Class frm_set_rfm_condition
 
             For i = 1 To 5
                 sql = " INSERT INTO TBL_ANALYSIS_CONDITION (CONDITION_TYPE, CONDITION_ID, CONDITION_VALUE, ISENABLE) VALUES ('R','" + CType(i, String) + "','0','0')"
-                SQLEX.SQLExec(sql)
+                If SQLEX.SQLExec(sql) = 0 Then Throw New Exception("分析条件の登録に失敗しました。")
 
                 sql = " INSERT INTO TBL_ANALYSIS_CONDITION (CONDITION_TYPE, CONDITION_ID, CONDITION_VALUE, ISENABLE) VALUES ('F','" + CType(i, String) + "','0','0')"
-                SQLEX.SQLExec(sql)
+                If SQLEX.SQLExec(sql) = 0 Then Throw New Exception("分析条件の登録に失敗しました。")
 
                 sql = " INSERT INTO TBL_ANALYSIS_CONDITION (CONDITION_TYPE, CONDITION_ID, CONDITION_VALUE, ISENABLE) VALUES ('M','" + CType(i, String) + "','0','0')"
-                SQLEX.SQLExec(sql)
+                If SQLEX.SQLExec(sql) = 0 Then Throw New Exception("分析条件の登録に失敗しました。")
             Next
 
             ' input_check only passes a run ending at rank 5, so the first value goes to ID 5 -
@@ -177,7 +177,7 @@ Public Class frm_set_rfm_condition
                 sql += " WHERE "
                 sql += " CONDITION_TYPE = 'R' "
                 sql += " AND CONDITION_ID = '" + CType(maxid, String) + "'"
-                SQLEX.SQLExec(sql)
+                If SQLEX.SQLExec(sql) = 0 Then Throw New Exception("分析条件の登録に失敗しました。")
 
                 maxid += 1
             Next
@@ -194,7 +194,7 @@ Public Class frm_set_rfm_condition
                 sql += " WHERE "
                 sql += " CONDITION_TYPE = 'F' "
                 sql += " AND CONDITION_ID = '" + CType(maxid, String) + "'"
-                SQLEX.SQLExec(sql)
+                If SQLEX.SQLExec(sql) = 0 Then Throw New Exception("分析条件の登録に失敗しました。")
 
                 maxid += 1
             Next
@@ -211,7 +211,7 @@ Public Class frm_set_rfm_condition
                 sql += " WHERE "
                 sql += " CONDITION_TYPE = 'M' "
                 sql += " AND CONDITION_ID = '" + CType(maxid, String) + "'"
-                SQLEX.SQLExec(sql)
+                If SQLEX.SQLExec(sql) = 0 Then Throw New Exception("分析条件の登録に失敗しました。")
 
                 maxid += 1
             Next
