@@ -402,6 +402,11 @@ Public Class frm_Analysis_provisional_input
             CheckInput += "引き渡し日が正しくありません。" + vbCrLf
         End If
 
+        ' [原価] 新規モードでは任意入力だが、入力された場合は数値チェック
+        If mode = 0 AndAlso Me.txt_cost.Text <> "" AndAlso isNumericWithMinus(Me.txt_cost.Text) <> 0 Then
+            CheckInput += "原価が正しくありません。" + vbCrLf
+        End If
+
         ' Edit mode adds these required fields. The label highlighting in Load marks the same set.
         If mode = 1 Then
 
