@@ -2,12 +2,14 @@ Public Class frm_Analysis_provisional_list
 
 #Region "プロパティ"
     Public all_count As Integer 'コンディションにあったデータ全件
+    Private isBusy As Boolean = False '一括処理中は再読込しない
     Private Sub frm_Analysis_provisional_list_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         '自分自身を呼び出し
         Try
-            ' Each activation reruns the Load logic, so the list is re-read from the database and
-            ' the choice goes back to rdo_Both whenever this form regains focus.
-            frm_Analysis_provisional_list_Load(sender, e)
+            ' Each activation re-reads the list from the database, except while a register or
+            ' delete loop is running. The radio button choice is kept.
+            If isBusy Then Exit Sub
+            refreshAnalysisList()
         Catch ex As Exception
             ' After logging, End stops the whole application, not only this form.
             Dim clsLog As New clsLog
@@ -351,30 +353,35 @@ Public Class frm_Analysis_provisional_list
             ErrMsgDialog("出力する分析対象データにチェックを入れてください。")
             Exit Sub
         End If
-        For i = 0 To dg_provisional.Rows.Count - 1
-            ' Only ticked rows are registered. A registered row's record is deleted right away,
-            ' and the grid is refreshed after the loop so the remaining row indexes stay valid.
-            If dg_provisional.Rows(i).Cells("col_check").Value = True Then
-                ds = GetDispData(dg_provisional.Rows(i).Cells("col_id").Value)
-                ' The record may already be gone from the database, so that row is skipped.
-                If ds.Tables(0).Rows.Count = 0 Then
-                    Continue For
+        isBusy = True
+        Try
+            For i = 0 To dg_provisional.Rows.Count - 1
+                ' Only ticked rows are registered. A registered row's record is deleted right away,
+                ' and the grid is refreshed after the loop so the remaining row indexes stay valid.
+                If dg_provisional.Rows(i).Cells("col_check").Value = True Then
+                    ds = GetDispData(dg_provisional.Rows(i).Cells("col_id").Value)
+                    ' The record may already be gone from the database, so that row is skipped.
+                    If ds.Tables(0).Rows.Count = 0 Then
+                        Continue For
+                    End If
+                    ' The mode passed on follows the radio button: 1 registers the customer, property,
+                    ' inquiry, estimate, order and delivery; 2 registers only the customer and
+                    ' property.
+                    If rdo_Both.Checked Then
+                        rtn = regist_Inquiry(1, ds.Tables(0).Rows(0))
+                    ElseIf rdo_One.Checked Then
+                        rtn = regist_Inquiry(2, ds.Tables(0).Rows(0))
+                    End If
+                    ' The provisional record is removed only when registration returned True, so
+                    ' skipped or rolled-back rows stay in the list.
+                    If rtn Then
+                        DeleteProvisional(i)
+                    End If
                 End If
-                ' The mode passed on follows the radio button: 1 registers the customer, property,
-                ' inquiry, estimate, order and delivery; 2 registers only the customer and
-                ' property.
-                If rdo_Both.Checked Then
-                    rtn = regist_Inquiry(1, ds.Tables(0).Rows(0))
-                ElseIf rdo_One.Checked Then
-                    rtn = regist_Inquiry(2, ds.Tables(0).Rows(0))
-                End If
-                ' The provisional record is removed only when registration returned True, so
-                ' skipped or rolled-back rows stay in the list.
-                If rtn Then
-                    DeleteProvisional(i)
-                End If
-            End If
-        Next
+            Next
+        Finally
+            isBusy = False
+        End Try
 
         refreshAnalysisList()
     End Sub
@@ -456,6 +463,7 @@ Public Class frm_Analysis_provisional_list
             End Select
         ElseIf checkLockCustomer(customerCd) Then
             ErrMsgDialog("顧客「" & convertDBNull(dr("NAME")) & "」は他のユーザが変更中です。")
+            regist.RollbackTransaction()
             Return False
         End If
 
@@ -574,18 +582,23 @@ Err_Renamed:
             Exit Sub
         End If
 
-        strTitle = "分析対象追加データ削除確認"
-        If MsgBox("分析対象追加データを削除します。よろしいでしょうか？" _
-               , MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, strTitle) = MsgBoxResult.Cancel Then
-            Exit Sub
-        End If
-
-        For i = 0 To dg_provisional.Rows.Count - 1
-            '登録対象を削除する場合
-            If dg_provisional.Rows(i).Cells("col_check").Value = True Then
-                DeleteProvisional(i)
+        isBusy = True
+        Try
+            strTitle = "分析対象追加データ削除確認"
+            If MsgBox("分析対象追加データを削除します。よろしいでしょうか？" _
+                   , MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, strTitle) = MsgBoxResult.Cancel Then
+                Exit Sub
             End If
-        Next
+
+            For i = 0 To dg_provisional.Rows.Count - 1
+                '登録対象を削除する場合
+                If dg_provisional.Rows(i).Cells("col_check").Value = True Then
+                    DeleteProvisional(i)
+                End If
+            Next
+        Finally
+            isBusy = False
+        End Try
         refreshAnalysisList()
 
     End Sub
