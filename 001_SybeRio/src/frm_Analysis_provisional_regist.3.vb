@@ -280,6 +280,7 @@ Partial Public Class frm_Analysis_provisional_regist
             If Me.txt_cust_customer_cd.Text = "" Then
                 ' An empty customer code is reported as no property found.
                 ErrMsgDialog("物件が見つかりませんでした。")
+                frm_select_house.Dispose()
                 Exit Sub
             End If
 
@@ -352,6 +353,7 @@ Partial Public Class frm_Analysis_provisional_regist
                     End If
                 End If
             End If
+            frm_select_house.Dispose()
         Catch ex As Exception
             ' Any error here is logged, shown as message 90001, and then End stops the whole
             ' application, not just this screen.
