@@ -95,6 +95,7 @@ Partial Public Class frm_Analysis_provisional_regist
             'ロック処理確認
             If mdl_Common.checkLockCustomer(customerCd) = True Then
                 mdl_Err.ErrMsgDialog("他のユーザが変更中です。")
+                sqlex.RollbackTransaction()
                 Return False
             End If
         End If
