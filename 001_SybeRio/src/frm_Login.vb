@@ -116,6 +116,9 @@ Public Class frm_Login
                     lbl_ErrMsg.Text = getErrMsg("90001", Nothing)
                 End If
             End If
+        Else
+            ' パスワードが取得できない場合
+            lbl_ErrMsg.Text = getErrMsg("00002", Nothing)
         End If
         ' エラーメッセージがない場合
         If lbl_ErrMsg.Text = "" Then
