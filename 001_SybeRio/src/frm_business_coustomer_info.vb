@@ -436,9 +436,9 @@ Public Class frm_business_coustomer_info
                 ' rows or several rows, the workplace section stays blank.
                 If ds_customer.Tables(0).Rows.Count = 1 Then
                     cmb_job.Text = convertDBNull(ds_customer.Tables(0).Rows(0).Item("OCCUPATION"))                 '職業種別
-                    txt_company_name.Text = ds_customer.Tables(0).Rows(0).Item("COMPANY_NAME")                     '会社名
-                    txt_section.Text = ds_customer.Tables(0).Rows(0).Item("SECTION")                              '部署名
-                    txt_post.Text = ds_customer.Tables(0).Rows(0).Item("POST")                                    '役職
+                    txt_company_name.Text = convertDBNull(ds_customer.Tables(0).Rows(0).Item("COMPANY_NAME"))                     '会社名
+                    txt_section.Text = convertDBNull(ds_customer.Tables(0).Rows(0).Item("SECTION"))                              '部署名
+                    txt_post.Text = convertDBNull(ds_customer.Tables(0).Rows(0).Item("POST"))                                    '役職
 
                     '郵便番号1
                     zip_code = convertDBNull(ds_customer.Tables(0).Rows(0).Item("ZIP_CODE")).Split("-")
@@ -449,8 +449,8 @@ Public Class frm_business_coustomer_info
                         txt_job_zip_bottom.Text = zip_code(1)
                     End If
 
-                    txt_job_address1.Text = ds_customer.Tables(0).Rows(0).Item("ADDRESS1")                       '住所１
-                    txt_job_address2.Text = ds_customer.Tables(0).Rows(0).Item("ADDRESS2")                       '住所２
+                    txt_job_address1.Text = convertDBNull(ds_customer.Tables(0).Rows(0).Item("ADDRESS1"))                       '住所１
+                    txt_job_address2.Text = convertDBNull(ds_customer.Tables(0).Rows(0).Item("ADDRESS2"))                       '住所２
 
                     '電話番号1
                     phone = convertDBNull(ds_customer.Tables(0).Rows(0).Item("PHONE")).Split("-")
