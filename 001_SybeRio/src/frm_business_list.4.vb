@@ -252,11 +252,11 @@ Partial Public Class frm_business_list
             End If
 
 
-            ' The amount filter is applied only when the amount box passes IsNumeric; otherwise it
-            ' is dropped without notice. The number is appended without quotes, so it is compared
-            ' as a numeric literal.
+            ' The amount filter is applied only when a comparison is chosen and the amount box
+            ' passes IsNumeric; otherwise it is dropped without notice. The number is appended
+            ' without quotes, so it is compared as a numeric literal.
             If cmb_money.SelectedIndex > 0 Then
-                If IsNumeric(txt_money.Text) = True Then
+                If IsNumeric(txt_money.Text) = True And cmb_money_condition.SelectedIndex > 0 Then
                     Dim con As String = ""
 
                     If cmb_money_condition.SelectedIndex = 1 Then
@@ -267,18 +267,18 @@ Partial Public Class frm_business_list
                         con = "="
                     End If
                     If cmb_money.SelectedIndex = 1 Then
-                        whereSentence = whereSentence & " AND est.ESTIMATE_MONEY " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND est.ESTIMATE_MONEY " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     If cmb_money.SelectedIndex = 2 Then
-                        whereSentence = whereSentence & " AND ord.LAST_ORDER_MONEY " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND ord.LAST_ORDER_MONEY " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     If cmb_money.SelectedIndex = 3 Then
                         ' The margin is the estimate minus the cost. For example, an estimate of
                         ' 500000 with a cost of 350000 compares 150000 against the amount.
-                        whereSentence = whereSentence & " AND (est.ESTIMATE_MONEY - est.COST) " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND (est.ESTIMATE_MONEY - est.COST) " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     If cmb_money.SelectedIndex = 4 Then
-                        whereSentence = whereSentence & " AND (ord.LAST_ORDER_MONEY - ord.COST) " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND (ord.LAST_ORDER_MONEY - ord.COST) " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                 End If
             End If
