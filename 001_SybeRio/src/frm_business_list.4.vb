@@ -569,6 +569,7 @@ Partial Public Class frm_business_list
     End Sub
 
     Private Sub dg_negotiations_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_negotiations.CellContentClick
+        Dim locked As Boolean = False
         Try
             ' RowIndex -1 is the header row, so clicks on the header neither open nor delete
             ' anything.
@@ -585,6 +586,7 @@ Partial Public Class frm_business_list
 
                 '変更中
                 LockCustomer(dg_negotiations.Rows(e.RowIndex).Cells("col_customer_cd").Value)
+                locked = True
 
                 ' The customer lock taken above stays held while the dialog is open and during the
                 ' refresh. It is released only after btnEnable.
@@ -616,6 +618,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 '変更中解除
+                locked = False
                 unLockCustomer()
 
             ElseIf dg_negotiations.Columns(e.ColumnIndex).Name = "col_del" And e.RowIndex >= 0 Then
@@ -636,6 +639,7 @@ Partial Public Class frm_business_list
             End If
 
         Catch ex As Exception
+            If locked Then unLockCustomer()
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", ex))
@@ -644,6 +648,7 @@ Partial Public Class frm_business_list
     End Sub
 
     Private Sub dg_order_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_order.CellContentClick
+        Dim locked As Boolean = False
         Try
             If dg_order.Columns(e.ColumnIndex).Name = "col_order_detail" And e.RowIndex >= 0 Then
 
@@ -656,6 +661,7 @@ Partial Public Class frm_business_list
 
                 '変更中
                 LockCustomer(dg_order.Rows(e.RowIndex).Cells("col_order_customer_cd").Value)
+                locked = True
 
                 ' The order dialog receives only the business code. The negotiation dialog also
                 ' receives customer, phone and house values.
@@ -680,6 +686,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 '変更中解除
+                locked = False
                 unLockCustomer()
 
             ElseIf dg_order.Columns(e.ColumnIndex).Name = "col_order_del" And e.RowIndex >= 0 Then
@@ -697,6 +704,7 @@ Partial Public Class frm_business_list
                 End If
             End If
         Catch ex As Exception
+            If locked Then unLockCustomer()
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", ex))

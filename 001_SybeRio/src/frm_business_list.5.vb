@@ -15,6 +15,7 @@ Partial Public Class frm_business_list
         Dim frm As frm_delivery
         Dim dialogret As Integer
         Dim where As String
+        Dim locked As Boolean = False
 
         '例外処理開始
         Try
@@ -32,6 +33,7 @@ Partial Public Class frm_business_list
 
                 'ロック設定
                 LockCustomer(dg_delivery.Rows(e.RowIndex).Cells("col_delivery_customer_cd").Value)
+                locked = True
 
                 ' The customer is locked before the detail screen opens and is released only after
                 ' it closes and the lists have been refreshed.
@@ -61,6 +63,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 'ロック解除
+                locked = False
                 unLockCustomer()
 
 
@@ -90,6 +93,9 @@ Partial Public Class frm_business_list
         Catch objException As Exception
             ' Every handler in this form ends the same way on an exception: it logs the message
             ' and stack trace, shows message 90001, and then End stops the whole application.
+            If locked Then
+                unLockCustomer()
+            End If
             Dim frmvErrLog As New clsLog
             frmvErrLog.outErrLog(objException.Message & vbCrLf & objException.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", objException))
@@ -108,6 +114,7 @@ Partial Public Class frm_business_list
         Dim frm As frm_cancel
         Dim dialogret As Integer
         Dim where As String
+        Dim locked As Boolean = False
 
         '例外処理開始
         Try
@@ -124,6 +131,7 @@ Partial Public Class frm_business_list
 
                 'ロック設定
                 LockCustomer(dg_cancel.Rows(e.RowIndex).Cells("col_cancel_customer_cd").Value)
+                locked = True
 
                 frm = New frm_cancel
                 frm.select_business_cd = dg_cancel.Rows(e.RowIndex).Cells("col_cancel_business_cd").Value
@@ -147,6 +155,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 'ロック解除
+                locked = False
                 unLockCustomer()
 
             ElseIf dg_cancel.Columns(e.ColumnIndex).Name = "col_cancel_del" And e.RowIndex >= 0 Then
@@ -170,6 +179,7 @@ Partial Public Class frm_business_list
 
             End If
         Catch objException As Exception
+            If locked Then unLockCustomer()
             Dim frmvErrLog As New clsLog
             frmvErrLog.outErrLog(objException.Message & vbCrLf & objException.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", objException))
@@ -194,6 +204,7 @@ Partial Public Class frm_business_list
         Dim dialogret As Integer
         Dim where As String
         Dim delstr As String
+        Dim locked As Boolean = False
 
         '例外処理開始
         Try
@@ -207,6 +218,7 @@ Partial Public Class frm_business_list
 
                 'ロック設定
                 LockCustomer(dg_all.Rows(e.RowIndex).Cells("col_all_customer_cd").Value)
+                locked = True
 
                 dialogret = 0
                 ' col_all_status picks the detail screen: 1 negotiation, 2 order, 3 delivery, 4
@@ -288,6 +300,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 'ロック解除
+                locked = False
                 unLockCustomer()
 
             ElseIf dg_all.Columns(e.ColumnIndex).Name = "col_all_del" And e.RowIndex >= 0 Then
@@ -334,6 +347,7 @@ Partial Public Class frm_business_list
 
             End If
         Catch objException As Exception
+            If locked Then unLockCustomer()
             Dim frmvErrLog As New clsLog
             frmvErrLog.outErrLog(objException.Message & vbCrLf & objException.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", objException))
@@ -597,8 +611,19 @@ Partial Public Class frm_business_list
         Try
             ' Activated fires whenever focus returns to this form, including after every detail
             ' dialog closes. Load therefore runs again each time, re-querying the combo sources
-            ' and resetting both year filters to blank.
+            ' and resetting both year filters to blank; the chosen year, rank, inquiry kind and
+            ' construction form filters are then selected again.
+            Dim year1 As String = cmb_date1_year.Text
+            Dim year2 As String = cmb_date2_year.Text
+            Dim rank As String = cmb_rank.Text
+            Dim kind As String = cmb_inquiry_kind.Text
+            Dim construction As String = cmb_construction_form.Text
             Call frm_business_list_Load(sender, e)
+            cmb_date1_year.SelectedIndex = cmb_date1_year.FindStringExact(year1)
+            cmb_date2_year.SelectedIndex = cmb_date2_year.FindStringExact(year2)
+            cmb_rank.SelectedIndex = cmb_rank.FindStringExact(rank)
+            cmb_inquiry_kind.SelectedIndex = cmb_inquiry_kind.FindStringExact(kind)
+            cmb_construction_form.SelectedIndex = cmb_construction_form.FindStringExact(construction)
         Catch objException As Exception
             Dim frmvErrLog As New clsLog
             frmvErrLog.outErrLog(objException.Message & vbCrLf & objException.StackTrace)
@@ -638,8 +663,8 @@ Partial Public Class frm_business_list
                 cmb_date2_year.Items.Add(i)
             Next
 
-            ' Index 0 is the blank entry added above, so after every activation neither year
-            ' filter has a year chosen.
+            ' Index 0 is the blank entry added above, so Load leaves neither year filter with a
+            ' year chosen; on activation, Activated selects the user's years again.
             cmb_date1_year.SelectedIndex = 0
             cmb_date2_year.SelectedIndex = 0
 
@@ -733,9 +758,10 @@ Partial Public Class frm_business_list
                 e.Bounds.Height)
 
             e.Graphics.DrawString(strTabText, e.Font, brForeColor, rcTabText, sf)
-            ' Only brush4 is disposed because it is created on every draw. Brushes.Black and
+            ' brush4 and sf are disposed because they are created on every draw. Brushes.Black and
             ' Brushes.Gainsboro are shared system brushes and must not be disposed.
             brush4.Dispose()
+            sf.Dispose()
 
         Catch objException As Exception
             frmvErrLog = New clsLog
