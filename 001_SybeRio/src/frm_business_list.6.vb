@@ -76,6 +76,7 @@ Partial Public Class frm_business_list
             ofrm.str_Kensaku = lbl_SearchString.Text
 
             ofrm.ShowDialog()
+            ofrm.Dispose()
 
 
         Catch ex As Exception
