@@ -200,6 +200,7 @@ Public Class frm_business_trader
             '入力がない場合
             If (txt_name_kana.Text = "") Then
                 ErrMsgDialog("業者カナ検索文字を入力して検索ボタンを押してください。")
+                frm_select_trader.Dispose()
                 Exit Sub
             End If
 
