@@ -228,6 +228,7 @@ Public Class frm_cancel
             End If
             If ret <> 1 Then
                 sql.RollbackTransaction()
+                Exit Sub
             End If
 
             '引合テーブル更新処理（受付日、営業担当者、受付担当者、ステータス）

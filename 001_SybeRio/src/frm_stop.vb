@@ -294,6 +294,7 @@ Public Class frm_stop
             If Ret <> 1 Then
                 'ロールバック
                 obj_SQLEX.RollbackTransaction()
+                Exit Sub
             End If
 
 
