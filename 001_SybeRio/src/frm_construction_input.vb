@@ -95,6 +95,7 @@ Public Class frm_construction_input
                 Exit Sub
             Else
                 Dim result As Integer
+                Dim all_ok As Boolean = True
 
                 'トランザクション開始
                 Dim sqlex As New clsSQLEX
@@ -112,6 +113,7 @@ Public Class frm_construction_input
 
                 '見積マスタ登録処理
                 result = mdl_businessSQL.insertEstimate(sqlex, select_business_cd, txt_construction_name.Text, estimate_target_ym, "0", "", "", "", txt_mitsu_cost.Text, "", "", "", "")
+                If result <> 1 Then all_ok = False
 
                 ''ステータスが受注 or 引渡の場合
                 If cmb_status.Text = "受注" Or cmb_status.Text = "引渡し" Then
@@ -125,6 +127,7 @@ Public Class frm_construction_input
 
                     '受注マスタ登録処理
                     result = mdl_businessSQL.insertOrder(sqlex, select_business_cd, order_date_ym, "", "", "", "", "", "", "", "", "", "", "", "", txt_order_money.Text, txt_cost.Text, txt_gross_margin_money.Text, txt_gross_margin_rate.Text, "")
+                    If result <> 1 Then all_ok = False
                 End If
 
                 ''ステータスが引渡の場合
@@ -136,6 +139,7 @@ Public Class frm_construction_input
 
                     '引渡完了日更新処理
                     result = mdl_businessSQL.changeDeliveryDate(sqlex, select_business_cd, delivery_ym)
+                    If result <> 1 Then all_ok = False
 
                 End If
 
@@ -164,12 +168,14 @@ Public Class frm_construction_input
 
                 'ステータス更新処理
                 result = mdl_businessSQL.changeStatus(sqlex, select_business_cd, CStr(status))
+                If result <> 1 Then all_ok = False
 
-                ' Only the changeStatus result decides commit or rollback, because result is
-                ' overwritten by each call. On rollback the dialog stays open with no message.
-                If result <> 1 Then
+                ' The results of all calls decide commit or rollback. On rollback a message is
+                ' shown and the dialog stays open.
+                If Not all_ok Then
                     'ロールバック
                     sqlex.RollbackTransaction()
+                    ErrMsgDialog("登録に失敗しました。" & vbCrLf)
                 Else
                     'コミット
                     sqlex.CommitTransaction()
