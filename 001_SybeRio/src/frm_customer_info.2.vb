@@ -388,6 +388,10 @@ Partial Public Class frm_customer_info
                     strerr = strerr & "共通IDは32桁の半角英数字で入力してください。" & vbCrLf
                 End If
             End If
+            '物件名は一覧から選択されている必要がある
+            If cmb_object_name.Text <> "" And cmb_object_name.SelectedItem Is Nothing Then
+                strerr = strerr & "物件名が正しくありません。" & vbCrLf
+            End If
             If strerr <> "" Then
                 'エラーメッセージを表示する
                 ErrMsgDialog(strerr)
