@@ -436,8 +436,9 @@ Partial Public Class frm_customer_info
             WebBrowser1.Url = New Uri(Path.Combine(Application.StartupPath, "send_data.htm"))
 
         Catch ex As Exception
-            ' Errors here are dropped silently, with no log entry, no dialog and no End.
-            Exit Sub
+            Dim log As New clsLog
+            log.outErrLog(ex.Message & vbNewLine & ex.StackTrace)
+            ErrMsgDialog_2(getErrMsg("90001", ex))
         End Try
 
     End Sub
@@ -462,7 +463,7 @@ Partial Public Class frm_customer_info
             For Each _hef As HtmlElement In _hec1
                 ' Every hidden input receives the common ID, not just one field chosen by name.
                 If _hef.GetAttribute("type") = "hidden" Then
-                    _hef.InnerText = txt_common_id.Text
+                    _hef.SetAttribute("value", txt_common_id.Text)
                 End If
             Next
 
@@ -475,7 +476,9 @@ Partial Public Class frm_customer_info
             Next
 
         Catch ex As Exception
-
+            Dim log As New clsLog
+            log.outErrLog(ex.Message & vbNewLine & ex.StackTrace)
+            ErrMsgDialog_2(getErrMsg("90001", ex))
         End Try
 
 
