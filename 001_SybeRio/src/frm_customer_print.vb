@@ -444,6 +444,7 @@ Public Class frm_customer_print
                         msg &= "（" & ex.Message & "）"
 
                         ErrMsgDialog_2(msg)
+                        Me.Cursor = Cursors.Default
                         Return False
                     End Try
                     ' The loop ends once every record is placed. inputDataCheck keeps the skip
@@ -640,6 +641,7 @@ Public Class frm_customer_print
                         msg &= "（" & ex.Message & "）"
 
                         ErrMsgDialog_2(msg)
+                        Me.Cursor = Cursors.Default
                         Return False
                     End Try
                     If print_count_a >= rangecount Then
@@ -842,6 +844,7 @@ Public Class frm_customer_print
                         msg &= "（" & ex.Message & "）"
 
                         ErrMsgDialog_2(msg)
+                        Me.Cursor = Cursors.Default
                         Return False
                     End Try
                     If print_count_a >= rangecount Then
@@ -1078,6 +1081,7 @@ Public Class frm_customer_print
                         msg &= "（" & ex.Message & "）"
 
                         ErrMsgDialog_2(msg)
+                        Me.Cursor = Cursors.Default
                         Return False
                     End Try
                     If print_count_a >= rangecount Then
@@ -1201,6 +1205,7 @@ Public Class frm_customer_print
                         msg &= "（" & ex.Message & "）"
 
                         ErrMsgDialog_2(msg)
+                        Me.Cursor = Cursors.Default
                         Return False
                     End Try
                     If i >= max_num Then
