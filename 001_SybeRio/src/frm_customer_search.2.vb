@@ -126,6 +126,7 @@ Partial Public Class frm_customer_search
     ''' </history>
     '''--------------------------------------------------
     Private Sub btn_check_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_check.Click
+        If dg_search.DataSource Is Nothing Then Exit Sub
         With DirectCast(dg_search.DataSource, DataTable)
             ' The row count comes from the bound table, and column 0 is the check-box column. Grid
             ' rows are indexed by table row position.
@@ -143,6 +144,7 @@ Partial Public Class frm_customer_search
     ''' </history>
     '''--------------------------------------------------
     Private Sub btn_uncheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_uncheck.Click
+        If dg_search.DataSource Is Nothing Then Exit Sub
         With DirectCast(dg_search.DataSource, DataTable)
             ' This clears the same check-box column by the same row positions as the check-all
             ' handler.
