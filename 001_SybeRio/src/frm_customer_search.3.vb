@@ -157,7 +157,7 @@ Partial Public Class frm_customer_search
                 ' The job row is requested with "0" as the second argument.
                 dsResult = mdl_CunstomerSQL.selectJob(dg_search.Rows(e.RowIndex).Cells("col_customer_cd").Value, "0")
                 ' Job fields are filled only when exactly one row comes back. With zero or several
-                ' rows, the job labels on frmCustomerDelete keep whatever text they already held.
+                ' rows, the job labels on frmCustomerDelete are cleared.
                 If dsResult.Tables(0).Rows.Count = 1 Then
                     mw.frmCustomerDelete.lbl_job.Text = mdl_Common.convertDBNull(dsResult.Tables(0).Rows(0)("OCCUPATION"))
                     mw.frmCustomerDelete.lbl_corp_name.Text = mdl_Common.convertDBNull(dsResult.Tables(0).Rows(0)("COMPANY_NAME"))
@@ -186,6 +186,19 @@ Partial Public Class frm_customer_search
                         mw.frmCustomerDelete.lbl_job_mail.Text = ""
                     End If
                     mw.frmCustomerDelete.txt_job_memo.Text = mdl_Common.convertDBNull(dsResult.Tables(0).Rows(0)("MEMO"))
+                Else
+                    mw.frmCustomerDelete.lbl_job.Text = ""
+                    mw.frmCustomerDelete.lbl_corp_name.Text = ""
+                    mw.frmCustomerDelete.lbl_section.Text = ""
+                    mw.frmCustomerDelete.lbl_post.Text = ""
+                    mw.frmCustomerDelete.lbl_job_zip.Text = ""
+                    mw.frmCustomerDelete.txt_job_address.Text = ""
+                    mw.frmCustomerDelete.txt_job_address2.Text = ""
+                    mw.frmCustomerDelete.lbl_job_phone.Text = ""
+                    mw.frmCustomerDelete.lbl_job_direct.Text = ""
+                    mw.frmCustomerDelete.lbl_job_fax.Text = ""
+                    mw.frmCustomerDelete.lbl_job_mail.Text = ""
+                    mw.frmCustomerDelete.txt_job_memo.Text = ""
                 End If
 
 
@@ -338,6 +351,7 @@ Partial Public Class frm_customer_search
                             'エラーメッセージを画面に表示する。
                             mdl_Err.ErrMsgDialog("他のユーザが変更中です。")
 
+                            frm_history.Dispose()
                             Exit Sub
                         End If
 
@@ -390,6 +404,7 @@ Partial Public Class frm_customer_search
                 '警告メッセージを画面に表示する。 
                 mdl_Err.ErrMsgDialog("検索条件が５つ登録されています。")
 
+                frm.Dispose()
                 Exit Sub
             End If
 
@@ -403,6 +418,7 @@ Partial Public Class frm_customer_search
                 ' Disabled after a successful save; this method never enables it again.
                 btn_condition_regist.Enabled = False
             End If
+            frm.Dispose()
 
 
         Catch ex As Exception
