@@ -411,6 +411,8 @@ Partial Public Class frm_delivery
 
             End If
 
+            proc_form.Dispose()
+
         Catch ex As Exception
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
@@ -483,10 +485,12 @@ Partial Public Class frm_delivery
 
                 End If
 
+                proc_form.Dispose()
+
                 '器具情報：削除
             ElseIf dg_appliance.Columns(e.ColumnIndex).Name = "col_appliance_del" And e.RowIndex >= 0 Then
 
-                Dim appliance_name As String = dg_appliance.Rows(e.RowIndex).Cells.Item("col_appliance_name").Value
+                Dim appliance_name As String = convertDBNull(dg_appliance.Rows(e.RowIndex).Cells.Item("col_appliance_name").Value)
                 ' A blank name falls back to the generic label in both the confirmation and the
                 ' completion messages.
                 If appliance_name = "" Then
@@ -552,6 +556,8 @@ Partial Public Class frm_delivery
                 End If
 
             End If
+
+            proc_form.Dispose()
 
         Catch ex As Exception
             Dim log As New clsLog

@@ -376,7 +376,7 @@ Partial Public Class frm_house_info
 
             ElseIf dg_appliance.Columns(e.ColumnIndex).Name = "col_appliance_del" And _
                 e.RowIndex >= 0 Then
-                Dim appliancs_name As String = dg_appliance.Rows(e.RowIndex).Cells("col_appliance_name").Value
+                Dim appliancs_name As String = convertDBNull(dg_appliance.Rows(e.RowIndex).Cells("col_appliance_name").Value)
                 ' In Visual Basic a Nothing string also compares equal to "", so a missing name
                 ' falls back to the generic label in both messages.
                 If (appliancs_name = "") Then
@@ -449,7 +449,7 @@ Partial Public Class frm_house_info
                 e.RowIndex >= 0 Then
                 ' There is no fallback text here, so a blank subcontractor name leaves nothing
                 ' before を in both messages.
-                Dim appliancs_name As String = dg_trader.Rows(e.RowIndex).Cells("col_trader_subcontractor_name").Value
+                Dim appliancs_name As String = convertDBNull(dg_trader.Rows(e.RowIndex).Cells("col_trader_subcontractor_name").Value)
                 '削除ボタン押された時の処理
                 If (MsgBox(appliancs_name + "を削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.DefaultButton1 Or MsgBoxStyle.Question, "協力業者情報削除確認") = MsgBoxResult.Ok) Then
 

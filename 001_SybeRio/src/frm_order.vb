@@ -734,7 +734,7 @@ ByVal e As System.EventArgs _
                 ' 削除の場合
 
                 ' 器具名
-                Dim construction_name As String = dg_appliance.Rows(e.RowIndex).Cells("col_appliance_name").Value
+                Dim construction_name As String = convertDBNull(dg_appliance.Rows(e.RowIndex).Cells("col_appliance_name").Value)
                 ' An empty name falls back to a generic label, so the confirm and done messages
                 ' still read as a sentence.
                 If construction_name = "" Then
@@ -895,7 +895,7 @@ ByVal e As System.EventArgs _
                 ' 削除の場合
 
                 ' 施工業者名
-                Dim subcontractor_name As String = dg_trader.Rows(e.RowIndex).Cells("col_trader_subcontractor_name").Value
+                Dim subcontractor_name As String = convertDBNull(dg_trader.Rows(e.RowIndex).Cells("col_trader_subcontractor_name").Value)
                 ' An empty subcontractor name falls back to a generic label for both messages.
                 If subcontractor_name = "" Then
                     subcontractor_name = "協力業者情報"
