@@ -31,11 +31,12 @@ Partial Public Class frm_delivery
 						sqlex.RollbackTransaction()
 					End If
 				End If
+				frm_biz_trader.Dispose()
 			ElseIf dg_trader.Columns(e.ColumnIndex).Name = "col_trader_del" And e.RowIndex >= 0 Then
 				'╔════════════════════════════════════════╗
 				'║  協力業者一覧　削除クリック時処理
 				'╚════════════════════════════════════════╝
-				Dim sub_name As String = dg_trader.Rows(e.RowIndex).Cells("col_trader_subcontractor_name").Value
+				Dim sub_name As String = convertDBNull(dg_trader.Rows(e.RowIndex).Cells("col_trader_subcontractor_name").Value)
 				' A blank name falls back to a generic label so the messages still read sensibly.
 				If sub_name = "" Then sub_name = "協力業者情報"
 				If MsgBox(sub_name & "を削除します。よろしいですか？", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "協力業者情報削除確認") = MsgBoxResult.Ok Then
