@@ -74,8 +74,6 @@ Public Class frm_file_select
                     result = MsgBox(tmp_fileno & "を削除します。よろしいですか？", MsgBoxStyle.Critical + MsgBoxStyle.Question + vbOKCancel, "工事関連ファイル削除確認")
                     If result = MsgBoxResult.Ok Then
 
-                        pnl_file.Controls.Remove(grp_clctn)
-
                         '1.接続クラスのインスタンス化
                         Dim MainConnection As New clsSQLEX
                         Dim strResult As Integer
@@ -83,8 +81,7 @@ Public Class frm_file_select
                         'ファイルNoを格納する変数
                         Dim tmp_file_no As String = ""
 
-                        ' The group box keeps its child controls after being removed from the
-                        ' panel, so the file number can still be read here.
+                        ' The group box stays on the panel until the delete is committed.
                         For Each ctl In grp_clctn.Controls
 
                             If TypeOf ctl Is Label Then
@@ -115,6 +112,8 @@ Public Class frm_file_select
                                 '3.正常の場合、コミット
                                 MainConnection.CommitTransaction()
 
+                                pnl_file.Controls.Remove(grp_clctn)
+
                                 '画面の再表示
                                 refreshFileList()
 
@@ -135,6 +134,15 @@ Public Class frm_file_select
                     ' A row that was never saved has no database entry and no folder, so it is
                     ' only taken off the panel.
                     pnl_file.Controls.Remove(grp_clctn)
+
+                    Dim idx As Integer = 0
+                    For Each ctl In pnl_file.Controls
+                        If TypeOf ctl Is GroupBox Then
+                            ctl.Top = ofset_top + grpHeight * (idx - 1)
+                            ctl.Text = "関連ファイル" & (idx + 1).ToString
+                            idx = idx + 1
+                        End If
+                    Next
 
                 End If
 
