@@ -249,9 +249,10 @@ Partial Public Class frm_customer_info
             '文字列を描く
             e.Graphics.DrawString(txt, e.Font, foreBrush, rect, sf)
 
-            ' Only sb is disposed. The Brushes.Black and Brushes.Gainsboro objects are shared
-            ' system brushes and must not be disposed.
+            ' Of the brushes only sb is disposed. The Brushes.Black and Brushes.Gainsboro objects
+            ' are shared system brushes and must not be disposed.
             sb.Dispose()
+            sf.Dispose()
 
         Catch ex As Exception
             Dim log As New clsLog

@@ -36,6 +36,7 @@ Partial Public Class frm_house_info
                     clsSql.RollbackTransaction()
                 End If
             End If
+            frm_Diagnosis.Dispose()
         Catch ex As Exception
             ' Every handler on this form ends the same way. The error is logged with its message
             ' and stack trace joined by a CR-LF pair, then shown under code 90001, and then End
@@ -312,6 +313,7 @@ Partial Public Class frm_house_info
                 frm_file_select.select_business_cd = dg_history.Rows(e.RowIndex).Cells("col_history_business_cd").Value
                 If frm_file_select.ShowDialog() = DialogResult.OK Then
                 End If
+                frm_file_select.Dispose()
 
 
             ElseIf dg_history.Columns(e.ColumnIndex).Name = "col_del" And _
@@ -495,7 +497,8 @@ Partial Public Class frm_house_info
             Dim sfColor As Brush
             If e.State = DrawItemState.Selected Then
                 ' Brushes.Black and Brushes.Gainsboro are shared system brushes and must not be
-                ' disposed. Only myBrush, which is created on every draw, is released below.
+                ' disposed. Of the brushes only myBrush, which is created on every draw, is released
+                ' below.
                 sfText = Brushes.Black
                 sfColor = myBrush
             Else
@@ -518,6 +521,7 @@ Partial Public Class frm_house_info
 
             'リソースを解放する
             myBrush.Dispose()
+            sf.Dispose()
         Catch ex As Exception
             ' A failure while painting takes the same path as the other handlers and closes the
             ' application.
