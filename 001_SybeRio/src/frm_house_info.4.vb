@@ -278,8 +278,10 @@ Partial Public Class frm_house_info
                 If frm_construction_input.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     AllRefresh()
                 End If
+                frm_construction_input.Dispose()
 
             End If
+            frm_construction.Dispose()
 
         Catch ex As Exception
 
