@@ -24,7 +24,7 @@ Partial Public Class frm_house_inquiry_new
             If ds.Tables.Count > 0 Then
                 ' An introducer code of 0 means no introducer, so the box is left empty instead of
                 ' showing "0".
-                If ds.Tables(0).Rows(0).Item("INTRODUCER_CD") = 0 Then
+                If IsDBNull(ds.Tables(0).Rows(0).Item("INTRODUCER_CD")) OrElse ds.Tables(0).Rows(0).Item("INTRODUCER_CD") = 0 Then
                     txt_introducer_cd.Text = ""
                 Else
                     txt_introducer_cd.Text = convertDBNull(ds.Tables(0).Rows(0).Item("INTRODUCER_CD"))
@@ -464,6 +464,7 @@ Partial Public Class frm_house_inquiry_new
                     txt_intr_memo.Text = frm.select_memo
                 End If
             End If
+            frm.Dispose()
         Catch ex As Exception
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
@@ -523,6 +524,7 @@ Partial Public Class frm_house_inquiry_new
                     txt_intr_memo.Text = frm.select_memo
                 End If
             End If
+            frm.Dispose()
         Catch ex As Exception
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
