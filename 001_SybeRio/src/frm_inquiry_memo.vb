@@ -195,6 +195,20 @@ Public Class frm_inquiry_memo
 
     Private Sub btn_edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_edit.Click
         Try
+            ''入力チェック
+            Dim chk_msg As String = ""
+            ''日付チェック 
+            If cmb_year.Text = "" Or cmb_month.Text = "" Or cmb_day.Text = "" Then
+                chk_msg = "日付が入力されていません。"
+            ElseIf mdl_Common.checkDate(cmb_year.Text, cmb_month.Text, cmb_day.Text) Then
+                chk_msg = "日付が正しくありません。"
+            End If
+
+            If chk_msg <> "" Then
+                mdl_Err.ErrMsgDialog(chk_msg)
+                Exit Sub
+            End If
+
             ''更新処理
             Dim sqlex As New clsSQLEX
             sqlex.BeginTransaction()
@@ -209,6 +223,8 @@ Public Class frm_inquiry_memo
                 If ds.Tables(0).Rows.Count > 0 Then
                     dg_memo.DataSource = ds.Tables(0)
                 End If
+            Else
+                sqlex.RollbackTransaction()
             End If
 
         Catch ex As Exception
