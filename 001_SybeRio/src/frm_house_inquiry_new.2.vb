@@ -37,11 +37,12 @@ Partial Public Class frm_house_inquiry_new
                 strZip = convertDBNull(ds.Tables(0).Rows(0).Item("ZIP_CODE"))
                 ' The zip is split at the hyphen, so "123-4567" puts "123" in the top box and
                 ' "4567" in the bottom box. A value with no hyphen, including an empty one, goes
-                ' whole into the top box. A value with two or more hyphens matches no branch, and
-                ' both boxes keep their earlier text.
+                ' whole into the top box and clears the bottom box. A value with two or more
+                ' hyphens matches no branch, and both boxes keep their earlier text.
                 strZips = strZip.Split("-")
                 If strZips.Length = 1 Then
                     txt_intr_zip_top.Text = strZips(0)
+                    txt_intr_zip_bottom.Text = ""
                 ElseIf strZips.Length = 2 Then
                     txt_intr_zip_top.Text = strZips(0)
                     txt_intr_zip_bottom.Text = strZips(1)
@@ -52,15 +53,17 @@ Partial Public Class frm_house_inquiry_new
                 'Phone
                 strPhone = convertDBNull(ds.Tables(0).Rows(0).Item("PHONE"))
                 ' The phone is split into up to three parts, so "03-1234-5678" gives top "03",
-                ' middle "1234" and bottom "5678". Only the boxes for parts that exist are
-                ' written. A shorter value does not clear the middle or bottom box, so text from
-                ' an earlier introducer stays unless the group was cleared first.
+                ' middle "1234" and bottom "5678". A shorter value clears the middle or bottom
+                ' box, so no text from an earlier introducer stays.
                 strPhones = strPhone.Split("-")
                 If strPhones.Length = 1 Then
                     txt_intr_phone_top.Text = strPhones(0)
+                    txt_intr_phone_middle.Text = ""
+                    txt_intr_phone_bottom.Text = ""
                 ElseIf strPhones.Length = 2 Then
                     txt_intr_phone_top.Text = strPhones(0)
                     txt_intr_phone_middle.Text = strPhones(1)
+                    txt_intr_phone_bottom.Text = ""
                 ElseIf strPhones.Length = 3 Then
                     txt_intr_phone_top.Text = strPhones(0)
                     txt_intr_phone_middle.Text = strPhones(1)
@@ -69,14 +72,16 @@ Partial Public Class frm_house_inquiry_new
 
                 'Fax 
                 strFax = convertDBNull(ds.Tables(0).Rows(0).Item("FAX"))
-                ' The fax follows the same rule as the phone. Boxes for missing parts are not
-                ' cleared.
+                ' The fax follows the same rule as the phone.
                 strFaxs = strFax.Split("-")
                 If strFaxs.Length = 1 Then
                     txt_intr_fax_top.Text = strFaxs(0)
+                    txt_intr_fax_middle.Text = ""
+                    txt_intr_fax_bottom.Text = ""
                 ElseIf strFaxs.Length = 2 Then
                     txt_intr_fax_top.Text = strFaxs(0)
                     txt_intr_fax_middle.Text = strFaxs(1)
+                    txt_intr_fax_bottom.Text = ""
                 ElseIf strFaxs.Length = 3 Then
                     txt_intr_fax_top.Text = strFaxs(0)
                     txt_intr_fax_middle.Text = strFaxs(1)
@@ -85,14 +90,16 @@ Partial Public Class frm_house_inquiry_new
 
                 'Mobile 
                 strMobile = convertDBNull(ds.Tables(0).Rows(0).Item("MOBILE"))
-                ' The mobile follows the same rule as the phone. Boxes for missing parts are not
-                ' cleared.
+                ' The mobile follows the same rule as the phone.
                 strMobiles = strMobile.Split("-")
                 If strMobiles.Length = 1 Then
                     txt_intr_mobile_top.Text = strMobiles(0)
+                    txt_intr_mobile_middle.Text = ""
+                    txt_intr_mobile_bottom.Text = ""
                 ElseIf strMobiles.Length = 2 Then
                     txt_intr_mobile_top.Text = strMobiles(0)
                     txt_intr_mobile_middle.Text = strMobiles(1)
+                    txt_intr_mobile_bottom.Text = ""
                 ElseIf strMobiles.Length = 3 Then
                     txt_intr_mobile_top.Text = strMobiles(0)
                     txt_intr_mobile_middle.Text = strMobiles(1)

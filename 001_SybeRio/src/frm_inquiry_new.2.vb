@@ -27,11 +27,12 @@ Partial Public Class frm_inquiry_new
             ''お得意住所ZIPコードのスプリット（"-"で分割）
             cust_zips = convertDBNull(ds.Tables(0).Rows(0).Item("ZIP_CODE")).Split("-"c)
             ' Split always returns at least one element: an empty value gives one empty part and
-            ' clears only the top box. For example, "123-4567" gives top "123" and bottom "4567".
+            ' clears both boxes. For example, "123-4567" gives top "123" and bottom "4567".
             ' A value with more hyphens than expected matches no branch and leaves both boxes as
             ' they were.
             If cust_zips.Length = 1 Then
                 txt_cust_zip_top.Text = cust_zips(0)
+                txt_cust_zip_bottom.Text = ""
             ElseIf cust_zips.Length = 2 Then
                 txt_cust_zip_top.Text = cust_zips(0)
                 txt_cust_zip_bottom.Text = cust_zips(1)
@@ -39,14 +40,16 @@ Partial Public Class frm_inquiry_new
 
             ''お得意先電話１のスプリット（"-"で分割）
             cust_phone = convertDBNull(ds.Tables(0).Rows(0).Item("PHONE")).Split("-"c)
-            ' Boxes with no matching part keep their earlier text. For example, "0312345678" fills
-            ' only the top box and leaves the middle and bottom boxes holding what a previous
-            ' customer left there.
+            ' Boxes with no matching part are cleared. For example, "0312345678" fills
+            ' only the top box and empties the middle and bottom boxes.
             If cust_phone.Length = 1 Then
                 txt_cust_phone_top.Text = cust_phone(0)
+                txt_cust_phone_middle.Text = ""
+                txt_cust_phone_bottom.Text = ""
             ElseIf cust_phone.Length = 2 Then
                 txt_cust_phone_top.Text = cust_phone(0)
                 txt_cust_phone_middle.Text = cust_phone(1)
+                txt_cust_phone_bottom.Text = ""
             ElseIf cust_phone.Length = 3 Then
                 txt_cust_phone_top.Text = cust_phone(0)
                 txt_cust_phone_middle.Text = cust_phone(1)
@@ -57,9 +60,12 @@ Partial Public Class frm_inquiry_new
             cust_mobile = convertDBNull(ds.Tables(0).Rows(0).Item("MOBILE")).Split("-"c)
             If cust_mobile.Length = 1 Then
                 txt_cust_mobile_top.Text = cust_mobile(0)
+                txt_cust_mobile_middle.Text = ""
+                txt_cust_mobile_bottom.Text = ""
             ElseIf cust_mobile.Length = 2 Then
                 txt_cust_mobile_top.Text = cust_mobile(0)
                 txt_cust_mobile_middle.Text = cust_mobile(1)
+                txt_cust_mobile_bottom.Text = ""
             ElseIf cust_mobile.Length = 3 Then
                 txt_cust_mobile_top.Text = cust_mobile(0)
                 txt_cust_mobile_middle.Text = cust_mobile(1)
@@ -70,9 +76,12 @@ Partial Public Class frm_inquiry_new
             cust_fxs = convertDBNull(ds.Tables(0).Rows(0).Item("FAX")).Split("-"c)
             If cust_fxs.Length = 1 Then
                 txt_cust_fax_top.Text = cust_fxs(0)
+                txt_cust_fax_middle.Text = ""
+                txt_cust_fax_bottom.Text = ""
             ElseIf cust_fxs.Length = 2 Then
                 txt_cust_fax_top.Text = cust_fxs(0)
                 txt_cust_fax_middle.Text = cust_fxs(1)
+                txt_cust_fax_bottom.Text = ""
             ElseIf cust_fxs.Length = 3 Then
                 txt_cust_fax_top.Text = cust_fxs(0)
                 txt_cust_fax_middle.Text = cust_fxs(1)
@@ -83,6 +92,7 @@ Partial Public Class frm_inquiry_new
             cust_mail = convertDBNull(ds.Tables(0).Rows(0).Item("MAIL")).Split("@"c)
             If cust_mail.Length = 1 Then
                 txt_cust_mail_top.Text = cust_mail(0)
+                txt_cust_mail_bottom.Text = ""
             ElseIf cust_mail.Length = 2 Then
                 txt_cust_mail_top.Text = cust_mail(0)
                 txt_cust_mail_bottom.Text = cust_mail(1)
@@ -272,6 +282,7 @@ Partial Public Class frm_inquiry_new
                     End If
                 End If
             End If
+            fSelectHouse.Dispose()
 
         Catch ex As Exception
             Dim log As New clsLog
@@ -306,6 +317,7 @@ Partial Public Class frm_inquiry_new
             ' other count leaves them untouched.
             If house_zips.Length = 1 Then
                 txt_house_zip_top.Text = house_zips(0)
+                txt_house_zip_bottom.Text = ""
             ElseIf house_zips.Length = 2 Then
                 txt_house_zip_top.Text = house_zips(0)
                 txt_house_zip_bottom.Text = house_zips(1)
@@ -320,12 +332,15 @@ Partial Public Class frm_inquiry_new
             ''電話１のスプリット（"-"で分割）
             house_phs = convertDBNull(ds.Tables(0).Rows(0).Item("PHONE")).Split("-"c)
             ' Up to three hyphen-separated parts are spread over top, middle and bottom. Boxes
-            ' that get no part keep their earlier text.
+            ' that get no part are cleared.
             If house_phs.Length = 1 Then
                 txt_house_phone_top.Text = house_phs(0)
+                txt_house_phone_middle.Text = ""
+                txt_house_phone_bottom.Text = ""
             ElseIf house_phs.Length = 2 Then
                 txt_house_phone_top.Text = house_phs(0)
                 txt_house_phone_middle.Text = house_phs(1)
+                txt_house_phone_bottom.Text = ""
             ElseIf house_phs.Length = 3 Then
                 txt_house_phone_top.Text = house_phs(0)
                 txt_house_phone_middle.Text = house_phs(1)
@@ -336,9 +351,12 @@ Partial Public Class frm_inquiry_new
             house_fxs = convertDBNull(ds.Tables(0).Rows(0).Item("FAX")).Split("-"c)
             If house_fxs.Length = 1 Then
                 txt_house_fax_top.Text = house_fxs(0)
+                txt_house_fax_middle.Text = ""
+                txt_house_fax_bottom.Text = ""
             ElseIf house_fxs.Length = 2 Then
                 txt_house_fax_top.Text = house_fxs(0)
                 txt_house_fax_middle.Text = house_fxs(1)
+                txt_house_fax_bottom.Text = ""
             ElseIf house_fxs.Length = 3 Then
                 txt_house_fax_top.Text = house_fxs(0)
                 txt_house_fax_middle.Text = house_fxs(1)

@@ -611,11 +611,12 @@ L1:
             tempZip = convertDBNull(ds.Tables(0).Rows(0).Item("ZIP_CODE"))
 
             ' "123-4567" gives top "123" and bottom "4567". A value without a hyphen goes wholly
-            ' into the top box. With one part, the bottom box is not cleared and keeps any earlier
-            ' value. With three or more parts, neither box changes.
+            ' into the top box and clears the bottom box. With three or more parts, neither box
+            ' changes.
             tempZips = tempZip.Split("-")
             If tempZips.Length = 1 Then
                 Me.txt_intr_zip_top.Text = tempZips(0)
+                Me.txt_intr_zip_bottom.Text = ""
             ElseIf tempZips.Length = 2 Then
                 Me.txt_intr_zip_top.Text = tempZips(0)
                 Me.txt_intr_zip_bottom.Text = tempZips(1)
@@ -627,13 +628,15 @@ L1:
             '電話番号
             phones = (convertDBNull(ds.Tables(0).Rows(0).Item("PHONE"))).Split("-")
             ' Splits in the same shape regist_Inquiry joins. "03-1234-5678" fills all three boxes.
-            ' Fewer parts leave the later boxes as they were, and more than three parts change
-            ' nothing.
+            ' Fewer parts clear the later boxes, and more than three parts change nothing.
             If phones.Length = 1 Then
                 Me.txt_intr_phone_top.Text = phones(0)
+                Me.txt_intr_phone_middle.Text = ""
+                Me.txt_intr_phone_bottom.Text = ""
             ElseIf phones.Length = 2 Then
                 Me.txt_intr_phone_top.Text = phones(0)
                 Me.txt_intr_phone_middle.Text = phones(1)
+                Me.txt_intr_phone_bottom.Text = ""
             ElseIf phones.Length = 3 Then
                 Me.txt_intr_phone_top.Text = phones(0)
                 Me.txt_intr_phone_middle.Text = phones(1)
@@ -645,9 +648,12 @@ L1:
             ' Same splitting rules as the phone number.
             If faxs.Length = 1 Then
                 Me.txt_intr_fax_top.Text = faxs(0)
+                Me.txt_intr_fax_middle.Text = ""
+                Me.txt_intr_fax_bottom.Text = ""
             ElseIf faxs.Length = 2 Then
                 Me.txt_intr_fax_top.Text = faxs(0)
                 Me.txt_intr_fax_middle.Text = faxs(1)
+                Me.txt_intr_fax_bottom.Text = ""
             ElseIf faxs.Length = 3 Then
                 Me.txt_intr_fax_top.Text = faxs(0)
                 Me.txt_intr_fax_middle.Text = faxs(1)
@@ -659,9 +665,12 @@ L1:
             ' Same splitting rules as the phone number.
             If mobiles.Length = 1 Then
                 Me.txt_intr_mobile_top.Text = mobiles(0)
+                Me.txt_intr_mobile_middle.Text = ""
+                Me.txt_intr_mobile_bottom.Text = ""
             ElseIf mobiles.Length = 2 Then
                 Me.txt_intr_mobile_top.Text = mobiles(0)
                 Me.txt_intr_mobile_middle.Text = mobiles(1)
+                Me.txt_intr_mobile_bottom.Text = ""
             ElseIf mobiles.Length = 3 Then
                 Me.txt_intr_mobile_top.Text = mobiles(0)
                 Me.txt_intr_mobile_middle.Text = mobiles(1)
