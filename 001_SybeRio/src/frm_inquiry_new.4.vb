@@ -396,11 +396,10 @@ L1:
                 '複数件なら選択
                 introducer.introducer_search_name = txt_intr_customer_name.Text
                 If introducer.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-                    ' This dialog path fills txt_intr_customer_cd. setIntroducerSearchData fills
-                    ' txt_customer_code instead, which is the box regist_Inquiry saves as the
-                    ' introducer's customer code.
+                    ' This dialog path fills txt_customer_code, as setIntroducerSearchData does,
+                    ' which is the box regist_Inquiry saves as the introducer's customer code.
                     txt_introducer_cd.Text = introducer.select_introducer_cd
-                    txt_intr_customer_cd.Text = introducer.select_customer_cd
+                    txt_customer_code.Text = introducer.select_customer_cd
                     txt_intr_name.Text = introducer.select_name
                     txt_intr_name_kana.Text = introducer.select_name_kana
 
@@ -430,6 +429,7 @@ L1:
                 End If
 
             End If
+            introducer.Dispose()
 
         Catch ex As Exception
             Dim clsLog As New clsLog
@@ -479,7 +479,7 @@ L1:
                 introducer.introducer_search_kana = txt_intr_customer_kana.Text
                 If introducer.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                     txt_introducer_cd.Text = introducer.select_introducer_cd
-                    txt_intr_customer_cd.Text = introducer.select_customer_cd
+                    txt_customer_code.Text = introducer.select_customer_cd
                     txt_intr_name.Text = introducer.select_name
                     txt_intr_name_kana.Text = introducer.select_name_kana
 
@@ -509,6 +509,7 @@ L1:
                 End If
 
             End If
+            introducer.Dispose()
 
         Catch ex As Exception
             Dim clsLog As New clsLog
