@@ -432,7 +432,7 @@ Public Class frm_introducer
         Try
 
             Dim select_recordset As DataSet
-            Dim frm_customer As New frm_selectCustomer
+            Using frm_customer As New frm_selectCustomer
 
             frm_customer.BackColor = Color.FromArgb(200, 240, 255)
 
@@ -455,6 +455,7 @@ Public Class frm_introducer
                     setIntroducerSearchData(frm_customer.select_customer_cd)
                 End If
             End If
+            End Using
 
         Catch ex As Exception
             Dim errLog As New clsLog
@@ -469,7 +470,7 @@ Public Class frm_introducer
         Try
 
             Dim select_recordset As DataSet
-            Dim frm_customer As New frm_selectCustomer
+            Using frm_customer As New frm_selectCustomer
 
             frm_customer.BackColor = Color.FromArgb(200, 240, 255)
 
@@ -492,6 +493,7 @@ Public Class frm_introducer
                     setIntroducerSearchData(frm_customer.select_customer_cd)
                 End If
             End If
+            End Using
 
         Catch ex As Exception
             Dim errLog As New clsLog
@@ -511,6 +513,22 @@ Public Class frm_introducer
                 txt_intr_customer_cd.Text = customer_cd
                 txt_intr_name.Text = convertDBNull(recordset.Tables(0).Rows(0).Item("NAME"))
                 txt_intr_name_kana.Text = convertDBNull(recordset.Tables(0).Rows(0).Item("NAME_KANA"))
+
+                txt_intr_zip_bottom.Text = ""
+                txt_intr_phone_middle.Text = ""
+                txt_intr_phone_bottom.Text = ""
+                txt_intr_mobile_middle.Text = ""
+                txt_intr_mobile_bottom.Text = ""
+                txt_intr_fax_middle.Text = ""
+                txt_intr_fax_bottom.Text = ""
+                txt_job_zip_bottom.Text = ""
+                txt_job_phone_middle.Text = ""
+                txt_job_phone_bottom.Text = ""
+                txt_job_direct_middle.Text = ""
+                txt_job_direct_bottom.Text = ""
+                txt_job_fax_middle.Text = ""
+                txt_job_fax_bottom.Text = ""
+                txt_job_mail_bottom.Text = ""
 
                 Dim _zip As String = convertDBNull(recordset.Tables(0).Rows(0).Item("ZIP_CODE"))
                 Dim zip() As String = _zip.Split("-")
