@@ -36,10 +36,10 @@ Partial Public Class frm_search_condition
                 inputValue = grp_customer.Controls("txt_Common_name_" & CStr(itemNumber)).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.NAME = '" & escapeStr(inputValue) & "'"
@@ -48,16 +48,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.NAME <> '" & escapeStr(inputValue) & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 
@@ -67,10 +67,10 @@ Partial Public Class frm_search_condition
                 inputValue = grp_customer.Controls("txt_Common_name_kana_" & CStr(itemNumber)).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.NAME_KANA LIKE '%" & Replace(inputValue, "'", "''") & "%'"
+                    searchSQL = " AND cus.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & Replace(inputValue, "'", "''") & "%'"
+                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.NAME_KANA = '" & Replace(inputValue, "'", "''") & "'"
@@ -79,16 +79,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.NAME_KANA <> '" & Replace(inputValue, "'", "''") & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.NAME_KANA LIKE '" & Replace(inputValue, "'", "''") & "%'"
+                    searchSQL = " AND cus.NAME_KANA LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.NAME_KANA NOT LIKE '" & Replace(inputValue, "'", "''") & "%'"
+                    searchSQL = " AND cus.NAME_KANA NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.NAME_KANA LIKE '%" & Replace(inputValue, "'", "''") & "'"
+                    searchSQL = " AND cus.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & Replace(inputValue, "'", "''") & "'"
+                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 
@@ -99,10 +99,10 @@ Partial Public Class frm_search_condition
                 partCondition = grp_customer.Controls("txt_Common_zip_code_top_" & CStr(itemNumber)).Text
                 zip_first3 = partCondition
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.ZIP_CODE LIKE '%" & Replace(zip_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.ZIP_CODE LIKE '%" & escapeStrForLikeSearch(zip_first3) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.ZIP_CODE NOT LIKE '%" & Replace(zip_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.ZIP_CODE NOT LIKE '%" & escapeStrForLikeSearch(zip_first3) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.ZIP_CODE = '" & Replace(zip_first3, "'", "''") & "'"
@@ -111,7 +111,7 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.ZIP_CODE <> '" & Replace(zip_first3, "'", "''") & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.ZIP_CODE LIKE '" & Replace(zip_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.ZIP_CODE LIKE '" & escapeStrForLikeSearch(zip_first3) & "%' ESCAPE '#'"
 
                 End If
 
@@ -120,10 +120,10 @@ Partial Public Class frm_search_condition
                 inputValue = grp_customer.Controls("txt_Common_address1_" & CStr(itemNumber)).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.ADDRESS1 = '" & escapeStr(inputValue) & "'"
@@ -132,16 +132,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.ADDRESS1 <> '" & escapeStr(inputValue) & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.ADDRESS1 LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS1 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 
@@ -150,10 +150,10 @@ Partial Public Class frm_search_condition
                 inputValue = grp_customer.Controls("txt_Common_address2_" & CStr(itemNumber)).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.ADDRESS2 = '" & escapeStr(inputValue) & "'"
@@ -162,16 +162,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.ADDRESS2 <> '" & escapeStr(inputValue) & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.ADDRESS2 LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS2 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 
@@ -182,10 +182,10 @@ Partial Public Class frm_search_condition
                 partCondition = grp_customer.Controls("txt_Common_phone_top_" & CStr(itemNumber)).Text
                 phone_first3 = partCondition
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.PHONE LIKE '%" & Replace(phone_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.PHONE LIKE '%" & escapeStrForLikeSearch(phone_first3) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.PHONE NOT LIKE '%" & Replace(phone_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.PHONE NOT LIKE '%" & escapeStrForLikeSearch(phone_first3) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.PHONE = '" & Replace(phone_first3, "'", "''") & "'"
@@ -194,7 +194,7 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.PHONE <> '" & Replace(phone_first3, "'", "''") & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.PHONE LIKE '" & Replace(phone_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.PHONE LIKE '" & escapeStrForLikeSearch(phone_first3) & "%' ESCAPE '#'"
 
                 End If
 
@@ -205,10 +205,10 @@ Partial Public Class frm_search_condition
                 partCondition = grp_customer.Controls("txt_Common_mobile_top_" & CStr(itemNumber)).Text
                 mobile_first5 = partCondition
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.MOBILE LIKE '%" & Replace(mobile_first5, "'", "''") & "%'"
+                    searchSQL = " AND cus.MOBILE LIKE '%" & escapeStrForLikeSearch(mobile_first5) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.MOBILE NOT LIKE '%" & Replace(mobile_first5, "'", "''") & "%'"
+                    searchSQL = " AND cus.MOBILE NOT LIKE '%" & escapeStrForLikeSearch(mobile_first5) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.MOBILE = '" & Replace(mobile_first5, "'", "''") & "'"
@@ -217,7 +217,7 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.MOBILE <> '" & Replace(mobile_first5, "'", "''") & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.MOBILE LIKE '" & Replace(mobile_first5, "'", "''") & "%'"
+                    searchSQL = " AND cus.MOBILE LIKE '" & escapeStrForLikeSearch(mobile_first5) & "%' ESCAPE '#'"
 
                 End If
 
@@ -228,10 +228,10 @@ Partial Public Class frm_search_condition
                 partCondition = grp_customer.Controls("txt_Common_fax_top_" & CStr(itemNumber)).Text
                 fax_first3 = partCondition
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.FAX LIKE '%" & Replace(fax_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.FAX LIKE '%" & escapeStrForLikeSearch(fax_first3) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.FAX NOT LIKE '%" & Replace(fax_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.FAX NOT LIKE '%" & escapeStrForLikeSearch(fax_first3) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.FAX = '" & Replace(fax_first3, "'", "''") & "'"
@@ -240,7 +240,7 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.FAX <> '" & Replace(fax_first3, "'", "''") & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.FAX LIKE '" & Replace(fax_first3, "'", "''") & "%'"
+                    searchSQL = " AND cus.FAX LIKE '" & escapeStrForLikeSearch(fax_first3) & "%' ESCAPE '#'"
 
                 End If
 
@@ -252,11 +252,11 @@ Partial Public Class frm_search_condition
                 mail_string = grp_customer.Controls("txt_Common_mail_top_" & CStr(itemNumber)).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.MAIL LIKE '%" & Replace(mail_string, "'", "''") & "%'"
+                    searchSQL = " AND cus.MAIL LIKE '%" & escapeStrForLikeSearch(mail_string) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
 
-                    searchSQL = " AND cus.MAIL NOT LIKE '%" & Replace(mail_string, "'", "''") & "%'"
+                    searchSQL = " AND cus.MAIL NOT LIKE '%" & escapeStrForLikeSearch(mail_string) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
 
@@ -268,20 +268,20 @@ Partial Public Class frm_search_condition
 
                 ElseIf conditionindex = 4 Then
 
-                    searchSQL = " AND cus.MAIL LIKE '" & Replace(mail_string, "'", "''") & "%'"
+                    searchSQL = " AND cus.MAIL LIKE '" & escapeStrForLikeSearch(mail_string) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
 
-                    searchSQL = " AND cus.MAIL NOT LIKE '" & Replace(mail_string, "'", "''") & "%'"
+                    searchSQL = " AND cus.MAIL NOT LIKE '" & escapeStrForLikeSearch(mail_string) & "%' ESCAPE '#'"
 
 
                 ElseIf conditionindex = 6 Then
 
-                    searchSQL = " AND cus.MAIL LIKE '%" & Replace(mail_string, "'", "''") & "'"
+                    searchSQL = " AND cus.MAIL LIKE '%" & escapeStrForLikeSearch(mail_string) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
 
-                    searchSQL = " AND cus.MAIL NOT LIKE '%" & Replace(mail_string, "'", "''") & "'"
+                    searchSQL = " AND cus.MAIL NOT LIKE '%" & escapeStrForLikeSearch(mail_string) & "' ESCAPE '#'"
 
                 End If
 
@@ -417,10 +417,10 @@ Partial Public Class frm_search_condition
             ElseIf selectindex = 13 Then
                 inputValue = grp_customer.Controls("txt_salesman_name_" & CStr(itemNumber)).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.SALESMAN_NAME = '" & escapeStr(inputValue) & "'"
@@ -429,16 +429,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.SALESMAN_NAME <> '" & escapeStr(inputValue) & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.SALESMAN_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.SALESMAN_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 
@@ -447,10 +447,10 @@ Partial Public Class frm_search_condition
                 inputValue = grp_customer.Controls("txt_recognition_" & CStr(itemNumber)).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.RECOGNITION_NUMBER = '" & escapeStr(inputValue) & "'"
@@ -459,16 +459,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND cus.RECOGNITION_NUMBER <> '" & escapeStr(inputValue) & "'"
 
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 

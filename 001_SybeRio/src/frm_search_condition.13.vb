@@ -40,13 +40,13 @@ Partial Public Class frm_search_condition
                 ' Positions 0–7 follow the eight dropdown entries: contains, not contains, equals,
                 ' not equals, starts with, not starts with, ends with, not ends with.
                 If conditionindex = 0 Then
-                    ' Only the contains and not contains cases pass the value through
-                    ' escapeStrForLikeSearch; the other cases use escapeStr.
+                    ' The LIKE cases pass the value through escapeStrForLikeSearch with ESCAPE '#';
+                    ' the equals and not equals cases use escapeStr.
                     searchSQL = _
-                                " AND intr.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     searchSQL = _
-                                " AND intr.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = _
                                 " AND intr.NAME = '" & escapeStr(inputValue) & "'"
@@ -55,16 +55,16 @@ Partial Public Class frm_search_condition
                                 " AND intr.NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     searchSQL = _
-                                " AND intr.NAME LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     searchSQL = _
-                                " AND intr.NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     searchSQL = _
-                                " AND intr.NAME LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     searchSQL = _
-                                " AND intr.NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
 
@@ -75,10 +75,10 @@ Partial Public Class frm_search_condition
 
                 If conditionindex = 0 Then
                     searchSQL = _
-                                " AND intr.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     searchSQL = _
-                                " AND intr.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = _
                                 " AND intr.NAME_KANA = '" & escapeStr(inputValue) & "'"
@@ -87,16 +87,16 @@ Partial Public Class frm_search_condition
                                 " AND intr.NAME_KANA <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     searchSQL = _
-                                " AND intr.NAME_KANA LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.NAME_KANA LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     searchSQL = _
-                                " AND intr.NAME_KANA NOT LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.NAME_KANA NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     searchSQL = _
-                                " AND intr.NAME_KANA LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     searchSQL = _
-                                " AND intr.NAME_KANA NOT LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
 
@@ -133,10 +133,10 @@ Partial Public Class frm_search_condition
 
                 If conditionindex = 0 Then
                     searchSQL = _
-                                " AND intr.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     searchSQL = _
-                                " AND intr.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = _
                                 " AND intr.ADDRESS1 = '" & escapeStr(inputValue) & "'"
@@ -145,16 +145,16 @@ Partial Public Class frm_search_condition
                                 " AND intr.ADDRESS1 <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     searchSQL = _
-                                " AND intr.ADDRESS1 LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.ADDRESS1 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     searchSQL = _
-                                " AND intr.ADDRESS1 NOT LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.ADDRESS1 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     searchSQL = _
-                                " AND intr.ADDRESS1 LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     searchSQL = _
-                                " AND intr.ADDRESS1 NOT LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             ElseIf selectindex = 5 Then
@@ -163,10 +163,10 @@ Partial Public Class frm_search_condition
 
                 If conditionindex = 0 Then
                     searchSQL = _
-                                " AND intr.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     searchSQL = _
-                                " AND intr.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                                " AND intr.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = _
                                 " AND intr.ADDRESS2 = '" & escapeStr(inputValue) & "'"
@@ -175,16 +175,16 @@ Partial Public Class frm_search_condition
                                 " AND intr.ADDRESS2 <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     searchSQL = _
-                                " AND intr.ADDRESS2 LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.ADDRESS2 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     searchSQL = _
-                                " AND intr.ADDRESS2 NOT LIKE '" & escapeStr(inputValue) & "%'"
+                                " AND intr.ADDRESS2 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     searchSQL = _
-                                " AND intr.ADDRESS2 LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     searchSQL = _
-                                " AND intr.ADDRESS2 NOT LIKE '%" & escapeStr(inputValue) & "'"
+                                " AND intr.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             ElseIf selectindex = 6 Then
