@@ -206,6 +206,10 @@ Partial Public Class frm_search_condition
             Me.grp_family.Controls("cmb_Family_generation_" & itemNumber).Enabled = value
             Me.grp_family.Controls("cmb_Family_sex_" & itemNumber).Enabled = value
             Me.grp_family.Controls("cmb_Family_living_" & itemNumber).Enabled = value
+            Me.grp_family.Controls("txt_Family_birthday_" & itemNumber).Enabled = value
+            If itemNumber = 1 Then
+                Me.grp_family.Controls("btn_Family_" & itemNumber).Enabled = value
+            End If
 
         Catch ex As Exception
             Dim log As clsLog = New clsLog
@@ -375,6 +379,7 @@ Partial Public Class frm_search_condition
                     Next
                 End If
             End If
+            frm_range.Dispose()
 
         Catch ex As Exception
             Dim log As clsLog = New clsLog
