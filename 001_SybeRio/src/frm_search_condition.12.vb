@@ -21,40 +21,40 @@ Partial Public Class frm_search_condition
                 ' conditionindex is a String compared with numbers, so Option Strict Off converts
                 ' it on each test. A non-numeric value throws and reaches the Catch.
                 If conditionindex = 0 Then
-                    searchSQL = " AND fami.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND fami.NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND fami.NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND fami.NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND fami.NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND fami.NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 1 Then
                 inputValue = grp_family.Controls.Item("txt_Family_name_kana_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND fami.NAME_KANA = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND fami.NAME_KANA <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND fami.NAME_KANA LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND fami.NAME_KANA NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 2 Then
                 inputValue = grp_family.Controls.Item("cmb_Family_relation_" & itemNumber).Text
