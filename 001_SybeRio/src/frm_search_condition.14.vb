@@ -289,10 +289,10 @@ Partial Public Class frm_search_condition
 
                 If conditionindex = 0 Then
                     'を含む
-                    searchSQL = " AND his.SUBJECT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     'を含まない
-                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     'に等しい
                     searchSQL = " AND his.SUBJECT = '" & escapeStr(inputValue) & "'"
@@ -301,16 +301,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND his.SUBJECT <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     'で始まる
-                    searchSQL = " AND his.SUBJECT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     'で始まらない
-                    searchSQL = " AND his.SUBJECT NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     'で終わる
-                    searchSQL = " AND his.SUBJECT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SUBJECT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     'で終わらない
-                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 
                 End If
 
@@ -320,10 +320,10 @@ Partial Public Class frm_search_condition
 
                 If conditionindex = 0 Then
                     'を含む
-                    searchSQL = " AND his.SALESMAN LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     'を含まない
-                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     'に等しい
                     searchSQL = " AND his.SALESMAN = '" & escapeStr(inputValue) & "'"
@@ -332,16 +332,16 @@ Partial Public Class frm_search_condition
                     searchSQL = " AND his.SALESMAN <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     'で始まる
-                    searchSQL = " AND his.SALESMAN LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     'で始まらない
-                    searchSQL = " AND his.SALESMAN NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     'で終わる
-                    searchSQL = " AND his.SALESMAN LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SALESMAN LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     'で終わらない
-                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             End If
@@ -557,6 +557,8 @@ Partial Public Class frm_search_condition
                 End If
 
             End If
+
+            frm.Dispose()
 
 
         Catch ex As Exception
