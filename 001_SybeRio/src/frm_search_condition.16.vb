@@ -27,24 +27,23 @@ Partial Public Class frm_search_condition
                 ' conditionindex is a String compared with Integer literals, so VB converts it to
                 ' a number for each test.
                 If conditionindex = 0 Then
-                    ' Only the contains and not-contains forms (0, 1) go through
-                    ' escapeStrForLikeSearch. The equality, prefix (4, 5) and suffix (6, 7) forms
-                    ' use escapeStr.
-                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    ' The contains (0, 1), prefix (4, 5) and suffix (6, 7) forms go through
+                    ' escapeStrForLikeSearch with ESCAPE '#'. The equality forms (2, 3) use escapeStr.
+                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.HOUSE_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.HOUSE_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.HOUSE_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.HOUSE_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 1 Then
                 '----------------- 郵便番号
@@ -72,41 +71,41 @@ Partial Public Class frm_search_condition
                 '----------------- 住所
                 inputValue = develop_company_id & grp_house.Controls("txt_house_address1_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.ADDRESS LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.ADDRESS = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.ADDRESS <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.ADDRESS LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.ADDRESS NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.ADDRESS LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 3 Then
                 '----------------- 住所2
                 inputValue = grp_house.Controls("txt_house_address2_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.ADDRESS2 = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.ADDRESS2 <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.ADDRESS2 LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.ADDRESS2 NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.ADDRESS2 LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 4 Then
                 '----------------- 電話番号
@@ -174,21 +173,21 @@ Partial Public Class frm_search_condition
                 ' Maker reads a combo box but allows the full eight text comparisons, like the
                 ' house name.
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.MAKER = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.MAKER <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.MAKER LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.MAKER NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.MAKER LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.MAKER NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 9 Then
                 '----------------- 構造
@@ -282,21 +281,21 @@ Partial Public Class frm_search_condition
                 ' The management number lives in txt_common_id_, not a txt_house_ control. It is
                 ' compared as text with the full eight comparisons.
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.COMMON_ID LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.COMMON_ID = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.COMMON_ID <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.COMMON_ID LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.COMMON_ID NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.COMMON_ID LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.COMMON_ID LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             End If
             ' develop_company_id stays empty except for the zip (1), phone (4) and fax (5)
