@@ -105,7 +105,7 @@ Partial Public Class frm_search_condition
 
 
             ' The dialog is only shown for building year (10). For the other fields it is created
-            ' and then dropped.
+            ' and disposed unused.
             Dim dialog As New frm_search_condition_range
 
             '入力項目を全て非表示にする
@@ -301,6 +301,8 @@ Partial Public Class frm_search_condition
                 End If
 
             End If
+
+            dialog.Dispose()
 
         Catch ex As Exception
             Dim objLog As New clsLog()
