@@ -26,11 +26,11 @@ Partial Public Class frm_search_condition
                     Case 0
                         '"を含む"選択時
                         searchSQL = "AND est.CONSTRUCTION_NAME LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 1
                         '"を含まない"選択時
                         searchSQL = "AND est.CONSTRUCTION_NAME NOT LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 2
                         '"と一致"選択時
                         searchSQL = "AND est.CONSTRUCTION_NAME = '" & mdl_Common.escapeStr(inputValue) & "'"
@@ -39,16 +39,16 @@ Partial Public Class frm_search_condition
                         searchSQL = "AND est.CONSTRUCTION_NAME <> '" & mdl_Common.escapeStr(inputValue) & "'"
                     Case 4
                         '"で始まる"選択時
-                        searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 5
                         '"で始まらない"選択時
-                        searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 6
                         '"で終わる"選択時
-                        searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     Case 7
                         '"で終わらない"選択時
-                        searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End Select
             ElseIf selectindex = 1 Then
                 '工事見積額
@@ -226,11 +226,11 @@ Partial Public Class frm_search_condition
                     Case 0
                         '"を含む"選択時
                         searchSQL = "AND est.ESTIMATOR LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 1
                         '"を含まない"選択時
                         searchSQL = "AND est.ESTIMATOR NOT LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 2
                         '"と一致"選択時
                         searchSQL = "AND est.ESTIMATOR = '" & mdl_Common.escapeStr(inputValue) & "'"
@@ -239,16 +239,16 @@ Partial Public Class frm_search_condition
                         searchSQL = "AND est.ESTIMATOR <> '" & mdl_Common.escapeStr(inputValue) & "'"
                     Case 4
                         '"で始まる"選択時
-                        searchSQL = " AND est.ESTIMATOR LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND est.ESTIMATOR LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 5
                         '"で始まらない"選択時
-                        searchSQL = " AND est.ESTIMATOR NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND est.ESTIMATOR NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 6
                         '"で終わる"選択時
-                        searchSQL = " AND est.ESTIMATOR LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND est.ESTIMATOR LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     Case 7
                         '"で終わらない"選択時
-                        searchSQL = " AND est.ESTIMATOR NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND est.ESTIMATOR NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End Select
             ElseIf selectindex = 6 Then
                 '営業担当
@@ -258,11 +258,11 @@ Partial Public Class frm_search_condition
                     Case 0
                         '"を含む"選択時
                         searchSQL = "AND bus.SALESMAN_NAME LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 1
                         '"を含まない"選択時
                         searchSQL = "AND bus.SALESMAN_NAME NOT LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 2
                         '"と一致"選択時
                         searchSQL = "AND bus.SALESMAN_NAME = '" & mdl_Common.escapeStr(inputValue) & "'"
@@ -271,16 +271,16 @@ Partial Public Class frm_search_condition
                         searchSQL = "AND bus.SALESMAN_NAME <> '" & mdl_Common.escapeStr(inputValue) & "'"
                     Case 4
                         '"で始まる"選択時
-                        searchSQL = " AND bus.SALESMAN_NAME LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND bus.SALESMAN_NAME LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 5
                         '"で始まらない"選択時
-                        searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 6
                         '"で終わる"選択時
-                        searchSQL = " AND bus.SALESMAN_NAME LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND bus.SALESMAN_NAME LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     Case 7
                         '"で終わらない"選択時
-                        searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End Select
             ElseIf selectindex = 7 Then
                 '受担当
@@ -290,11 +290,11 @@ Partial Public Class frm_search_condition
                     Case 0
                         '"を含む"選択時
                         searchSQL = "AND bus.RECEPTIONIST_NAME LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 1
                         '"を含まない"選択時
                         searchSQL = "AND bus.RECEPTIONIST_NAME NOT LIKE '%" & _
-                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                            mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 2
                         '"と一致"選択時
                         searchSQL = "AND bus.RECEPTIONIST_NAME = '" & mdl_Common.escapeStr(inputValue) & "'"
@@ -303,16 +303,16 @@ Partial Public Class frm_search_condition
                         searchSQL = "AND bus.RECEPTIONIST_NAME <> '" & mdl_Common.escapeStr(inputValue) & "'"
                     Case 4
                         '"で始まる"選択時
-                        searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 5
                         '"で始まらない"選択時
-                        searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                        searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 6
                         '"で終わる"選択時
-                        searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     Case 7
                         '"で終わらない"選択時
-                        searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                        searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End Select
             ElseIf selectindex = 8 Then
                 '納品日

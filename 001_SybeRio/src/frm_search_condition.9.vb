@@ -482,9 +482,9 @@ Partial Public Class frm_search_condition
                     inputValue = grp_pet.Controls("txt_pet_kind_" & itemNumber).Text
 
                     If CDbl(conditionindex) = 0 Then
-                        searchSQL = " AND pet.KIND LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                        searchSQL = " AND pet.KIND LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 1 Then
-                        searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                        searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 2 Then
                         searchSQL = " AND pet.KIND = '" & escapeStr(inputValue) & "'"
                     ElseIf CDbl(conditionindex) = 3 Then
@@ -492,13 +492,13 @@ Partial Public Class frm_search_condition
                     ElseIf CDbl(conditionindex) = 4 Then
                         ' Index 4 puts the wildcard only at the end (starts with); index 6 puts it
                         ' only at the front (ends with).
-                        searchSQL = " AND pet.KIND LIKE '" & escapeStr(inputValue) & "%'"
+                        searchSQL = " AND pet.KIND LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 5 Then
-                        searchSQL = " AND pet.KIND NOT LIKE '" & escapeStr(inputValue) & "%'"
+                        searchSQL = " AND pet.KIND NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 6 Then
-                        searchSQL = " AND pet.KIND LIKE '%" & escapeStr(inputValue) & "'"
+                        searchSQL = " AND pet.KIND LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 7 Then
-                        searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStr(inputValue) & "'"
+                        searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     End If
 
                 ElseIf selectindex = 1 Then
@@ -507,21 +507,21 @@ Partial Public Class frm_search_condition
                     inputValue = grp_pet.Controls("txt_pet_memo_" & itemNumber).Text
 
                     If CDbl(conditionindex) = 0 Then
-                        searchSQL = " AND pet.MEMO LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                        searchSQL = " AND pet.MEMO LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 1 Then
-                        searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                        searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 2 Then
                         searchSQL = " AND pet.MEMO = '" & escapeStr(inputValue) & "'"
                     ElseIf CDbl(conditionindex) = 3 Then
                         searchSQL = " AND pet.MEMO <> '" & escapeStr(inputValue) & "'"
                     ElseIf CDbl(conditionindex) = 4 Then
-                        searchSQL = " AND pet.MEMO LIKE '" & escapeStr(inputValue) & "%'"
+                        searchSQL = " AND pet.MEMO LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 5 Then
-                        searchSQL = " AND pet.MEMO NOT LIKE '" & escapeStr(inputValue) & "%'"
+                        searchSQL = " AND pet.MEMO NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 6 Then
-                        searchSQL = " AND pet.MEMO LIKE '%" & escapeStr(inputValue) & "'"
+                        searchSQL = " AND pet.MEMO LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     ElseIf CDbl(conditionindex) = 7 Then
-                        searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStr(inputValue) & "'"
+                        searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     End If
                 End If
             End If
