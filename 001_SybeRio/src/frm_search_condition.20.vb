@@ -389,6 +389,8 @@ Partial Public Class frm_search_condition
             'プログラム終了
             End
 
+        Finally
+            If objFormRange IsNot Nothing Then objFormRange.Dispose()
         End Try
 
     End Sub
