@@ -33,21 +33,21 @@ Partial Public Class frm_search_condition
                     ' condition list built in setApplianceitems: 0 contains, 1 not contains, 2
                     ' equal, 3 not equal, 4 starts with, 5 not starts with, 6 ends with, 7 not
                     ' ends with.
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND est.CONSTRUCTION_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND est.CONSTRUCTION_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
                 '部位
@@ -65,21 +65,21 @@ Partial Public Class frm_search_condition
             ElseIf selectindex = 2 Then
                 inputValue = grp_appliance.Controls("cmb_appliance_maker_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND app.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND app.MAKER = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND app.MAKER <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND app.MAKER LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND app.MAKER NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND app.MAKER LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
                 '器具
@@ -96,21 +96,21 @@ Partial Public Class frm_search_condition
             ElseIf selectindex = 4 Then
                 inputValue = grp_appliance.Controls("txt_appliance_article_num_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND app.ARTICLE_NUM = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND app.ARTICLE_NUM <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND app.ARTICLE_NUM LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             End If
