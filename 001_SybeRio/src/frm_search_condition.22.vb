@@ -42,21 +42,21 @@ Partial Public Class frm_search_condition
                 ' starts with, 5 not starts with, 6 ends with, 7 not ends with. Reordering those
                 ' items changes which SQL is built here.
                 If conditionindex = 0 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND est.CONSTRUCTION_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND est.CONSTRUCTION_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
                 '業種選択の場合
@@ -76,21 +76,21 @@ Partial Public Class frm_search_condition
 
                 inputValue = grp_subcontractor.Controls("cmb_subcontractor_trader_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND subcon.SUBCONTRACTOR_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND subcon.SUBCONTRACTOR_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
                 '施工担当者選択の場合
@@ -98,21 +98,21 @@ Partial Public Class frm_search_condition
 
                 inputValue = grp_subcontractor.Controls("txt_subcontractor_person_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND subcon.PERSON = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND subcon.PERSON <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND subcon.PERSON LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND subcon.PERSON NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
                 '上付き電話番号選択の場合
@@ -126,15 +126,15 @@ Partial Public Class frm_search_condition
                 ' The phone field offers five conditions, indices 0 to 4, matching the five items
                 ' added for selectindex 4.
                 If conditionindex = 0 Then
-                    searchSQL = " AND subcon.PHONE LIKE '%" & escapeStrForLikeSearch(setPhone) & "%'"
+                    searchSQL = " AND subcon.PHONE LIKE '%" & escapeStrForLikeSearch(setPhone) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND subcon.PHONE NOT LIKE '%" & escapeStrForLikeSearch(setPhone) & "%'"
+                    searchSQL = " AND subcon.PHONE NOT LIKE '%" & escapeStrForLikeSearch(setPhone) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND subcon.PHONE = '" & escapeStr(setPhone) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND subcon.PHONE <> '" & escapeStr(setPhone) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND subcon.PHONE LIKE '" & escapeStr(setPhone) & "%'"
+                    searchSQL = " AND subcon.PHONE LIKE '" & escapeStrForLikeSearch(setPhone) & "%' ESCAPE '#'"
                 End If
 
             End If
