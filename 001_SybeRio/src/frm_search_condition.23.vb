@@ -128,21 +128,21 @@ Partial Public Class frm_search_condition
                     ' contains, not contains, equal, not equal, starts with, not starts with, ends
                     ' with, not ends with.
                     Case 0
-                        searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                        searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 1
-                        searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                        searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 2
                         searchSQL = " AND dia.DIAGNOSIS_PERSON = '" & escapeStr(inputValue) & "'"
                     Case 3
                         searchSQL = " AND dia.DIAGNOSIS_PERSON <> '" & escapeStr(inputValue) & "'"
                     Case 4
-                        searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '" & escapeStr(inputValue) & "%'"
+                        searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 5
-                        searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '" & escapeStr(inputValue) & "%'"
+                        searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                     Case 6
-                        searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStr(inputValue) & "'"
+                        searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                     Case 7
-                        searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStr(inputValue) & "'"
+                        searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End Select
 
             ElseIf selectindex = 2 Then
@@ -170,11 +170,12 @@ Partial Public Class frm_search_condition
                 'SQL作成
                 Select Case conditionindex
                     Case 0
-                        ' Both clauses are joined with AND, so "not equal" needs the top class and
-                        ' the bottom class to each differ.
+                        ' Both clauses are joined with AND. For "not equal" only the top class is
+                        ' written with <>: the caller turns the first <> into = and drops the
+                        ' customers found, so a customer is dropped only when both classes match.
                         searchSQL = searchSQL & " AND dia.BOTTOM_CLASS = '" & escapeStr(bottomValue) & "'"
                     Case 1
-                        searchSQL = searchSQL & " AND dia.BOTTOM_CLASS <> '" & escapeStr(bottomValue) & "'"
+                        searchSQL = searchSQL & " AND dia.BOTTOM_CLASS = '" & escapeStr(bottomValue) & "'"
                 End Select
             End If
 
@@ -336,6 +337,7 @@ Partial Public Class frm_search_condition
                     Next
                 End If
             End If
+            dateRangeF.Dispose()
 
         Catch ex As Exception
             Dim logWriter As New clsLog
