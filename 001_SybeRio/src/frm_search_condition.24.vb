@@ -22,6 +22,8 @@ Partial Public Class frm_search_condition
         ElseIf month <> "" And day <> "" Then
             input_value = month & "/" & day
             Return 5
+        ElseIf year = "" And month = "" And day = "" Then
+            Return 0
         ElseIf month = "" And day = "" Then
             input_value = year
             Return 1
