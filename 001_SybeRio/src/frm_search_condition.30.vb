@@ -96,6 +96,7 @@ Partial Public Class frm_search_condition
                     Next intIndex1
             End Select
         End If
+        frmRange.Dispose()
     End Sub
 
     '診断日のボタン押下時イベント
@@ -142,5 +143,6 @@ Partial Public Class frm_search_condition
                 CType(grp_diagnosis.Controls("cmb_condition" & (intIndex1 + 60).ToString()), ComboBox).SelectedIndex = CType(frmRange.pnl_Date.Controls("cmb_Date_Condition" & CStr(intIndex1)), ComboBox).SelectedIndex
             Next intIndex1
         End If
+        frmRange.Dispose()
     End Sub
 End Class
