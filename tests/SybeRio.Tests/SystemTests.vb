@@ -57,6 +57,10 @@ Public Class SystemTests
             Assert.True(main.frmTop.lbl_attention.Visible)
             Assert.Equal(before + 1, SysCount("SELECT COUNT(*) FROM TBL_LOG WHERE LOGIN_ID='kokyaku' AND TYPE='ログイン'"))
             Assert.Contains("server=" & SERVER_NAME, IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "conf.ini")))
+            ' back to the login screen: the one closed by the login is shown anew
+            main.Event_ログイン画面へ()
+            Assert.True(main.frmLogin.Visible)
+            Assert.StartsWith("ログイン画面", main.Text)
         Finally
             SysEnd(main)
         End Try
