@@ -54,6 +54,10 @@ Public Class ExcelOutputTests
         Dim s = Sheet(f)
         Assert.Equal("氏名：" & NAME, s("A1"))
         Assert.Equal({"1", CStr(CUS), NAME, "東京都千代田区" & vbCrLf & "1-1"}, {s("A5"), s("B5"), s("H5"), s("N5")})
+        ' a blank condition line inserts no row and takes none: the conditions stay above the template's title
+        Assert.Equal(0, New clsOutput_CustomerInfo().outputCustomerlist(dt, f, "氏名：" & NAME & vbCrLf & vbCrLf & "ランク：A", New ArrayList From {CStr(CUS)}))
+        s = Sheet(f)
+        Assert.Equal({"氏名：" & NAME, "ランク：A", "顧客一覧"}, {s("A1"), s("A2"), s("A3")})
     End Sub
 
     <Fact>
@@ -76,6 +80,10 @@ Public Class ExcelOutputTests
         Dim s = Sheet(f)
         Assert.Equal({NAME, "台所改修", "折衝中", "500000"}, {s("E4"), s("G4"), s("K4"), s("Q4")})
         Assert.Equal(If(memo, "見積提出", Nothing), If(s.ContainsKey("AE4"), s("AE4"), Nothing))
+        ' a blank condition line inserts no row and takes none: the conditions stay above the template's title
+        Assert.Equal(0, New clsOutput_Business().outputBusinesslist(dt, f, "検索条件：A" & vbCrLf & vbCrLf & "検索条件：B", memo, "", New ArrayList From {CStr(NEGO)}))
+        s = Sheet(f)
+        Assert.Equal({"検索条件：A", "検索条件：B", "営業一覧"}, {s("A1"), s("A2"), s("A3")})
     End Sub
 
     <Fact>
