@@ -277,8 +277,10 @@ Public Class AnalysisTests
                                 d.txt_name.Text = "分析三郎" : d.txt_phone_top.Text = "03" : d.txt_phone_middle.Text = "9813" : d.txt_phone_bottom.Text = "0001"
                                 d.txt_order_money.Text = "700000"
                                 d.cmb_delivery_year.Text = "2025" : d.cmb_delivery_month.Text = "01" : d.cmb_delivery_day.Text = "20"
-                                d.btn_regist.PerformClick()   ' 工事名 missing
+                                d.txt_cost.Text = "５万"
+                                d.btn_regist.PerformClick()   ' 工事名 missing, 原価 not a number
                                 d.txt_construction_name.Text = "分析浴室"
+                                d.txt_cost.Text = ""
                             Else
                                 d.txt_name_Kana.Text = "ブンセキサブロウ" : d.txt_zip_top.Text = "100" : d.txt_zip_bottom.Text = "0003" : d.txt_address1.Text = "東京都港区"
                                 d.cmb_JNK.SelectedIndex = 1 : d.cmb_KJT.SelectedIndex = 1 : d.cmb_BUI.SelectedIndex = 1
@@ -290,6 +292,7 @@ Public Class AnalysisTests
             Dim list = OpenProvisionalList(main)
             list.btn_Input.PerformClick()
             Assert.Contains(answer.Messages, Function(m) m.Contains("工事名を入力してください。"))
+            Assert.Contains(answer.Messages, Function(m) m.Contains("原価が正しくありません。"))
             Dim row = Query("SELECT ID, NAME_KANA, ZIP_CODE, ADDRESS1, RECEPTIONIST_NAME, COST FROM TBL_PROVISIONAL_DATA WHERE NAME = '分析三郎'").Rows(0)
             ' blanks are stored as the input screen's placeholders
             Assert.Equal({"カナ", "000-0000", "（住所）", "（担当者）", "0"}, {row(1), row(2), row(3), row(4), CStr(row(5))})
