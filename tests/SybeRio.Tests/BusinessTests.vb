@@ -114,6 +114,10 @@ Public Class BusinessTests
         l.txt_item_1_value.Text = "存在しない担当"
         l.btn_serch.PerformClick()
         Assert.Equal(0, l.dg_all.RowCount)
+        ' amount chosen with no comparison yet: the lists refreshed from the boxes after a case is edited leave it out
+        l.cmb_money.SelectedIndex = 1
+        l.txt_money.Text = "500000"
+        Assert.DoesNotContain("ESTIMATE_MONEY", l.getWhereSentence())
         main.Dispose()
     End Sub
 
