@@ -186,6 +186,29 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
+    Public Sub NewInquiry_SecondCustomerWithoutFax_NoEarlierFaxDigitsSaved_B3()
+        Exec("UPDATE TBL_CUSTOMER SET FAX = '03-1111-2222' WHERE CUSTOMER_CD = ?", C1)
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            OpenList(main).btn_business.PerformClick()
+            Dim n As frm_inquiry_new = main.frmInquiryNew
+            n.txt_cust_customer_name.Text = "営業試験一郎"
+            n.btn_cust_search_name.PerformClick()
+            Assert.Equal("1111", n.txt_cust_fax_middle.Text)
+            n.txt_cust_customer_name.Text = "営業試験二郎"
+            n.btn_cust_search_name.PerformClick()
+            Assert.Equal(CStr(C2), n.txt_cust_customer_cd.Text)
+            Assert.Equal("", n.txt_cust_fax_middle.Text & n.txt_cust_fax_bottom.Text)
+            For Each c As ComboBox In {n.cmb_receptionist, n.cmb_salesman, n.cmb_construction_form, n.cmb_inquiry_div, n.cmb_rank}
+                c.SelectedIndex = 1
+            Next
+            n.btn_regist.PerformClick()
+        End Using
+        Assert.Equal("--", Query("SELECT FAX FROM TBL_CUSTOMER WHERE CUSTOMER_CD = 9722").Rows(0)(0))
+        main.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub HouseInfo_NewWork_RegistersCaseAndHandsCodeOn_B3b()
         Dim main = StartMainWindow()
         Dim handedOn As String = Nothing
@@ -374,6 +397,31 @@ Public Class BusinessTests
         Assert.Equal(1, memoRows)
         Assert.Equal("650000", CStr(Query("SELECT ESTIMATE_MONEY FROM TBL_ESTIMATE WHERE BUSINESS_CD = 9721").Rows(0)(0)))
         Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = 9721").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Negotiating_MemoEditWithImpossibleDate_MessageAndMemoKept_B8()
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            answer.OnDialog = Handlers(Once(Of frm_inquiry_edit)(Sub(ed)
+                                                                   ed.btn_memo.PerformClick()
+                                                                   ed.btn_cancel.PerformClick()
+                                                               End Sub),
+                                       Once(Of frm_inquiry_memo)(Sub(m)
+                                                                     m.txt_memo.Text = "営業試験メモ"
+                                                                     m.btn_regist.PerformClick()
+                                                                     ClickCell(m, m.dg_memo, "col_memo", 0)
+                                                                     m.cmb_month.Text = "02" : m.cmb_day.Text = "30"
+                                                                     m.txt_memo.Text = "営業試験メモ改"
+                                                                     m.btn_edit.PerformClick()
+                                                                     m.btn_close.PerformClick()
+                                                                 End Sub))
+            Dim l = OpenList(main)
+            ClickCell(l, l.dg_negotiations, "col_detail", RowOf(l.dg_negotiations, "col_business_cd", NEGO))
+            Assert.Contains(answer.Messages, Function(m) m.Contains("日付が正しくありません"))
+        End Using
+        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = 9721").Rows(0)(0))
+        main.Dispose()
     End Sub
 
     <Fact>

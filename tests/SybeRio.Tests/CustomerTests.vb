@@ -306,6 +306,22 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub ResultList_DeletePage_CustomerWithoutJob_ShowsNoEarlierJob_J17()
+        Exec("UPDATE TBL_JOB SET COMPANY_NAME = '試験商事' WHERE CUSTOMER_CD = ?", C1)
+        Exec("DELETE FROM TBL_JOB WHERE CUSTOMER_CD = ?", C2)
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            Dim s = SearchByName(main)
+            ClickCell(s, s.dg_search, "col_del", RowOf(s.dg_search, "col_customer_cd", C1))
+            Assert.Equal("試験商事", main.frmCustomerDelete.lbl_corp_name.Text)
+            ClickCell(s, s.dg_search, "col_del", RowOf(s.dg_search, "col_customer_cd", C2))
+            Assert.Equal(N2, main.frmCustomerDelete.txt_name.Text)
+            Assert.Equal("", main.frmCustomerDelete.lbl_corp_name.Text)
+        End Using
+        main.Dispose()
+    End Sub
+
     ''' <summary>House delete on the detail screen removes the house with its cases, then shows the remaining houses (J25).</summary>
     <Fact>
     Public Sub Detail_HouseDelete_RemovesHouseAndItsCases_J25()
