@@ -225,6 +225,62 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
+    ''' <summary>Construction name で始まる "50%": the percent sign is a character of the name, not a wildcard.</summary>
+    <Fact>
+    Public Sub ConditionalSearch_ConstructionNameStartsWith_PercentSignIsLiteral()
+        Exec("UPDATE TBL_ESTIMATE SET CONSTRUCTION_NAME = '50%値引き改修' WHERE BUSINESS_CD = 9601")
+        Exec("UPDATE TBL_ESTIMATE SET CONSTRUCTION_NAME = '50年保証改修' WHERE BUSINESS_CD = 9603")
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            main.Event_検索メニューへ()
+            SearchMenu(main).Button2.PerformClick()
+            Dim sc As frm_search_condition = main.frmSearchCondition
+            sc.btn_Search.PerformClick()
+            sc.cmb_construction1.SelectedIndex = 0
+            sc.cmb_construction_Condition1.SelectedIndex = 4
+            sc.txt_construction_name_1.Text = "50%"
+            sc.btn_construction_search.PerformClick()
+            Assert.Equal("1", sc.lbl_rc_count.Text)
+        End Using
+        main.Dispose()
+    End Sub
+
+    ''' <summary>Diagnosis item (top and bottom class) に等しくない drops only the customers with that pair.</summary>
+    <Fact>
+    Public Sub ConditionalSearch_DiagnosisItemNotEqual_DropsOnlyThatPair()
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            Dim sc = RunConditional(main, False, "顧客試験")
+            Dim handler = Sub(combo As ComboBox) sc.GetType().GetMethod(combo.Name & "_SelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sc, New Object() {combo, EventArgs.Empty})
+            sc.cmb_diagnosis1.SelectedIndex = 2
+            handler(sc.cmb_diagnosis1)
+            ' the first top class with two bottom classes
+            For i As Integer = 0 To sc.cmb_diagnosis_div1_1.Items.Count - 1
+                sc.cmb_diagnosis_div1_1.SelectedIndex = i
+                handler(sc.cmb_diagnosis_div1_1)
+                If sc.cmb_diagnosis_div2_1.Items.Count >= 2 Then Exit For
+            Next
+            Dim top As String = sc.cmb_diagnosis_div1_1.Text
+            Dim bottoms As String() = {sc.cmb_diagnosis_div2_1.GetItemText(sc.cmb_diagnosis_div2_1.Items(0)), sc.cmb_diagnosis_div2_1.GetItemText(sc.cmb_diagnosis_div2_1.Items(1))}
+            Exec("DELETE FROM TBL_DIAGNOSIS WHERE CUSTOMER_CD IN (?, ?)", C1, C2)
+            Exec("INSERT INTO TBL_DIAGNOSIS (CUSTOMER_CD, HOUSE_CD, SEQUENCE_NUM, TOP_CLASS, BOTTOM_CLASS) VALUES (?, 1, 1, ?, ?)", C1, top, bottoms(0))
+            Exec("INSERT INTO TBL_DIAGNOSIS (CUSTOMER_CD, HOUSE_CD, SEQUENCE_NUM, TOP_CLASS, BOTTOM_CLASS) VALUES (?, 1, 1, ?, ?)", C2, top, bottoms(1))
+            Try
+                sc.cmb_diagnosis_div2_1.SelectedIndex = 0
+                sc.cmb_diagnosis_Condition1.SelectedIndex = 1
+                sc.btn_diagnosis_search.PerformClick()
+                Assert.Equal("1", sc.lbl_rc_count.Text)
+                sc.btn_to_view.PerformClick()
+                Dim s As frm_customer_search = main.frmCustomerSearch
+                Assert.Equal(1, s.dg_search.RowCount)
+                Assert.Equal(N2, s.dg_search.Rows(0).Cells("col_name").Value)
+            Finally
+                Exec("DELETE FROM TBL_DIAGNOSIS WHERE CUSTOMER_CD IN (?, ?)", C1, C2)
+            End Try
+        End Using
+        main.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ResultList_CsvOfCheckedRows_J10()
         Dim main = StartMainWindow()
