@@ -281,6 +281,28 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
+    ''' <summary>Conditional search on the mail address: "_" in the typed text is matched as itself (を含む, で始まる).</summary>
+    <Fact>
+    Public Sub ConditionalSearch_MailWithUnderscore_MatchesItLiterally()
+        Exec("UPDATE TBL_CUSTOMER SET MAIL = ? WHERE CUSTOMER_CD = ?", "shiken_a@example.jp", C1)
+        Exec("UPDATE TBL_CUSTOMER SET MAIL = ? WHERE CUSTOMER_CD = ?", "shikenxa@example.jp", C2)
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            For Each condition As Integer In {0, 4}
+                main.Event_検索メニューへ()
+                SearchMenu(main).Button2.PerformClick()
+                Dim sc As frm_search_condition = main.frmSearchCondition
+                sc.btn_Search.PerformClick()
+                sc.cmb_Common1.SelectedIndex = 8
+                sc.cmb_Common_Condition1.SelectedIndex = condition
+                sc.txt_Common_mail_top_1.Text = "shiken_a"
+                sc.btn_customer_search.PerformClick()
+                Assert.Equal("1", sc.lbl_rc_count.Text)
+            Next
+        End Using
+        main.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ResultList_CsvOfCheckedRows_J10()
         Dim main = StartMainWindow()
