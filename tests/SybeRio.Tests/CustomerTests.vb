@@ -536,6 +536,42 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
+    ''' <summary>Introducer dialog: a second lookup replaces the numbers of the first customer, also where the second has none.</summary>
+    <Fact>
+    Public Sub Detail_IntroducerSecondLookup_KeepsNoPartsOfTheFirst()
+        Exec("UPDATE TBL_CUSTOMER SET FAX = '03-1111-9999' WHERE CUSTOMER_CD = ?", C1)
+        Exec("UPDATE TBL_JOB SET PHONE = '03-5555-6666' WHERE CUSTOMER_CD = ? AND FAMILY_CD = '0'", C1)
+        Dim main = StartMainWindow()
+        Dim started As Boolean = False
+        Using answer As New ModalAnswerer(onDialog:=Sub(f)
+                                                        If TypeOf f Is frm_introducer AndAlso Not started Then
+                                                            started = True
+                                                            Dim intr = DirectCast(f, frm_introducer)
+                                                            intr.BeginInvoke(Sub()
+                                                                                 intr.txt_select_name.Text = N1
+                                                                                 intr.btn_select_name.PerformClick()
+                                                                                 intr.txt_select_name.Text = N2
+                                                                                 intr.btn_select_name.PerformClick()
+                                                                                 intr.btn_regist.PerformClick()
+                                                                                 ' refused (a message was shown): leave the dialog
+                                                                                 If intr.DialogResult = DialogResult.None Then intr.btn_cancel.PerformClick()
+                                                                             End Sub)
+                                                        End If
+                                                    End Sub)
+            Dim info = OpenDetail(main, C1)
+            info.tab_customer.SelectedTab = info.page_house2
+            info.btn_introducer_new.PerformClick()
+            info.btn_back.PerformClick()
+            Assert.Empty(answer.Messages)
+        End Using
+        Dim intro = Query("SELECT i.NAME, i.PHONE, i.FAX, i.JOB_PHONE FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = 9601")
+        Assert.Equal(N2, intro.Rows(0)("NAME"))
+        Assert.Equal("03-3333-4444", intro.Rows(0)("PHONE"))
+        Assert.Equal("--", intro.Rows(0)("FAX"))
+        Assert.Equal("--", intro.Rows(0)("JOB_PHONE"))
+        main.Dispose()
+    End Sub
+
     ''' <summary>Business callers (from_name frm_inquiry_new) get the introducer-aware list and the parts split.</summary>
     <Fact>
     Public Sub SelectCustomer_BusinessCaller_ReturnsSplitValues()
