@@ -402,6 +402,11 @@ Public Class frm_Analysis_provisional_input
             CheckInput += "引き渡し日が正しくありません。" + vbCrLf
         End If
 
+        ' [原価] 新規モードでは任意入力だが、入力された場合は数値チェック
+        If mode = 0 AndAlso Me.txt_cost.Text <> "" AndAlso isNumericWithMinus(Me.txt_cost.Text) <> 0 Then
+            CheckInput += "原価が正しくありません。" + vbCrLf
+        End If
+
         ' Edit mode adds these required fields. The label highlighting in Load marks the same set.
         If mode = 1 Then
 
@@ -708,7 +713,7 @@ Public Class frm_Analysis_provisional_input
     ''' <returns>Boolean型</returns>
     Private Function InsertInputData(ByVal csql As clsSQLEX) As Boolean
 
-        ' The result stays True (failure) until SQLExec has returned. RegistData rolls back on
+        ' The result stays True (failure) until SQLExec has inserted the row. RegistData rolls back on
         ' True.
         InsertInputData = True
 
@@ -844,7 +849,7 @@ Public Class frm_Analysis_provisional_input
 
         'SQL実行
 
-        csql.SQLExec(sqlstr)
+        If csql.SQLExec(sqlstr) = 0 Then Exit Function
 
         InsertInputData = False
 
@@ -919,7 +924,7 @@ Public Class frm_Analysis_provisional_input
         sqlstr = sqlstr + " WHERE ID = " & Me.RowNum
 
         'SQL実行
-        csql.SQLExec(sqlstr)
+        If csql.SQLExec(sqlstr) = 0 Then Exit Function
 
         UpdateInputData = False
 

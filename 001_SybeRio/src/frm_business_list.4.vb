@@ -252,11 +252,11 @@ Partial Public Class frm_business_list
             End If
 
 
-            ' The amount filter is applied only when the amount box passes IsNumeric; otherwise it
-            ' is dropped without notice. The number is appended without quotes, so it is compared
-            ' as a numeric literal.
+            ' The amount filter is applied only when a comparison is chosen and the amount box
+            ' passes IsNumeric; otherwise it is dropped without notice. The number is appended
+            ' without quotes, so it is compared as a numeric literal.
             If cmb_money.SelectedIndex > 0 Then
-                If IsNumeric(txt_money.Text) = True Then
+                If IsNumeric(txt_money.Text) = True And cmb_money_condition.SelectedIndex > 0 Then
                     Dim con As String = ""
 
                     If cmb_money_condition.SelectedIndex = 1 Then
@@ -267,18 +267,18 @@ Partial Public Class frm_business_list
                         con = "="
                     End If
                     If cmb_money.SelectedIndex = 1 Then
-                        whereSentence = whereSentence & " AND est.ESTIMATE_MONEY " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND est.ESTIMATE_MONEY " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     If cmb_money.SelectedIndex = 2 Then
-                        whereSentence = whereSentence & " AND ord.LAST_ORDER_MONEY " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND ord.LAST_ORDER_MONEY " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     If cmb_money.SelectedIndex = 3 Then
                         ' The margin is the estimate minus the cost. For example, an estimate of
                         ' 500000 with a cost of 350000 compares 150000 against the amount.
-                        whereSentence = whereSentence & " AND (est.ESTIMATE_MONEY - est.COST) " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND (est.ESTIMATE_MONEY - est.COST) " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     If cmb_money.SelectedIndex = 4 Then
-                        whereSentence = whereSentence & " AND (ord.LAST_ORDER_MONEY - ord.COST) " & con & txt_money.Text
+                        whereSentence = whereSentence & " AND (ord.LAST_ORDER_MONEY - ord.COST) " & con & CDec(txt_money.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                 End If
             End If
@@ -569,6 +569,7 @@ Partial Public Class frm_business_list
     End Sub
 
     Private Sub dg_negotiations_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_negotiations.CellContentClick
+        Dim locked As Boolean = False
         Try
             ' RowIndex -1 is the header row, so clicks on the header neither open nor delete
             ' anything.
@@ -585,6 +586,7 @@ Partial Public Class frm_business_list
 
                 '変更中
                 LockCustomer(dg_negotiations.Rows(e.RowIndex).Cells("col_customer_cd").Value)
+                locked = True
 
                 ' The customer lock taken above stays held while the dialog is open and during the
                 ' refresh. It is released only after btnEnable.
@@ -616,6 +618,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 '変更中解除
+                locked = False
                 unLockCustomer()
 
             ElseIf dg_negotiations.Columns(e.ColumnIndex).Name = "col_del" And e.RowIndex >= 0 Then
@@ -636,6 +639,7 @@ Partial Public Class frm_business_list
             End If
 
         Catch ex As Exception
+            If locked Then unLockCustomer()
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", ex))
@@ -644,6 +648,7 @@ Partial Public Class frm_business_list
     End Sub
 
     Private Sub dg_order_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_order.CellContentClick
+        Dim locked As Boolean = False
         Try
             If dg_order.Columns(e.ColumnIndex).Name = "col_order_detail" And e.RowIndex >= 0 Then
 
@@ -656,6 +661,7 @@ Partial Public Class frm_business_list
 
                 '変更中
                 LockCustomer(dg_order.Rows(e.RowIndex).Cells("col_order_customer_cd").Value)
+                locked = True
 
                 ' The order dialog receives only the business code. The negotiation dialog also
                 ' receives customer, phone and house values.
@@ -680,6 +686,7 @@ Partial Public Class frm_business_list
                 btnEnable()
 
                 '変更中解除
+                locked = False
                 unLockCustomer()
 
             ElseIf dg_order.Columns(e.ColumnIndex).Name = "col_order_del" And e.RowIndex >= 0 Then
@@ -697,6 +704,7 @@ Partial Public Class frm_business_list
                 End If
             End If
         Catch ex As Exception
+            If locked Then unLockCustomer()
             Dim log As New clsLog
             log.outErrLog(ex.Message & vbCrLf & ex.StackTrace)
             ErrMsgDialog_2(getErrMsg("90001", ex))

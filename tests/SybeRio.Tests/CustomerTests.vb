@@ -225,6 +225,84 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
+    ''' <summary>Construction name で始まる "50%": the percent sign is a character of the name, not a wildcard.</summary>
+    <Fact>
+    Public Sub ConditionalSearch_ConstructionNameStartsWith_PercentSignIsLiteral()
+        Exec("UPDATE TBL_ESTIMATE SET CONSTRUCTION_NAME = '50%値引き改修' WHERE BUSINESS_CD = 9601")
+        Exec("UPDATE TBL_ESTIMATE SET CONSTRUCTION_NAME = '50年保証改修' WHERE BUSINESS_CD = 9603")
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            main.Event_検索メニューへ()
+            SearchMenu(main).Button2.PerformClick()
+            Dim sc As frm_search_condition = main.frmSearchCondition
+            sc.btn_Search.PerformClick()
+            sc.cmb_construction1.SelectedIndex = 0
+            sc.cmb_construction_Condition1.SelectedIndex = 4
+            sc.txt_construction_name_1.Text = "50%"
+            sc.btn_construction_search.PerformClick()
+            Assert.Equal("1", sc.lbl_rc_count.Text)
+        End Using
+        main.Dispose()
+    End Sub
+
+    ''' <summary>Diagnosis item (top and bottom class) に等しくない drops only the customers with that pair.</summary>
+    <Fact>
+    Public Sub ConditionalSearch_DiagnosisItemNotEqual_DropsOnlyThatPair()
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            Dim sc = RunConditional(main, False, "顧客試験")
+            Dim handler = Sub(combo As ComboBox) sc.GetType().GetMethod(combo.Name & "_SelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sc, New Object() {combo, EventArgs.Empty})
+            sc.cmb_diagnosis1.SelectedIndex = 2
+            handler(sc.cmb_diagnosis1)
+            ' the first top class with two bottom classes
+            For i As Integer = 0 To sc.cmb_diagnosis_div1_1.Items.Count - 1
+                sc.cmb_diagnosis_div1_1.SelectedIndex = i
+                handler(sc.cmb_diagnosis_div1_1)
+                If sc.cmb_diagnosis_div2_1.Items.Count >= 2 Then Exit For
+            Next
+            Dim top As String = sc.cmb_diagnosis_div1_1.Text
+            Dim bottoms As String() = {sc.cmb_diagnosis_div2_1.GetItemText(sc.cmb_diagnosis_div2_1.Items(0)), sc.cmb_diagnosis_div2_1.GetItemText(sc.cmb_diagnosis_div2_1.Items(1))}
+            Exec("DELETE FROM TBL_DIAGNOSIS WHERE CUSTOMER_CD IN (?, ?)", C1, C2)
+            Exec("INSERT INTO TBL_DIAGNOSIS (CUSTOMER_CD, HOUSE_CD, SEQUENCE_NUM, TOP_CLASS, BOTTOM_CLASS) VALUES (?, 1, 1, ?, ?)", C1, top, bottoms(0))
+            Exec("INSERT INTO TBL_DIAGNOSIS (CUSTOMER_CD, HOUSE_CD, SEQUENCE_NUM, TOP_CLASS, BOTTOM_CLASS) VALUES (?, 1, 1, ?, ?)", C2, top, bottoms(1))
+            Try
+                sc.cmb_diagnosis_div2_1.SelectedIndex = 0
+                sc.cmb_diagnosis_Condition1.SelectedIndex = 1
+                sc.btn_diagnosis_search.PerformClick()
+                Assert.Equal("1", sc.lbl_rc_count.Text)
+                sc.btn_to_view.PerformClick()
+                Dim s As frm_customer_search = main.frmCustomerSearch
+                Assert.Equal(1, s.dg_search.RowCount)
+                Assert.Equal(N2, s.dg_search.Rows(0).Cells("col_name").Value)
+            Finally
+                Exec("DELETE FROM TBL_DIAGNOSIS WHERE CUSTOMER_CD IN (?, ?)", C1, C2)
+            End Try
+        End Using
+        main.Dispose()
+    End Sub
+
+    ''' <summary>Conditional search on the mail address: "_" in the typed text is matched as itself (を含む, で始まる).</summary>
+    <Fact>
+    Public Sub ConditionalSearch_MailWithUnderscore_MatchesItLiterally()
+        Exec("UPDATE TBL_CUSTOMER SET MAIL = ? WHERE CUSTOMER_CD = ?", "shiken_a@example.jp", C1)
+        Exec("UPDATE TBL_CUSTOMER SET MAIL = ? WHERE CUSTOMER_CD = ?", "shikenxa@example.jp", C2)
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            For Each condition As Integer In {0, 4}
+                main.Event_検索メニューへ()
+                SearchMenu(main).Button2.PerformClick()
+                Dim sc As frm_search_condition = main.frmSearchCondition
+                sc.btn_Search.PerformClick()
+                sc.cmb_Common1.SelectedIndex = 8
+                sc.cmb_Common_Condition1.SelectedIndex = condition
+                sc.txt_Common_mail_top_1.Text = "shiken_a"
+                sc.btn_customer_search.PerformClick()
+                Assert.Equal("1", sc.lbl_rc_count.Text)
+            Next
+        End Using
+        main.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ResultList_CsvOfCheckedRows_J10()
         Dim main = StartMainWindow()
@@ -303,6 +381,22 @@ Public Class CustomerTests
         Next
         Assert.Equal(0, Query("SELECT * FROM TBL_ESTIMATE WHERE BUSINESS_CD = 9603").Rows.Count)
         Assert.Equal(1, Query("SELECT * FROM TBL_CUSTOMER WHERE CUSTOMER_CD = 9601").Rows.Count)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ResultList_DeletePage_CustomerWithoutJob_ShowsNoEarlierJob_J17()
+        Exec("UPDATE TBL_JOB SET COMPANY_NAME = '試験商事' WHERE CUSTOMER_CD = ?", C1)
+        Exec("DELETE FROM TBL_JOB WHERE CUSTOMER_CD = ?", C2)
+        Dim main = StartMainWindow()
+        Using answer As New ModalAnswerer()
+            Dim s = SearchByName(main)
+            ClickCell(s, s.dg_search, "col_del", RowOf(s.dg_search, "col_customer_cd", C1))
+            Assert.Equal("試験商事", main.frmCustomerDelete.lbl_corp_name.Text)
+            ClickCell(s, s.dg_search, "col_del", RowOf(s.dg_search, "col_customer_cd", C2))
+            Assert.Equal(N2, main.frmCustomerDelete.txt_name.Text)
+            Assert.Equal("", main.frmCustomerDelete.lbl_corp_name.Text)
+        End Using
         main.Dispose()
     End Sub
 
@@ -439,6 +533,42 @@ Public Class CustomerTests
         Dim intro = Query("SELECT i.NAME, i.INTRODUCER_CUSTOMER_CD FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = 9601")
         Assert.Equal(N2, intro.Rows(0)("NAME"))
         Assert.Equal(C2, CInt(intro.Rows(0)("INTRODUCER_CUSTOMER_CD")))
+        main.Dispose()
+    End Sub
+
+    ''' <summary>Introducer dialog: a second lookup replaces the numbers of the first customer, also where the second has none.</summary>
+    <Fact>
+    Public Sub Detail_IntroducerSecondLookup_KeepsNoPartsOfTheFirst()
+        Exec("UPDATE TBL_CUSTOMER SET FAX = '03-1111-9999' WHERE CUSTOMER_CD = ?", C1)
+        Exec("UPDATE TBL_JOB SET PHONE = '03-5555-6666' WHERE CUSTOMER_CD = ? AND FAMILY_CD = '0'", C1)
+        Dim main = StartMainWindow()
+        Dim started As Boolean = False
+        Using answer As New ModalAnswerer(onDialog:=Sub(f)
+                                                        If TypeOf f Is frm_introducer AndAlso Not started Then
+                                                            started = True
+                                                            Dim intr = DirectCast(f, frm_introducer)
+                                                            intr.BeginInvoke(Sub()
+                                                                                 intr.txt_select_name.Text = N1
+                                                                                 intr.btn_select_name.PerformClick()
+                                                                                 intr.txt_select_name.Text = N2
+                                                                                 intr.btn_select_name.PerformClick()
+                                                                                 intr.btn_regist.PerformClick()
+                                                                                 ' refused (a message was shown): leave the dialog
+                                                                                 If intr.DialogResult = DialogResult.None Then intr.btn_cancel.PerformClick()
+                                                                             End Sub)
+                                                        End If
+                                                    End Sub)
+            Dim info = OpenDetail(main, C1)
+            info.tab_customer.SelectedTab = info.page_house2
+            info.btn_introducer_new.PerformClick()
+            info.btn_back.PerformClick()
+            Assert.Empty(answer.Messages)
+        End Using
+        Dim intro = Query("SELECT i.NAME, i.PHONE, i.FAX, i.JOB_PHONE FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = 9601")
+        Assert.Equal(N2, intro.Rows(0)("NAME"))
+        Assert.Equal("03-3333-4444", intro.Rows(0)("PHONE"))
+        Assert.Equal("--", intro.Rows(0)("FAX"))
+        Assert.Equal("--", intro.Rows(0)("JOB_PHONE"))
         main.Dispose()
     End Sub
 
