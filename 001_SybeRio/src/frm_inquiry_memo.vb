@@ -67,16 +67,20 @@ Public Class frm_inquiry_memo
         End Try
     End Sub
 
+    ''' <summary>日付チェック: the message for the date combos, or "" when they hold a valid date.</summary>
+    Private Function checkMemoDate() As String
+        If cmb_year.Text = "" Or cmb_month.Text = "" Or cmb_day.Text = "" Then
+            Return "日付が入力されていません。"
+        ElseIf mdl_Common.checkDate(cmb_year.Text, cmb_month.Text, cmb_day.Text) Then
+            Return "日付が正しくありません。"
+        End If
+        Return ""
+    End Function
+
     Private Sub btn_regist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_regist.Click
         Try
             ''入力チェック
-            Dim chk_msg As String = ""
-            ''日付チェック 
-            If cmb_year.Text = "" Or cmb_month.Text = "" Or cmb_day.Text = "" Then
-                chk_msg = "日付が入力されていません。"
-            ElseIf mdl_Common.checkDate(cmb_year.Text, cmb_month.Text, cmb_day.Text) Then
-                chk_msg = "日付が正しくありません。"
-            End If
+            Dim chk_msg As String = checkMemoDate()
 
             If chk_msg <> "" Then
                 mdl_Err.ErrMsgDialog(chk_msg)
@@ -196,13 +200,7 @@ Public Class frm_inquiry_memo
     Private Sub btn_edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_edit.Click
         Try
             ''入力チェック
-            Dim chk_msg As String = ""
-            ''日付チェック 
-            If cmb_year.Text = "" Or cmb_month.Text = "" Or cmb_day.Text = "" Then
-                chk_msg = "日付が入力されていません。"
-            ElseIf mdl_Common.checkDate(cmb_year.Text, cmb_month.Text, cmb_day.Text) Then
-                chk_msg = "日付が正しくありません。"
-            End If
+            Dim chk_msg As String = checkMemoDate()
 
             If chk_msg <> "" Then
                 mdl_Err.ErrMsgDialog(chk_msg)
