@@ -375,6 +375,7 @@ Partial Public Class frm_search_condition
             chk_Family1.Checked = False
             chk_introducer1.Checked = False
             chk_history1.Checked = False
+            chk_House1.Checked = False
             chk_construction1.Checked = False
             chk_appliance1.Checked = False
             chk_subcontractor1.Checked = False
