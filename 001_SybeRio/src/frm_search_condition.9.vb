@@ -432,6 +432,7 @@ Partial Public Class frm_search_condition
                     End Select
                 End If
             End If
+            frm_cust.Dispose()
             '↑↑2014/08/07 ADD END
         Catch ex As Exception
 
