@@ -38,41 +38,41 @@ Partial Public Class frm_search_condition_backup
                 If conditionindex = 0 Then                  '含む
                     ' Each clause starts with " AND ", so it must be appended after an existing
                     ' WHERE.
-                    searchSQL = " AND pet.KIND LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND pet.KIND LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then      '含まない
-                    searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then      '等しい
                     searchSQL = " AND pet.KIND = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then      '等しくない
                     searchSQL = " AND pet.KIND <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then      '次から始まる
-                    searchSQL = " AND pet.KIND LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND pet.KIND LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then      '次から始まらない
-                    searchSQL = " AND pet.KIND NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND pet.KIND NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then      '次で終わる
-                    searchSQL = " AND pet.KIND LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND pet.KIND LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then      '次で終わらない
-                    searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND pet.KIND NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             ElseIf selectindex = 1 Then    '内容
                 inputValue = grp_pet.Controls("txt_pet_memo_" & itemNumber).Text
                 If conditionindex = 0 Then                  '含む
-                    searchSQL = " AND pet.MEMO LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND pet.MEMO LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then      '含まない
-                    searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then      '等しい
                     searchSQL = " AND pet.MEMO = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then      '等しくない
                     searchSQL = " AND pet.MEMO <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then      '次から始まる
-                    searchSQL = " AND pet.MEMO LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND pet.MEMO LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then      '次から始まらない
-                    searchSQL = " AND pet.MEMO NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND pet.MEMO NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then      '次で終わる
-                    searchSQL = " AND pet.MEMO LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND pet.MEMO LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then      '次で終わらない
-                    searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND pet.MEMO NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             End If
 
