@@ -23,40 +23,40 @@ Partial Public Class frm_search_condition_backup
                 ' comparison converts it to a number, so empty or non-numeric text raises and
                 ' lands in the Catch block.
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"      '~を含む
+                    searchSQL = " AND cus.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"      '~を含む
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"  '~を含まない
+                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"  '~を含まない
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.NAME = '" & escapeStr(inputValue) & "'"                       '~と同じ
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND cus.NAME <> '" & escapeStr(inputValue) & "'"                      '~と同じでない
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.NAME LIKE '" & escapeStr(inputValue) & "%'"    '~で始まる
+                    searchSQL = " AND cus.NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"    '~で始まる
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.NAME NOT LIKE '" & escapeStr(inputValue) & "%'" '~で始まらない
+                    searchSQL = " AND cus.NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'" '~で始まらない
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.NAME LIKE '%" & escapeStr(inputValue) & "'"    '~で終わる
+                    searchSQL = " AND cus.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"    '~で終わる
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStr(inputValue) & "'" '~で終わらない
+                    searchSQL = " AND cus.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'" '~で終わらない
                 End If
             ElseIf selectindex = 1 Then '氏名・カナ
                 inputValue = grp_customer.Controls("txt_Common_name_kana_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.NAME_KANA LIKE '%" & escapeStr(inputValue) & "%'"      '~を含む
+                    searchSQL = " AND cus.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"      '~を含む
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & escapeStr(inputValue) & "%'"  '~を含まない
+                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"  '~を含まない
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.NAME_KANA = '" & escapeStr(inputValue) & "'"           '~と同じ
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND cus.NAME_KANA <> '" & escapeStr(inputValue) & "'"          '~と同じでない
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.NAME_KANA LIKE '" & escapeStr(inputValue) & "%'"       '~で始まる
+                    searchSQL = " AND cus.NAME_KANA LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"       '~で始まる
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.NAME_KANA NOT LIKE '" & escapeStr(inputValue) & "%'"   '~で始まらない
+                    searchSQL = " AND cus.NAME_KANA NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"   '~で始まらない
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.NAME_KANA LIKE '%" & escapeStr(inputValue) & "'"       '~で終わる
+                    searchSQL = " AND cus.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"       '~で終わる
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & escapeStr(inputValue) & "'"   '~で終わらない
+                    searchSQL = " AND cus.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"   '~で終わらない
                 End If
             ElseIf selectindex = 2 Then '郵便番号
                 ZipCodeTop = grp_customer.Controls("txt_Common_zip_code_top_" & itemNumber).Text
@@ -98,40 +98,40 @@ Partial Public Class frm_search_condition_backup
             ElseIf selectindex = 3 Then '住所１
                 inputValue = grp_customer.Controls("txt_Common_address1_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"      '~を含む
+                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"      '~を含む
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"  '~を含まない
+                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"  '~を含まない
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.ADDRESS1 = '" & escapeStr(inputValue) & "'"           '~と同じ
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND cus.ADDRESS1 <> '" & escapeStr(inputValue) & "'"          '~と同じでない
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.ADDRESS1 LIKE '" & escapeStr(inputValue) & "%'"       '~で始まる
+                    searchSQL = " AND cus.ADDRESS1 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"       '~で始まる
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '" & escapeStr(inputValue) & "%'"   '~で始まらない
+                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"   '~で始まらない
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStr(inputValue) & "'"      '~で終わる
+                    searchSQL = " AND cus.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"      '~で終わる
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStr(inputValue) & "'"   '~で終わらない
+                    searchSQL = " AND cus.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"   '~で終わらない
                 End If
             ElseIf selectindex = 4 Then '住所２
                 inputValue = grp_customer.Controls("txt_Common_address2_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"      '~を含む
+                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"      '~を含む
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"  '~を含まない
+                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"  '~を含まない
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.ADDRESS2 = '" & escapeStr(inputValue) & "'"           '~と同じ
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND cus.ADDRESS2 <> '" & escapeStr(inputValue) & "'"          '~と同じでない
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.ADDRESS2 LIKE '" & escapeStr(inputValue) & "%'"       '~で始まる
+                    searchSQL = " AND cus.ADDRESS2 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"       '~で始まる
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '" & escapeStr(inputValue) & "%'"   '~で始まらない
+                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"   '~で始まらない
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStr(inputValue) & "'"      '~で終わる
+                    searchSQL = " AND cus.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"      '~で終わる
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStr(inputValue) & "'"   '~で終わらない
+                    searchSQL = " AND cus.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"   '~で終わらない
                 End If
             ElseIf selectindex = 5 Then '電話番号
                 ' ZipCodeTop is reused as the buffer for the phone, mobile, fax and mail parts,
@@ -440,40 +440,40 @@ Partial Public Class frm_search_condition_backup
             ElseIf selectindex = 13 Then '担当者名
                 inputValue = grp_customer.Controls("txt_salesman_name_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"      '~を含む
+                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"      '~を含む
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"  '~を含まない
+                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"  '~を含まない
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.SALESMAN_NAME = '" & escapeStr(inputValue) & "'"           '~と同じ
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND cus.SALESMAN_NAME <> '" & escapeStr(inputValue) & "'"          '~と同じでない
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.SALESMAN_NAME LIKE '" & escapeStr(inputValue) & "%'"    '~で始まる
+                    searchSQL = " AND cus.SALESMAN_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"    '~で始まる
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '" & escapeStr(inputValue) & "%'" '~で始まらない
+                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'" '~で始まらない
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStr(inputValue) & "'"    '~で終わる
+                    searchSQL = " AND cus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"    '~で終わる
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStr(inputValue) & "'" '~で終わらない
+                    searchSQL = " AND cus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'" '~で終わらない
                 End If
             ElseIf selectindex = 14 Then '認識番号（ＮＥＷ対応)
                 inputValue = grp_customer.Controls("txt_recognition_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"      '~を含む
+                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"      '~を含む
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"  '~を含まない
+                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"  '~を含まない
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND cus.RECOGNITION_NUMBER = '" & escapeStr(inputValue) & "'"           '~と同じ
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND cus.RECOGNITION_NUMBER <> '" & escapeStr(inputValue) & "'"          '~と同じでない
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '" & escapeStr(inputValue) & "%'"    '~で始まる
+                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"    '~で始まる
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '" & escapeStr(inputValue) & "%'" '~で始まらない
+                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'" '~で始まらない
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStr(inputValue) & "'"    '~で終わる
+                    searchSQL = " AND cus.RECOGNITION_NUMBER LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"    '~で終わる
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStr(inputValue) & "'" '~で終わらない
+                    searchSQL = " AND cus.RECOGNITION_NUMBER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'" '~で終わらない
                 End If
             ElseIf selectindex = 15 Then '注文累計額
                 ' The subquery totals LAST_ORDER_MONEY per customer over TBL_BUSINESS joined to
