@@ -152,40 +152,40 @@ Partial Public Class frm_search_condition_backup
                 If conditionindex = 0 Then
                     ' Contains and not-contains put % on both sides. Starts-with puts it only
                     ' after the value, and ends-with only before it.
-                    searchSQL = " AND fami.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND fami.NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND fami.NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND fami.NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND fami.NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND fami.NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 1 Then
                 inputValue = Me.grp_family.Controls("txt_Family_name_kana_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND fami.NAME_KANA = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND fami.NAME_KANA <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND fami.NAME_KANA LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND fami.NAME_KANA NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND fami.NAME_KANA NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND fami.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 2 Then
                 inputValue = Me.grp_family.Controls("cmb_Family_relation_" & itemNumber).Text
