@@ -53,10 +53,10 @@ Partial Public Class frm_search_condition_backup
 				
 				'条件：次を含む
 				If conditionindex = 0 Then
-					searchSQL = " AND intr.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次を含まない
 				ElseIf conditionindex = 1 Then 
-					searchSQL = " AND intr.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件2007/04/18 追加
 					'条件：次に等しい
 				ElseIf conditionindex = 2 Then 
@@ -66,16 +66,16 @@ Partial Public Class frm_search_condition_backup
 					searchSQL = " AND intr.NAME <> '" & escapeStr(inputValue) & "'"
 					'条件：次で始まる
 				ElseIf conditionindex = 4 Then 
-					searchSQL = " AND intr.NAME LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で始まらない
 				ElseIf conditionindex = 5 Then 
-					searchSQL = " AND intr.NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で終わる
 				ElseIf conditionindex = 6 Then 
-					searchSQL = " AND intr.NAME LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件：次で終わらない
 				ElseIf conditionindex = 7 Then 
-					searchSQL = " AND intr.NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件2007/05/14 ADD ST
 				End If
 				
@@ -87,10 +87,10 @@ Partial Public Class frm_search_condition_backup
 				
 				'条件：次を含む
 				If conditionindex = 0 Then
-					searchSQL = " AND intr.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次を含まない
 				ElseIf conditionindex = 1 Then 
-					searchSQL = " AND intr.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件2007/04/18 追加
 					'条件：次に等しい
 				ElseIf conditionindex = 2 Then 
@@ -100,16 +100,16 @@ Partial Public Class frm_search_condition_backup
 					searchSQL = " AND intr.NAME_KANA <> '" & escapeStr(inputValue) & "'"
 					'条件：次で始まる
 				ElseIf conditionindex = 4 Then 
-					searchSQL = " AND intr.NAME_KANA LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.NAME_KANA LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で始まらない
 				ElseIf conditionindex = 5 Then 
-					searchSQL = " AND intr.NAME_KANA NOT LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.NAME_KANA NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で終わる
 				ElseIf conditionindex = 6 Then 
-					searchSQL = " AND intr.NAME_KANA LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.NAME_KANA LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件：次で終わらない
 				ElseIf conditionindex = 7 Then 
-					searchSQL = " AND intr.NAME_KANA NOT LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.NAME_KANA NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件2007/05/14 ADD ED
 				End If
 				
@@ -168,10 +168,10 @@ Partial Public Class frm_search_condition_backup
 				
 				'条件：次を含む
 				If conditionindex = 0 Then
-					searchSQL = " AND intr.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次を含まない
 				ElseIf conditionindex = 1 Then 
-					searchSQL = " AND intr.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件2007/04/18 追加
 					'条件：次に等しい
 				ElseIf conditionindex = 2 Then 
@@ -181,16 +181,16 @@ Partial Public Class frm_search_condition_backup
 					searchSQL = " AND intr.ADDRESS1 <> '" & escapeStr(inputValue) & "'"
 					'条件：次で始まる
 				ElseIf conditionindex = 4 Then 
-					searchSQL = " AND intr.ADDRESS1 LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS1 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で始まらない
 				ElseIf conditionindex = 5 Then 
-					searchSQL = " AND intr.ADDRESS1 NOT LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS1 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で終わる
 				ElseIf conditionindex = 6 Then 
-					searchSQL = " AND intr.ADDRESS1 LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.ADDRESS1 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件：次で終わらない
 				ElseIf conditionindex = 7 Then 
-					searchSQL = " AND intr.ADDRESS1 NOT LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.ADDRESS1 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件2007/05/14 ADD ST
 				End If
 				
@@ -201,10 +201,10 @@ Partial Public Class frm_search_condition_backup
 				
 				'条件：次を含む
 				If conditionindex = 0 Then
-					searchSQL = " AND intr.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次を含まない
 				ElseIf conditionindex = 1 Then 
-					searchSQL = " AND intr.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件2007/04/18 追加
 					'条件：次に等しい
 				ElseIf conditionindex = 2 Then 
@@ -214,16 +214,16 @@ Partial Public Class frm_search_condition_backup
 					searchSQL = " AND intr.ADDRESS2 <> '" & escapeStr(inputValue) & "'"
 					'条件：次で始まる
 				ElseIf conditionindex = 4 Then 
-					searchSQL = " AND intr.ADDRESS2 LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS2 LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で始まらない
 				ElseIf conditionindex = 5 Then 
-					searchSQL = " AND intr.ADDRESS2 NOT LIKE '" & escapeStr(inputValue) & "%'"
+					searchSQL = " AND intr.ADDRESS2 NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
 					'条件：次で終わる
 				ElseIf conditionindex = 6 Then 
-					searchSQL = " AND intr.ADDRESS2 LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.ADDRESS2 LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件：次で終わらない
 				ElseIf conditionindex = 7 Then 
-					searchSQL = " AND intr.ADDRESS2 NOT LIKE '%" & escapeStr(inputValue) & "'"
+					searchSQL = " AND intr.ADDRESS2 NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
 					'条件2007/05/14 ADD ED
 				End If
 				
