@@ -124,21 +124,21 @@ Partial Public Class frm_search_condition_backup
                     ' For subject and salesperson the index follows the eight items set in
                     ' setHistoryitems, in order: contains (0), does not contain, equal, not equal,
                     ' starts with, does not start with, ends with, does not end with (7).
-                    searchSQL = " AND his.SUBJECT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND his.SUBJECT = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND his.SUBJECT <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND his.SUBJECT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND his.SUBJECT NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SUBJECT NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND his.SUBJECT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SUBJECT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SUBJECT NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             ElseIf selectindex = 3 Then
@@ -148,21 +148,21 @@ Partial Public Class frm_search_condition_backup
 
                 '検索条件設定
                 If conditionindex = 0 Then
-                    searchSQL = " AND his.SALESMAN LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND his.SALESMAN = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND his.SALESMAN <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND his.SALESMAN LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND his.SALESMAN NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND his.SALESMAN NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND his.SALESMAN LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SALESMAN LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND his.SALESMAN NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             End If
 
