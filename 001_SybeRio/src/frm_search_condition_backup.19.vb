@@ -43,23 +43,23 @@ Partial Public Class frm_search_condition_backup
                 ' caller passed in.
                 If conditionindex = 0 Then
                     ' For text columns, conditions 0 to 7 are: contains, not contains, equals, not
-                    ' equals, starts with, not starts with, ends with, not ends with. Only the
-                    ' contains pair runs the value through escapeStrForLikeSearch.
-                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    ' equals, starts with, not starts with, ends with, not ends with. All but the
+                    ' equals pair run the value through escapeStrForLikeSearch.
+                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.HOUSE_NAME = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.HOUSE_NAME <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.HOUSE_NAME LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.HOUSE_NAME LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.HOUSE_NAME LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.HOUSE_NAME NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 1 Then
                 '文字列同士のケース
@@ -108,41 +108,41 @@ Partial Public Class frm_search_condition_backup
                 '文字列同士のケース
                 inputValue = condWrk & grp_house.Controls("txt_house_address1_" & itemNumber).Text '住所1
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.ADDRESS LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.ADDRESS = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.ADDRESS <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.ADDRESS LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.ADDRESS NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.ADDRESS LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 3 Then
                 '文字列同士のケース
                 inputValue = grp_house.Controls("txt_house_address2_" & itemNumber).Text '住所2
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.ADDRESS2 LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.ADDRESS2 = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.ADDRESS2 <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.ADDRESS2 LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.ADDRESS2 NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.ADDRESS2 NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.ADDRESS2 LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS2 LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.ADDRESS2 NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 4 Then
                 '文字列同士のケース
@@ -261,21 +261,21 @@ Partial Public Class frm_search_condition_backup
                 ' Maker is read from a combo box's Text, but it is matched like a free-text field
                 ' with all eight text conditions.
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.MAKER LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.MAKER NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.MAKER = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.MAKER <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.MAKER LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.MAKER NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.MAKER NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.MAKER LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.MAKER LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.MAKER NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.MAKER NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 9 Then
                 '建物区分
@@ -370,21 +370,21 @@ Partial Public Class frm_search_condition_backup
                 inputValue = grp_house.Controls("txt_common_id_" & itemNumber).Text
                 ' The shared ID supports the same eight text conditions as house name.
                 If conditionindex = 0 Then
-                    searchSQL = " AND house.COMMON_ID LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND house.COMMON_ID = '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND house.COMMON_ID <> '" & mdl_Common.escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND house.COMMON_ID LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND house.COMMON_ID NOT LIKE '" & mdl_Common.escapeStr(inputValue) & "%'"
+                    searchSQL = " AND house.COMMON_ID NOT LIKE '" & mdl_Common.escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND house.COMMON_ID LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.COMMON_ID LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & mdl_Common.escapeStr(inputValue) & "'"
+                    searchSQL = " AND house.COMMON_ID NOT LIKE '%" & mdl_Common.escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             End If
             ' The return value is condWrk. It is the built pattern for postcode, phone and fax,
