@@ -17,21 +17,21 @@ Partial Public Class frm_search_condition_backup
                 inputValue = grp_construction.Controls("txt_construction_name_" & itemNumber).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = "AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = "AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = "AND est.CONSTRUCTION_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = "AND est.CONSTRUCTION_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
                 '見積金額
             ElseIf selectindex = 1 Then
@@ -146,63 +146,63 @@ Partial Public Class frm_search_condition_backup
                 inputValue = grp_construction.Controls("cmb_estimator_" & itemNumber).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = "AND est.ESTIMATOR LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND est.ESTIMATOR LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = "AND est.ESTIMATOR NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND est.ESTIMATOR NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = "AND est.ESTIMATOR = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = "AND est.ESTIMATOR <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND est.ESTIMATOR LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.ESTIMATOR LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND est.ESTIMATOR NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.ESTIMATOR NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND est.ESTIMATOR LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.ESTIMATOR LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND est.ESTIMATOR NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.ESTIMATOR NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
                 '営業担当
             ElseIf selectindex = 6 Then
                 inputValue = grp_construction.Controls("cmb_eigyo_tanto_" & itemNumber).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = "AND bus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND bus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = "AND bus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND bus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = "AND bus.SALESMAN_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = "AND bus.SALESMAN_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND bus.SALESMAN_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND bus.SALESMAN_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND bus.SALESMAN_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND bus.SALESMAN_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND bus.SALESMAN_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
                 '受付担当
             ElseIf selectindex = 7 Then
                 inputValue = grp_construction.Controls("cmb_uke_tanto_" & itemNumber).Text
 
                 If conditionindex = 0 Then
-                    searchSQL = "AND bus.RECEPTIONIST_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND bus.RECEPTIONIST_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = "AND bus.RECEPTIONIST_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = "AND bus.RECEPTIONIST_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = "AND bus.RECEPTIONIST_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = "AND bus.RECEPTIONIST_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND bus.RECEPTIONIST_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND bus.RECEPTIONIST_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
                 '納品日
             ElseIf selectindex = 8 Then

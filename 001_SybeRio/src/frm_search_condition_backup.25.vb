@@ -129,21 +129,21 @@ Partial Public Class frm_search_condition_backup
                 ' of every branch here. An index with no branch leaves searchSQL as it was passed
                 ' in.
                 If conditionindex = 0 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND est.CONSTRUCTION_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND est.CONSTRUCTION_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 1 Then
                 inputValue = Me.grp_subcontractor.Controls("cmb_subcontractor_gyousyu_" & itemNumber).Text
@@ -157,40 +157,40 @@ Partial Public Class frm_search_condition_backup
             ElseIf selectindex = 2 Then
                 inputValue = Me.grp_subcontractor.Controls("cmb_subcontractor_trader_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND subcon.SUBCONTRACTOR_NAME = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND subcon.SUBCONTRACTOR_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.SUBCONTRACTOR_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 3 Then
                 inputValue = Me.grp_subcontractor.Controls("txt_subcontractor_person_" & itemNumber).Text
                 If conditionindex = 0 Then
-                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
-                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     searchSQL = " AND subcon.PERSON = '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 3 Then
                     searchSQL = " AND subcon.PERSON <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
-                    searchSQL = " AND subcon.PERSON LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
-                    searchSQL = " AND subcon.PERSON NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND subcon.PERSON NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
-                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
-                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND subcon.PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf selectindex = 4 Then
                 ' inputValue always gets the hyphenated form for the summary text, even when parts
