@@ -164,9 +164,9 @@ Partial Public Class frm_search_condition_backup
     ''' <remarks></remarks>
     Private Sub setApplianceCondition()
 
-        ' Shared by all four rows below. setApplianceCond writes this and searchSQL only when
-        ' selectindex and conditionindex match a branch, so a row with no selection leaves the
-        ' previous row's values in place.
+        ' Shared by all four rows below. setApplianceCond empties this and searchSQL first and
+        ' fills them only when selectindex and conditionindex match a branch, so a row with no
+        ' selection leaves them empty.
         Dim inValue As String = "" '実際に入力された値（商品選択条件によって異なる）
 
         ' Every fragment built in setApplianceCond starts with " AND ". The collected SQL text
@@ -270,6 +270,8 @@ Partial Public Class frm_search_condition_backup
         Dim condition As String = ""
 
         Try
+            inputValue = ""
+            searchSQL = ""
             ' selectindex uses the field order from setApplianceitems: 0 construction name, 1
             ' part, 2 maker, 3 appliance, 4 article number. The conditionindex numbers below must
             ' follow the order in which setApplianceitems adds the rule items: eight rules for 0,
@@ -279,13 +281,13 @@ Partial Public Class frm_search_condition_backup
 
                 ' conditionindex is declared as String but receives a SelectedIndex. Each =
                 ' comparison converts it back to a number, so the -1 from an empty rule combo
-                ' matches no branch and leaves searchSQL unchanged.
+                ' matches no branch and leaves searchSQL empty.
                 If conditionindex = 0 Then
                     'を含む
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     'を含まない
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     '　である
                     searchSQL = " AND est.CONSTRUCTION_NAME = '" & escapeStr(inputValue) & "'"
@@ -294,16 +296,16 @@ Partial Public Class frm_search_condition_backup
                     searchSQL = " AND est.CONSTRUCTION_NAME <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     '　で始まる
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     '　で始まらない
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     '　で終わる
-                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     '　で終わらない
-                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND est.CONSTRUCTION_NAME NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             ElseIf selectindex = 1 Then
@@ -324,10 +326,10 @@ Partial Public Class frm_search_condition_backup
 
                 If conditionindex = 0 Then
                     'を含む
-                    searchSQL = " AND app.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     'を含まない
-                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     '　である
                     searchSQL = " AND app.MAKER = '" & escapeStr(inputValue) & "'"
@@ -336,16 +338,16 @@ Partial Public Class frm_search_condition_backup
                     searchSQL = " AND app.MAKER <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     '　で始まる
-                    searchSQL = " AND app.MAKER LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     '　で始まらない
-                    searchSQL = " AND app.MAKER NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.MAKER NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     '　で終わる
-                    searchSQL = " AND app.MAKER LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.MAKER LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     '　で終わらない
-                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.MAKER NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             ElseIf selectindex = 3 Then
@@ -366,10 +368,10 @@ Partial Public Class frm_search_condition_backup
 
                 If conditionindex = 0 Then
                     'を含む
-                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 1 Then
                     'を含まない
-                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 2 Then
                     '　である
                     searchSQL = " AND app.ARTICLE_NUM = '" & escapeStr(inputValue) & "'"
@@ -378,16 +380,16 @@ Partial Public Class frm_search_condition_backup
                     searchSQL = " AND app.ARTICLE_NUM <> '" & escapeStr(inputValue) & "'"
                 ElseIf conditionindex = 4 Then
                     '　で始まる
-                    searchSQL = " AND app.ARTICLE_NUM LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 5 Then
                     '　で始まらない
-                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf conditionindex = 6 Then
                     '　で終わる
-                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.ARTICLE_NUM LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf conditionindex = 7 Then
                     '　で終わらない
-                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND app.ARTICLE_NUM NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
 
             End If
