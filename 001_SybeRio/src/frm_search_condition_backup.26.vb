@@ -251,21 +251,21 @@ Partial Public Class frm_search_condition_backup
                 ' setDiagnosisItems.
                 inputValue = grp_diagnosis.Controls("cmb_diagnosis_person_" & itemNumber).Text
                 If (conditionindex = 0) Then
-                    searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf (conditionindex = 1) Then
-                    searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%'"
+                    searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf (conditionindex = 2) Then
                     searchSQL = " AND dia.DIAGNOSIS_PERSON = '" & escapeStr(inputValue) & "'"
                 ElseIf (conditionindex = 3) Then
                     searchSQL = " AND dia.DIAGNOSIS_PERSON <> '" & escapeStr(inputValue) & "'"
                 ElseIf (conditionindex = 4) Then
-                    searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf (conditionindex = 5) Then
-                    searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '" & escapeStr(inputValue) & "%'"
+                    searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '" & escapeStrForLikeSearch(inputValue) & "%' ESCAPE '#'"
                 ElseIf (conditionindex = 6) Then
-                    searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND dia.DIAGNOSIS_PERSON LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 ElseIf (conditionindex = 7) Then
-                    searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStr(inputValue) & "'"
+                    searchSQL = " AND dia.DIAGNOSIS_PERSON NOT LIKE '%" & escapeStrForLikeSearch(inputValue) & "' ESCAPE '#'"
                 End If
             ElseIf (selectindex = 2) Then
                 inputValue = grp_diagnosis.Controls("cmb_diagnosis_div1_" & itemNumber).Text
