@@ -468,9 +468,12 @@ Partial Public Class frm_search_condition_backup
             If Me.chk_diagnosis3.Checked = True Then
                 ermsg = ermsg & checkDiagnosis(3, Me.cmb_diagnosis3.SelectedIndex)
             End If
+            If Me.chk_diagnosis4.Checked = True Then
+                ermsg = ermsg & checkDiagnosis(4, Me.cmb_diagnosis4.SelectedIndex)
+            End If
 
             If Me.chk_pet1.Checked = True Then
-                checkPets(1, Me.cmb_pet1.SelectedIndex)
+                ermsg = ermsg & checkPets(1, Me.cmb_pet1.SelectedIndex)
             End If
 
             If Not ermsg = "" Then
