@@ -36,7 +36,7 @@ Public Class frm_subcontractor
     ''' <remarks></remarks>
     Private Sub btn_regist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_regist.Click
         Try
-            Dim detail As New frm_subcontractor_regist
+            Using detail As New frm_subcontractor_regist
 
             detail.select_subcontractor_cd = ""
 
@@ -80,6 +80,7 @@ Public Class frm_subcontractor
                 End If
 
             End If
+            End Using
 
         Catch ex As Exception
             Dim log As New clsLog
@@ -109,7 +110,7 @@ Public Class frm_subcontractor
                 Dim subcontractor_cd As Integer = dg_subcontractor.Rows(e.RowIndex).Cells( _
                     "col_subcontractor_cd").Value
 
-                Dim detail As New frm_subcontractor_regist
+                Using detail As New frm_subcontractor_regist
                 detail.select_subcontractor_cd = subcontractor_cd
 
                 If detail.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -147,6 +148,7 @@ Public Class frm_subcontractor
                     End If
 
                 End If
+                End Using
 
             ElseIf dg_subcontractor.Columns(e.ColumnIndex).Name = "col_del" And _
                 e.RowIndex >= 0 Then
