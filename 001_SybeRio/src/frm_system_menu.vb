@@ -180,16 +180,20 @@ Partial Public Class frm_system_menu
                         ' then disposed. The displayed image therefore does not stay tied to the
                         ' stream or the file.
                         Dim bmpLogo As Bitmap = Bitmap.FromStream(fs)
-                        fs.Close()
                         ' イメージのコピー
                         frmMain.frmOwnCompany.Pic_rogo.Image = New Bitmap(bmpLogo)
                         ' イメージのDispose
                         bmpLogo.Dispose()
+                        fs.Close()
                         ' 編集用変数にセット
                         frmMain.frmOwnCompany.logo_file_name = logoFile
                         ' Both fields hold the same full UNC path right after loading.
                         frmMain.frmOwnCompany.src_logo_file_name = logoFile
                     Catch oExcept As Exception
+                        If (IsNothing(fs) = False) Then
+                            'ファイルを閉じます
+                            fs.Close()
+                        End If
                         ' ログエラー出力
                         Call (New clsLog).outErrLog("[ロゴファイルのロード処理に失敗しました] " & logoFile)
                     End Try
