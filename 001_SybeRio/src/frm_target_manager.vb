@@ -20,6 +20,7 @@ Public Class frm_target_manager
             If cb_year.Text = "" Then
                 ' The insert takes its year from this combo box, not from the dialog.
                 ErrMsgDialog("目標年度を選択して下さい。")
+                frm_new.Dispose()
                 Exit Sub
             End If
             '-----------------------------------------------------------
@@ -57,6 +58,7 @@ Public Class frm_target_manager
                 End If
                 ' ADD E N D 2015/10/21 丸め対応
             End If
+            frm_new.Dispose()
         Catch ex As Exception
             ''ログ出力
             Dim clsLog As New clsLog
@@ -205,6 +207,7 @@ Public Class frm_target_manager
                     End If
                     ' ADD E N D 2015/10/21 丸め対応
                 End If
+                frm_edit.Dispose()
 
             ElseIf dg_list.Columns(e.ColumnIndex).Name = "col_del" And e.RowIndex >= 0 Then
 
