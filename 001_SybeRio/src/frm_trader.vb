@@ -186,6 +186,7 @@ Public Class frm_trader
             ' The search needs a kana filter before it runs.
             If txt_name_kana.Text = "" Then
                 ErrMsgDialog("業者カナ検索文字を入力して検索ボタンを押してください。")
+                sub_new.Dispose()
                 Exit Sub
             End If
 
