@@ -38,6 +38,10 @@ Module mdl_Common
 
             'エクセルのバージョンを取得（呼び出し時）
             xlStr = objExcel.InvokeMember("Version", Reflection.BindingFlags.GetProperty, Nothing, ExcelObj, Nothing).ToString()
+            objExcel.InvokeMember("Quit", Reflection.BindingFlags.InvokeMethod, Nothing, ExcelObj, Nothing)
+            If System.Runtime.InteropServices.Marshal.IsComObject(ExcelObj) Then
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelObj)
+            End If
 
             If xlStr = "9.0" Then
                 Return mdl_Constant.EXCEL_2000
@@ -220,6 +224,9 @@ Module mdl_Common
     Public Sub deleteAddressDictionary(ByVal todoufuken As String)
         Dim zip As New zip_code_search.zip_code_search("Driver={SQL Server};SERVER=" + SERVER_NAME + "\SQLEXPRESS;DATABASE=" + DATABASE + ";UID=" + DBUSER + ";PWD=" + PASSWORD + ";")
         Dim ret As Integer = zip.deleteAddressFromKenmei(todoufuken)
+        If ret <> -1 Then
+            mdl_Err.ErrMsgDialog("住所・郵便番号削除エラー")
+        End If
 
     End Sub
 
@@ -232,12 +239,13 @@ Module mdl_Common
         Return value.Replace("'", "''")
     End Function
     ''' <summary>
-    ''' Also prefixes % and _ with "#", so the LIKE clause that uses the result must declare "#" as
-    ''' its escape character. For example 10%_a' becomes 10#%#_a''.
+    ''' Also doubles "#" and prefixes % and _ with "#", so the LIKE clause that uses the result must
+    ''' declare "#" as its escape character. For example 10%_a#' becomes 10#%#_a##''.
     ''' </summary>
     Public Function escapeStrForLikeSearch(ByVal value As String) As String
 
         Dim value_tmp As String = value.Replace("'", "''")
+        value_tmp = value_tmp.Replace("#", "##")
 
         value_tmp = value_tmp.Replace("%", "#" + "%")
         value_tmp = value_tmp.Replace("_", "#" + "_")
