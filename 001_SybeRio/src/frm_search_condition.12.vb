@@ -156,6 +156,8 @@ Partial Public Class frm_search_condition
                 ' inclusive.
                 yearValue = Now.Year - cmb_generation.SelectedIndex * 5
                 lowerValue = Now.Year - cmb_generation.SelectedIndex * 5 - 4
+                ' '65歳以上' (index 13) has no lower bound; 0 (unknown) stays outside.
+                If cmb_generation.SelectedIndex = 13 Then lowerValue = "1"
 
                 If conditionindex = 0 Then
                     searchSQL = " AND fami.GENERATION <= '" & yearValue & "'"

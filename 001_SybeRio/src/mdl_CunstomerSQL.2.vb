@@ -126,7 +126,7 @@ Partial Module mdl_CunstomerSQL
 
         strSQL = "SELECT *"
         strSQL = strSQL & " FROM TBL_INTRODUCER "
-        strSQL = strSQL & "WHERE NAME_KANA like '%" & escapeStrForLikeSearch(introducer_kana) & "%' "
+        strSQL = strSQL & "WHERE NAME_KANA like '%" & escapeStrForLikeSearch(introducer_kana) & "%' ESCAPE '#'"
 
         Return cSql.SQLQuerys(strSQL)
     End Function
@@ -715,6 +715,7 @@ Partial Module mdl_CunstomerSQL
 
         rtn = cSql.SQLExec(strSQL)
 
+        Return rtn
 
     End Function
 
@@ -772,9 +773,9 @@ Partial Module mdl_CunstomerSQL
         strSQL = strSQL & "convert(varchar(20),BIRTHDAY,111) as BIRTHDAY, "
 
         ' Integer division by 5 buckets the year difference, e.g. a difference of 37 gives 7,
-        ' shown as '35～39歳'. A difference of 70 or more gives 14 or higher and falls to '', as
-        ' does a NULL GENERATION. SQL Server truncates toward zero, so differences from -1 to -4
-        ' still give 0.
+        ' shown as '35～39歳'. A difference of 70 or more gives 14 or higher and is also shown as
+        ' '65歳以上'; a NULL GENERATION falls to ''. SQL Server truncates toward zero, so
+        ' differences from -1 to -4 still give 0.
         strSQL = strSQL & "case (DATEPART(yyyy, GETDATE())-GENERATION) /5 "
         strSQL = strSQL & "when 0 then '0～4歳' "
         strSQL = strSQL & "when 1 then '5～9歳' "
@@ -790,7 +791,7 @@ Partial Module mdl_CunstomerSQL
         strSQL = strSQL & "when 11 then '55～59歳' "
         strSQL = strSQL & "when 12 then '60～64歳' "
         strSQL = strSQL & "when 13 then '65歳以上' "
-        strSQL = strSQL & "else  '' "
+        strSQL = strSQL & "else case when (DATEPART(yyyy, GETDATE())-GENERATION) /5 > 13 then '65歳以上' else '' end "
         strSQL = strSQL & "end as GENERATION,"
 
         strSQL = strSQL & "SEX,"
