@@ -36,7 +36,7 @@ Partial Module mdl_CunstomerSQL
         sql += " WHEN 11 THEN '55～59歳' "
         sql += " WHEN 12 THEN '60～64歳' "
         sql += " WHEN 13 THEN '65歳以上' "
-        sql += " ELSE  '' "
+        sql += " ELSE CASE WHEN (DATEPART(YYYY, GETDATE())-A.GENERATION) /5 > 13 THEN '65歳以上' ELSE '' END "
         sql += " END AS GENERATION, "
         sql += " A.SEX, "
         ' Only LIVING_DIV 1 prints the '○' mark, and 0 and 99 print blank. There is no ELSE, so
