@@ -440,7 +440,7 @@ Partial Module mdl_CunstomerSQL
 		
 		
 		sSql = "UPDATE TBL_DIAGNOSIS SET "
-		If DIAGNOSIS_DATE <> "" Then
+		If DIAGNOSIS_DATE <> "" And DIAGNOSIS_DATE <> "//" Then
 			sSql = sSql & "DIAGNOSIS_DATE='" & escapeStr(DIAGNOSIS_DATE) & "',"
 		Else
 			sSql = sSql & "DIAGNOSIS_DATE=null,"
