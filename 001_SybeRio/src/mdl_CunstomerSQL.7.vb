@@ -26,13 +26,13 @@ Partial Module mdl_CunstomerSQL
                 Return True
             End If
         Else  '更新の場合
-            ' On update exactly one row with this name must exist. Rows are counted, not matched
-            ' against introducer_cd, so zero or several rows give False.
-            If int_count = 1 Then
-                Return True
-            Else
-                Return False
-            End If
+            ' On update the name is accepted unless a row with it belongs to another introducer_cd.
+            For Each dr As DataRow In ds_data.Tables(0).Rows
+                If dr("INTRODUCER_CD").ToString() <> introducer_cd Then
+                    Return False
+                End If
+            Next
+            Return True
         End If
 
     End Function
