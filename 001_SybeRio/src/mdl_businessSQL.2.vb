@@ -573,7 +573,7 @@ Partial Module mdl_businessSQL
         If INQUIRY_DATE <> "" Then
             strSql = strSql & "RECEPTIONIST_DATE='" & escapeStr(INQUIRY_DATE) & "',"
         Else
-            strSql = strSql & "INQUIRY_DATE=null,"
+            strSql = strSql & "RECEPTIONIST_DATE=null,"
         End If
         strSql = strSql & "RECEPTIONIST_CD='" & escapeStr(rctsPerson.person_cd) & "',"
         strSql = strSql & "RECEPTIONIST_NAME='" & escapeStr(rctsPerson.person_name) & "',"
