@@ -330,7 +330,11 @@ Partial Module mdl_businessSQL
         Dim SQL As String
         SQL = "UPDATE TBL_ESTIMATE SET "
         SQL = SQL & "CONSTRUCTION_NAME = '" & escapeStr(CONSTRUCTION_NAME) & "',"
-        SQL = SQL & "ESTIMATE_DATE = '" & escapeStr(ESTIMATE_DATE) & "',"
+        If Not ESTIMATE_DATE = "" And Not ESTIMATE_DATE = "//" Then
+            SQL = SQL & "ESTIMATE_DATE = '" & escapeStr(ESTIMATE_DATE) & "',"
+        Else
+            SQL = SQL & "ESTIMATE_DATE = null,"
+        End If
         SQL = SQL & "ESTIMATOR = '" & escapeStr(ESTIMATOR) & "',"
         SQL = SQL & "ESTIMATOR_GROUP_NAME = '" & escapeStr(cPerson.group_name) & "',"
         If Not ORDER_EXPECTED_DATE = "" Then
@@ -681,7 +685,7 @@ Partial Module mdl_businessSQL
         SQL = SQL & " AND (substring(CONVERT(char, pos.POSTPONEMENT_DATE,112),1,6) between '" & fromDate & "' and '" & toDate & "' OR pos.POSTPONEMENT_DATE is null)"
         SQL = SQL & " AND STATUS <> '1' "
 
-        SQL = SQL & " UNION"
+        SQL = SQL & " UNION ALL"
         SQL = SQL & " SELECT"
         SQL = SQL & " sum(cast(LAST_ORDER_MONEY as NUMERIC)) as ESTIMATE_MONEY"
         SQL = SQL & " FROM TBL_PROVISIONAL_DATA"
@@ -755,7 +759,7 @@ Partial Module mdl_businessSQL
         SQL = SQL & " AND substring(CONVERT(char,ord.ORDER_DATE,112),1,6) between '" & fromDate & "' and '" & toDate & "'"
 
         ' 過去案件の取得 20141105
-        SQL = SQL & " UNION"
+        SQL = SQL & " UNION ALL"
         SQL = SQL & " SELECT"
         SQL = SQL & " sum(case substring(CONVERT(char,RECEPTIONIST_DATE,112),5,2) when '04' then cast(LAST_ORDER_MONEY as NUMERIC) else 0 end) as m4,"
         SQL = SQL & " sum(case substring(CONVERT(char,RECEPTIONIST_DATE,112),5,2) when '05' then cast(LAST_ORDER_MONEY as NUMERIC) else 0 end) as m5,"
