@@ -47,7 +47,7 @@ Partial Module mdl_businessSQL
         sqlstr = sqlstr & "WHERE substring(CONVERT(char,bu.RECEPTIONIST_DATE,112),1,6) between '" & ymStart & "' and '" & ymEnd & "'"
         sqlstr = sqlstr & " AND substring(CONVERT(char,ord.ORDER_DATE,112),1,6) between '" & ymStart & "' and '" & ymEnd & "'"
         sqlstr = sqlstr & " group by substring(CONVERT(char,ord.ORDER_DATE,112),1,6)"
-        sqlstr = sqlstr & " UNION"
+        sqlstr = sqlstr & " UNION ALL"
         sqlstr = sqlstr & " SELECT"
         ' Provisional entries are assigned to a month by RECEPTIONIST_DATE, while booked orders
         ' use ORDER_DATE.
@@ -120,7 +120,7 @@ Partial Module mdl_businessSQL
         sqlstr = sqlstr & "WHERE substring(CONVERT(char,ord.ORDER_DATE,112),1,6) between '" & ymStart & "' and '" & ymEnd & "'"
         ' Booked orders count only for STATUS 2 or 3. Provisional entries have no status filter.
         sqlstr = sqlstr & " AND (bu.STATUS = 2 OR bu.STATUS = 3) "
-        sqlstr = sqlstr & " UNION"
+        sqlstr = sqlstr & " UNION ALL"
         sqlstr = sqlstr & " SELECT"
         sqlstr = sqlstr & " sum(case substring(CONVERT(char,RECEPTIONIST_DATE,112),5,2) when '04' then cast(LAST_ORDER_MONEY as NUMERIC) else 0 end) as m4,"
         sqlstr = sqlstr & " sum(case substring(CONVERT(char,RECEPTIONIST_DATE,112),5,2) when '05' then cast(LAST_ORDER_MONEY as NUMERIC) else 0 end) as m5,"
@@ -173,7 +173,7 @@ Partial Module mdl_businessSQL
         sqlstr = sqlstr & "WHERE substring(CONVERT(char,ord.ORDER_DATE,112),1,6) between '" & ymStart & "' and '" & ymEnd & "'"
         sqlstr = sqlstr & " AND (bu.STATUS = 2 OR bu.STATUS = 3) "
         sqlstr = sqlstr & "group by substring(CONVERT(char,ord.ORDER_DATE,112),1,6)"
-        sqlstr = sqlstr & " UNION"
+        sqlstr = sqlstr & " UNION ALL"
         sqlstr = sqlstr & " SELECT"
         sqlstr = sqlstr & " substring(CONVERT(char,RECEPTIONIST_DATE,112),1,6) as year,"
         sqlstr = sqlstr & " sum(cast(LAST_ORDER_MONEY as NUMERIC)) as money"
@@ -237,7 +237,7 @@ Partial Module mdl_businessSQL
         sqlstr = sqlstr & " TBL_BUSINESS bu "
         sqlstr = sqlstr & " INNER JOIN TBL_ORDER ord ON ord.BUSINESS_CD = bu.BUSINESS_CD "
         sqlstr = sqlstr & "WHERE substring(CONVERT(char,ord.ORDER_DATE,112),1,6) between '" & ymStart & "' and '" & ymEnd & "'"
-        sqlstr = sqlstr & " UNION"
+        sqlstr = sqlstr & " UNION ALL"
         sqlstr = sqlstr & " SELECT"
         ' Provisional margin is LAST_ORDER_MONEY minus COST, worked out per row. A NULL in either
         ' makes that row NULL, and SUM skips it.
@@ -290,7 +290,7 @@ Partial Module mdl_businessSQL
         sqlstr = sqlstr & " INNER JOIN TBL_ORDER ord ON ord.BUSINESS_CD = bu.BUSINESS_CD "
         sqlstr = sqlstr & "WHERE substring(CONVERT(char,ord.ORDER_DATE,112),1,6) between '" & ymStart & "' and '" & ymEnd & "' "
         sqlstr = sqlstr & "group by substring(CONVERT(char,ord.ORDER_DATE,112),1,6)"
-        sqlstr = sqlstr & " UNION"
+        sqlstr = sqlstr & " UNION ALL"
         sqlstr = sqlstr & " SELECT"
         sqlstr = sqlstr & " substring(CONVERT(char,RECEPTIONIST_DATE,112),1,6) as year,"
         sqlstr = sqlstr & " sum(cast(LAST_ORDER_MONEY as NUMERIC) - cast(COST as NUMERIC)) as money"
@@ -401,7 +401,7 @@ Partial Module mdl_businessSQL
         sqlstr = sqlstr & ")  t2 ON t2.SALESMAN_CD = t1.PERSON_CD "
 
         'T3(目標)
-        sqlstr = sqlstr & " LEFT JOIN " & sqlTarget & " ON t2.SALESMAN_CD = t3.PERSON_CD "
+        sqlstr = sqlstr & " LEFT JOIN " & sqlTarget & " ON t1.PERSON_CD = t3.PERSON_CD "
 
         sqlstr = sqlstr & " LEFT JOIN"
         sqlstr = sqlstr & " (SELECT RECEPTIONIST_NAME, SUM(CAST(LAST_ORDER_MONEY AS NUMERIC)) AS TOTAL"
