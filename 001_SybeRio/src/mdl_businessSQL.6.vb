@@ -464,7 +464,7 @@ Partial Module mdl_businessSQL
 		lSQL &= "   AND (bu.STATUS = 2 OR bu.STATUS = 3) "	' マチュアか決定
 		lSQL &= "GROUP BY "
 		lSQL &= "bu.SALESMAN_CD " & ")  t2 ON t2.SALESMAN_CD = t1.PERSON_CD "
-		lSQL &= " LEFT JOIN " & lSQLMargin & " ON t2.SALESMAN_CD = t3.PERSON_CD "
+		lSQL &= " LEFT JOIN " & lSQLMargin & " ON t1.PERSON_CD = t3.PERSON_CD "
 		lSQL &= " LEFT JOIN"
 		lSQL &= " (SELECT RECEPTIONIST_NAME, SUM(CAST(LAST_ORDER_MONEY AS NUMERIC) - CAST(COST AS NUMERIC)) AS TOTAL"
 		lSQL &= " FROM TBL_PROVISIONAL_DATA"
@@ -606,7 +606,7 @@ Partial Module mdl_businessSQL
 		' Only TBL_NAME rows with NAME_DIV 'JNK' appear. Each one appears even with no sales, with
 		' a total of 0.
 		lSQL &= " WHERE NAME_DIV = 'JNK'"
-		lSQL &= " UNION"
+		lSQL &= " UNION ALL"
 		lSQL &= " SELECT"
 		lSQL &= " t1.NAME,"
 		lSQL &= " ISNULL(t3.total,0) as total"
