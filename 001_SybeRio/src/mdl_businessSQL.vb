@@ -246,7 +246,7 @@ Partial Module mdl_businessSQL
         sql = sql & " WHERE BUSINESS_CD='" & Replace(business_cd, "'", "''") & "'"
         resultCount = csql.SQLExec(sql)
 
-        Return 0
+        Return resultCount
     End Function
 
     ''' <summary>
