@@ -42,13 +42,13 @@ Module mdl_systemSQL
         SQLstr += "REMODEL_CLUB_NO)"
         SQLstr += " VALUES("
         SQLstr += "'" & escapeStr(COMPANY_NAME) & "',"
-        SQLstr += "'" & ZIP_CODE & "',"
+        SQLstr += "'" & escapeStr(ZIP_CODE) & "',"
         SQLstr += "'" & escapeStr(ADDRESS1) & "',"
         SQLstr += "'" & escapeStr(ADDRESS2) & "',"
-        SQLstr += "'" & PHONE & "',"
-        SQLstr += "'" & FAX & "',"
-        SQLstr += "'" & MAIL & "',"
-        SQLstr += "'" & TOLL_FREE & "',"
+        SQLstr += "'" & escapeStr(PHONE) & "',"
+        SQLstr += "'" & escapeStr(FAX) & "',"
+        SQLstr += "'" & escapeStr(MAIL) & "',"
+        SQLstr += "'" & escapeStr(TOLL_FREE) & "',"
         SQLstr += "'" & escapeStr(REMODEL_CLUB_NO) & "'"
         SQLstr += ")"
 
@@ -76,13 +76,13 @@ Module mdl_systemSQL
         '' SQL文定義
         SQLstr = "UPDATE TBL_MST_COMPANY SET "
         SQLstr += "COMPANY_NAME='" & escapeStr(COMPANY_NAME) & "',"
-        SQLstr += "ZIP_CODE='" & ZIP_CODE & "',"
+        SQLstr += "ZIP_CODE='" & escapeStr(ZIP_CODE) & "',"
         SQLstr += "ADDRESS1='" & escapeStr(ADDRESS1) & "',"
         SQLstr += "ADDRESS2='" & escapeStr(ADDRESS2) & "',"
-        SQLstr += "PHONE='" & PHONE & "',"
-        SQLstr += "FAX='" & FAX & "',"
-        SQLstr += "MAIL='" & MAIL & "',"
-        SQLstr += "TOLL_FREE='" & TOLL_FREE & "',"
+        SQLstr += "PHONE='" & escapeStr(PHONE) & "',"
+        SQLstr += "FAX='" & escapeStr(FAX) & "',"
+        SQLstr += "MAIL='" & escapeStr(MAIL) & "',"
+        SQLstr += "TOLL_FREE='" & escapeStr(TOLL_FREE) & "',"
         SQLstr += "REMODEL_CLUB_NO='" & escapeStr(REMODEL_CLUB_NO) & "'"
 
         '' SQL実行
@@ -587,14 +587,14 @@ Module mdl_systemSQL
         SQLstr += " VALUES("
         SQLstr += "'" & SUBCONTRACTOR_CD & "',"
         SQLstr += "'" & escapeStr(NAME) & "',"
-        SQLstr += "'" & NAME_KANA & "',"
-        SQLstr += "'" & ZIP_CODE & "',"
+        SQLstr += "'" & escapeStr(NAME_KANA) & "',"
+        SQLstr += "'" & escapeStr(ZIP_CODE) & "',"
         SQLstr += "'" & escapeStr(ADDRESS1) & "',"
         SQLstr += "'" & escapeStr(ADDRESS2) & "',"
-        SQLstr += "'" & PHONE & "',"
-        SQLstr += "'" & FAX & "',"
-        SQLstr += "'" & MOBILE & "',"
-        SQLstr += "'" & MAIL & "')"
+        SQLstr += "'" & escapeStr(PHONE) & "',"
+        SQLstr += "'" & escapeStr(FAX) & "',"
+        SQLstr += "'" & escapeStr(MOBILE) & "',"
+        SQLstr += "'" & escapeStr(MAIL) & "')"
 
         '' SQL実行
         ret = csql.SQLExec(SQLstr)
@@ -657,14 +657,14 @@ Module mdl_systemSQL
         '' SQL文定義
         SQLstr = "UPDATE TBL_MST_SUBCONTRACTOR SET "
         SQLstr += "NAME='" & escapeStr(NAME) & "',"
-        SQLstr += "NAME_KANA='" & NAME_KANA & "',"
-        SQLstr += "ZIP_CODE='" & ZIP_CODE & "',"
+        SQLstr += "NAME_KANA='" & escapeStr(NAME_KANA) & "',"
+        SQLstr += "ZIP_CODE='" & escapeStr(ZIP_CODE) & "',"
         SQLstr += "ADDRESS1='" & escapeStr(ADDRESS1) & "',"
         SQLstr += "ADDRESS2='" & escapeStr(ADDRESS2) & "',"
-        SQLstr += "PHONE='" & PHONE & "',"
-        SQLstr += "FAX='" & FAX & "',"
-        SQLstr += "MOBILE='" & MOBILE & "',"
-        SQLstr += "MAIL='" & MAIL & "'"
+        SQLstr += "PHONE='" & escapeStr(PHONE) & "',"
+        SQLstr += "FAX='" & escapeStr(FAX) & "',"
+        SQLstr += "MOBILE='" & escapeStr(MOBILE) & "',"
+        SQLstr += "MAIL='" & escapeStr(MAIL) & "'"
         SQLstr += " WHERE SUBCONTRACTOR_CD='" & SUBCONTRACTOR_CD & "'"
 
         '' SQL実行
@@ -1600,7 +1600,7 @@ Module mdl_systemSQL
         Dim lg As clsLog
 
         '' SQL文定義
-        SQLstr = "BACKUP DATABASE [OBBEREX] TO  DISK = N'C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Backup\backup.bak' WITH NOFORMAT, NOINIT,  NAME = N'OBBEREX-完全 データベース バックアップ', SKIP, NOREWIND, NOUNLOAD,  STATS = 10"
+        SQLstr = "BACKUP DATABASE [OBBEREX] TO  DISK = N'C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Backup\backup.bak' WITH NOFORMAT, INIT,  NAME = N'OBBEREX-完全 データベース バックアップ', SKIP, NOREWIND, NOUNLOAD,  STATS = 10"
 
         '' SQL実行
         ret = csql.SQLExec(SQLstr)
@@ -1674,14 +1674,16 @@ Module mdl_systemSQL
         MyReader.TrimWhiteSpace = False
 
         'データの取得開始
-        While MyReader.EndOfData = False
-            '' CSVデータ格納
-            currentRow = MyReader.ReadFields()
-            arrayCSV.Add(currentRow)
-        End While
-
-        'データの取得終了
-        MyReader.Close()
+        Try
+            While MyReader.EndOfData = False
+                '' CSVデータ格納
+                currentRow = MyReader.ReadFields()
+                arrayCSV.Add(currentRow)
+            End While
+        Finally
+            'データの取得終了
+            MyReader.Close()
+        End Try
         '================================================
 
         all_count = arrayCSV.Count
@@ -2277,8 +2279,8 @@ Module mdl_systemSQL
         SQLstr = "INSERT INTO TBL_LOG(LOG_DATE,TYPE,LOGIN_ID,EXPLANATION) "
         SQLstr += " VALUES("
         SQLstr += "GETDATE(),"
-        SQLstr += "'" & type & "',"
-        SQLstr += "'" & login_id & "',"
+        SQLstr += "'" & escapeStr(type) & "',"
+        SQLstr += "'" & escapeStr(login_id) & "',"
         SQLstr += "'" & escapeStr(explanation) & "'"
         SQLstr += ")"
 
@@ -2361,7 +2363,7 @@ Module mdl_systemSQL
 
         '' クエリーを定義する
         strSql = " SELECT ATTRIBUTE_NAME, ATTRIBUTE_KEY FROM TBL_MST_ATTRIBUTE "
-        strSql += " WHERE ATTRIBUTE_NAME = '" & attribute_name & "'"
+        strSql += " WHERE ATTRIBUTE_NAME = '" & escapeStr(attribute_name) & "'"
         '' クエリーを実行する。
         ds = csql.SQLQuerys(strSql)
 
