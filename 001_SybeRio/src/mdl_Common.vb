@@ -189,6 +189,7 @@ Module mdl_Common
     Public Sub insertAddress(ByVal filename As String)
         Dim zip As New zip_code_search.zip_code_search("Driver={SQL Server};SERVER=" + SERVER_NAME + "\SQLEXPRESS;DATABASE=" + DATABASE + ";UID=" + DBUSER + ";PWD=" + PASSWORD + ";")
         Dim ret As Integer = zip.registZipCodeDictionary(filename)
+        zip.Dispose()
         If ret <> 0 Then
             'エラー発生 DBエラーの場合はエラーになる
             mdl_Err.ErrMsgDialog("住所・郵便番号登録エラー")
@@ -205,6 +206,7 @@ Module mdl_Common
 
         Dim ds As DataSet = Nothing
         Dim ret As Integer = zip.searchAddressFromZipCode(zip_top + zip_bottom, add_list, ds)
+        zip.Dispose()
         If ret = -3 Then
             mdl_Err.ErrMsgDialog("該当する住所がありません。")
         ElseIf ret = 0 Then
@@ -224,6 +226,7 @@ Module mdl_Common
     Public Sub deleteAddressDictionary(ByVal todoufuken As String)
         Dim zip As New zip_code_search.zip_code_search("Driver={SQL Server};SERVER=" + SERVER_NAME + "\SQLEXPRESS;DATABASE=" + DATABASE + ";UID=" + DBUSER + ";PWD=" + PASSWORD + ";")
         Dim ret As Integer = zip.deleteAddressFromKenmei(todoufuken)
+        zip.Dispose()
         If ret <> -1 Then
             mdl_Err.ErrMsgDialog("住所・郵便番号削除エラー")
         End If

@@ -4,6 +4,7 @@ Imports System.Data.Odbc
 
 <System.Runtime.InteropServices.ComVisible(False)> _
 Public Class clsSQLEX
+    Implements IDisposable
     Dim start_transaction As String = "START TRANSACTION;"
     Dim rollback As String = "ROLLBACK;"
     Dim commit As String = "COMMIT;"
@@ -67,5 +68,11 @@ Public Class clsSQLEX
         End Try
 
     End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Connection IsNot Nothing Then
+            Connection.Dispose()
+        End If
+    End Sub
 
 End Class

@@ -3,6 +3,7 @@ Imports System.Text.Encoding
 Imports System.Text
 
 Public Class zip_code_search
+    Implements IDisposable
 
     ''SQL Executor
     Private cSql As clsSQLEX
@@ -177,5 +178,9 @@ Public Class zip_code_search
             Return RETURN_ERR_DB
         End Try
     End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        cSql.Dispose()
+    End Sub
 
 End Class
