@@ -114,7 +114,10 @@ Public Class zip_code_search
             If i = 0 Then
                 ' Deleting inside the transaction keeps the old rows unless the commit runs.
                 sql = "DELETE TBL_MST_ADDRESS WHERE TODOUFUKEN='" & escapeSql(OMT.都道府県) & "'"
-                cSql.SQLExec(sql)
+                If cSql.SQLExec(sql) = False Then
+                    cSql.RollbackTransaction()
+                    Return False
+                End If
             End If
             sql = "INSERT INTO TBL_MST_ADDRESS (ZIP_CODE,TODOUFUKEN,SIKUCYOUSON,CHIMEI) VALUES("
             sql &= "'" & escapeSql(OMT.郵便番号) & "'" & ",'" & escapeSql(OMT.都道府県) & "','" & escapeSql(OMT.市区町村) & "','" & escapeSql(OMT.地名) & "'"
