@@ -22,6 +22,7 @@ Public Class BaseQuery
         mCommand = mConnection.CreateCommand
         mCommand.Connection = mConnection
 
+        Return True
     End Function
 
     '数据库接続を閉じる
