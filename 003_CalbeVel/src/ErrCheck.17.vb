@@ -60,13 +60,13 @@ Partial Public Class ErrCheck
         If rank_select = "" Then
             myLog.writeLog(logDir, "ランクマスタ情報：ランク選択が入力されてません。登録をスキップしました。[" & (rowNumber + 1).ToString & "](" & TimeString & ")")
             errCheckFlg = False
-            Return ""
+            If IsCheck = True Then Return "1" Else Return ""
         End If
         '桁数チェック
         If objUtil.CheckLength(rank_select, 1) = False Then
             myLog.writeLog(logDir, "ランクマスタ情報：ランク選択の文字数が制限(1)を超えています。登録をスキップしました。[" & (rowNumber + 1).ToString & "](" & TimeString & ")")
             errCheckFlg = False
-            Return ""
+            If IsCheck = True Then Return "1" Else Return ""
         End If
         'フォーマットチェック
         If ((rank_select <> "0") And _
@@ -76,7 +76,7 @@ Partial Public Class ErrCheck
             (rank_select <> "4")) Then
             myLog.writeLog(logDir, "ランクマスタ情報：ランク選択のフォーマットに不備があります。登録をスキップしました。[" & (rowNumber + 1).ToString & "](" & TimeString & ")")
             errCheckFlg = False
-            Return ""
+            If IsCheck = True Then Return "1" Else Return ""
         End If
 
         rank_name = objUtil.CheckTextEscape(csvRecord(1)).Trim(""""c)
@@ -266,7 +266,7 @@ Partial Public Class ErrCheck
                             Else
                                 ord = CType(objUtil.CheckTextEscape(displayed_value).ToString.Trim(""""c), Integer)
 
-                                str = "SELECT ORD FROM TBL_MST_CUSTOMER_RANK WHERE ORD = '" & ord & "'"
+                                str = "SELECT ORD FROM TBL_MST_CUSTOMER_RANK WHERE ORD = '" & ord & "' AND RANK_CD <> '" & rank_customer_name & "'"
 
                                 dsRes = New DataSet
                                 Call sqlCn.SelectSql(str, dsRes)
@@ -389,7 +389,7 @@ Partial Public Class ErrCheck
                             Else
                                 ord = CType(objUtil.CheckTextEscape(displayed_value).ToString.Trim(""""c), Integer)
 
-                                str = "SELECT ORD FROM TBL_MST_RANK WHERE ORD = '" & ord & "'"
+                                str = "SELECT ORD FROM TBL_MST_RANK WHERE ORD = '" & ord & "' AND RANK_CD <> '" & rank_customer_name & "'"
 
                                 dsRes = New DataSet
                                 Call sqlCn.SelectSql(str, dsRes)
