@@ -350,6 +350,11 @@ Partial Public Class ErrCheck
 
                 Else
 
+                    '顧客情報　存在チェック
+                    check_Salesmangorup = ""
+                    check_SalesaMan = ""
+                    checkPersonAndGroupExist(sqlCn, result_salesMan, result_Salesmangroup, check_SalesaMan, check_Salesmangorup)
+
                     checkNameExists(sqlCn, "EGS", "販促種類", result_BusinessKind)
 
                     sqlSb = New StringBuilder(" INSERT INTO TBL_CUSTOMER_HISTORY ")
