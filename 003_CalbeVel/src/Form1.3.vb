@@ -57,6 +57,10 @@ Partial Public Class Form1
     ''' <remarks></remarks>
     Private Sub BtnDataTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDataTransfer.Click
 
+        If BackgroundWorkerFromOld.IsBusy Then
+            Exit Sub
+        End If
+
         Dim rslt As MsgBoxResult
 
         ' The old database is read as the migration source. The user is asked to keep it in case
@@ -147,6 +151,10 @@ Partial Public Class Form1
     ''' <remarks></remarks>
     Public Sub BtnRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRestore.Click
 
+        If BackgroundWorkerRestore.IsBusy Then
+            Exit Sub
+        End If
+
         'バックアップファイル（拡張子がbakのファイル）があるか
         Dim bakPath As String = Path.Combine(txtSelectedFolder.Text, "backup.bak")
         ' The backup folder must contain a file named exactly backup.bak. Any other name, even
@@ -223,6 +231,10 @@ Partial Public Class Form1
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BtnBackUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBackUp.Click
+
+        If BackgroundWorkerBackUp.IsBusy Then
+            Exit Sub
+        End If
 
         ' All three folders must exist before anything on disk is changed. Missing folders are
         ' reported, not created.
@@ -681,6 +693,10 @@ Partial Public Class Form1
     ''' <remarks></remarks>
     Private Sub BtnCustomerHouse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         BtnCustomerHouse.Click
+
+        If BackgroundWorkerImport.IsBusy Then
+            Exit Sub
+        End If
 
         'ラジオボタンが選択されていない場合エラーをはく
         Dim result As String
