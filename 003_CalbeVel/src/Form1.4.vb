@@ -24,6 +24,7 @@ Partial Public Class Form1
         fp.ReadLine()
 
         '読み込みをループ
+        Try
         Do While Not fp.EndOfData
 
             '1行読み込んでArrayListにつめる
@@ -34,9 +35,10 @@ Partial Public Class Form1
 
         Loop
 
-
+        Finally
         'CSVファイルを閉じる
         fp.Close()
+        End Try
         '配列の最大数取得
         Dim totalCount As Integer = csvData.Count
         Dim import_proc_type As String
@@ -445,6 +447,7 @@ Partial Public Class Form1
             sql.Close()
             worker.ReportProgress(90)
         Catch ex As Exception
+            sql.Close()
             Throw ex
         End Try
     End Function
@@ -494,7 +497,7 @@ Partial Public Class Form1
         'バックアップファイルの作成
         Dim backup_sql = _
                         "IF EXISTS (SELECT name FROM sys.databases WHERE name = N'garribex_db') " + _
-                        "BACKUP DATABASE [garribex_db] TO  DISK = N'" + saving_path.Replace("'", "''") + "' WITH NOFORMAT, NOINIT,  " + _
+                        "BACKUP DATABASE [garribex_db] TO  DISK = N'" + saving_path.Replace("'", "''") + "' WITH NOFORMAT, INIT,  " + _
                         "NAME = N'garribex_db-完全 データベース バックアップ', SKIP, NOREWIND, NOUNLOAD,  STATS = 10"
         'ファイルバージョン
         backup_sql += " , MEDIADESCRIPTION = '" + mVer + "'"
@@ -529,6 +532,8 @@ Partial Public Class Form1
             ' file from another version is rejected while the current database still exists.
             Dim dbVersionError = Me.CheckFileVersion(read_path)
             If Not String.IsNullOrEmpty(dbVersionError) Then
+                '仮のバックアップファイル削除
+                If IO.File.Exists(saving_path) Then IO.File.Delete(saving_path)
                 Return dbVersionError
             End If
 
@@ -581,6 +586,7 @@ Partial Public Class Form1
                     If IO.File.Exists(saving_path) Then
                         IO.File.Delete(saving_path)
                     End If
+                    Return "データベースのリストア処理に失敗しました" + vbCrLf + ex.Message
                 Catch exc As Exception
                     Dim db_map_error = "データベースのリストア処理に失敗しました" + vbCrLf
                     db_map_error += ex.Message + vbCrLf
