@@ -27,7 +27,7 @@ Partial Public Class Form1
             Dim mLog As New Log()
 
             'ワーカー例外チェック
-            If (Not e.Error Is Nothing) Or Not IsNothing(e.Result) Then
+            If (Not e.Error Is Nothing) OrElse (Not e.Cancelled AndAlso Not IsNothing(e.Result)) Then
                 ' エラー時の処理
                 If MsgBox("リストアが完了できませんでした。", MsgBoxStyle.Exclamation, "お客様情報管理ソフト-インポートツール") = MsgBoxResult.Ok Then
                     '進捗の初期化
@@ -101,7 +101,7 @@ Partial Public Class Form1
         Try
             ' A non-Nothing Result means the import stopped early. Only the bar is reset and no
             ' message is shown here, and an error result likewise shows nothing.
-            If Not IsNothing(e.Result) Then
+            If e.Error Is Nothing AndAlso Not e.Cancelled AndAlso Not IsNothing(e.Result) Then
                 '処理を中止した旨を表示
                 Me.PbImport.Value = 0
             ElseIf Not e.Error Is Nothing Then
@@ -315,13 +315,13 @@ Partial Public Class Form1
                 'ジャーナルを削除しました。と、ダイアログ表示
                 If MsgBox("ジャーナルを削除しました。", MsgBoxStyle.Information, "お客様情報管理ソフト-インポートツール") = MsgBoxResult.Ok Then
                     '進捗の初期化
-                    Me.PrgInit.Value = 0
+                    Me.PrgDelJarnal.Value = 0
                 End If
 
             Else
                 If MsgBox("ジャーナルを削除できませんでした。", MsgBoxStyle.Information, "お客様情報管理ソフト-インポートツール") = MsgBoxResult.Ok Then
                     '進捗の初期化
-                    Me.PrgInit.Value = 0
+                    Me.PrgDelJarnal.Value = 0
 
                 End If
 
@@ -480,13 +480,25 @@ Partial Public Class Form1
         Dim i2 As Integer
         Dim iAllCount As Integer = 0
         Dim mMgr As New Util
+        '画面の値はUIスレッドで取得する
+        Dim output_path As String = ""
+        Dim instance_name As String = ""
+        Dim getInput As MethodInvoker = Sub()
+                                            output_path = Me.txt_csv_output_path.Text
+                                            instance_name = Me.txtInstance.Text
+                                        End Sub
+        If Me.InvokeRequired Then
+            Me.Invoke(getInput)
+        Else
+            getInput()
+        End If
         ' Files go to a subfolder named by today's date, as in <chosen folder>\yyyyMMdd. Two
         ' exports on the same day write into the same folder.
-        Dim save_dir As String = Path.Combine(Me.txt_csv_output_path.Text, Now.ToString("yyyyMMdd"))
+        Dim save_dir As String = Path.Combine(output_path, Now.ToString("yyyyMMdd"))
 
 
         '基本クエリの設定
-        Dim query As New BaseQuery("garribex_db", Me.txtInstance.Text, mMgr.GetPassword, "")
+        Dim query As New BaseQuery("garribex_db", instance_name, mMgr.GetPassword, "")
         Dim query_base As BaseQuery = query
         '出力ディレクトリが存在していない場合、作成する
         Try
@@ -540,14 +552,14 @@ Partial Public Class Form1
             ' The same report of 100 is sent on failure so the export controls are unlocked even
             ' when a table fails part way.
             worker.ReportProgress(100)
-            MsgBox(ex.Message, MsgBoxStyle.Information, "お客様情報管理ソフト-インポートツール")
+            Throw
         Finally
             ' Close runs on both the success and the failure path, including when the folder could
             ' not be created.
             query_base.Close()
         End Try
-        ' Errors are caught and shown inside this function and the result is always 0. The
-        ' completed handler therefore gets no error from this body.
+        ' Errors are rethrown, so the completed handler receives and shows them in e.Error. The
+        ' result is 0 on success.
         Return 0
     End Function
 
@@ -597,7 +609,7 @@ Partial Public Class Form1
             End If
         Else
             ' This reports completion whenever no worker error came back, because AllCsvExport
-            ' handles its own errors.
+            ' rethrows its errors.
             Me.pb_all_export.Value = 100
             '登録完了した旨を表示
             If MsgBox("CSVファイルへエクスポートが完了しました。", MsgBoxStyle.Information, "お客様情報管理ソフト-インポートツール") = MsgBoxResult.Ok Then
@@ -736,7 +748,7 @@ Partial Public Class Form1
         Dim g As Graphics = e.Graphics
         ' This fills each tab rectangle with blue and draws no text. It is raised only when the
         ' tab control's DrawMode is an owner-draw mode.
-        g.FillRectangle(New SolidBrush(Color.Blue), e.Bounds)
+        g.FillRectangle(System.Drawing.Brushes.Blue, e.Bounds)
     End Sub
 
     Private Sub Label18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label18.Click
