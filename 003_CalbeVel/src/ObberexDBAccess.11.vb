@@ -80,7 +80,7 @@ Partial Public Class ObberexDBAccess
         Dim ds As DataSet
         Dim sql As String
         Dim u As New Util
-        sql = " SELECT * FROM TBL_CUSTOMER WHERE PHONE='" + phone + "' AND NAME = '" & u.CheckTextEscape(customer_name).ToString.Trim(Chr(34)) & "'"
+        sql = " SELECT * FROM TBL_CUSTOMER WHERE PHONE='" & u.CheckTextEscape(phone) & "' AND NAME = '" & u.CheckTextEscape(customer_name).ToString.Trim(Chr(34)) & "'"
         ds = New DataSet
         sqlCn.SelectSql(sql, ds)
         If ds.Tables(0).Rows.Count > 0 Then
@@ -145,7 +145,8 @@ Partial Public Class ObberexDBAccess
         Dim sql As String
         Dim ds As DataSet
 
-        sql = "SELECT * FROM TBL_MST_PERSON where NAME='" & name & "'"
+        Dim u As New Util
+        sql = "SELECT * FROM TBL_MST_PERSON where NAME='" & u.CheckTextEscape(name) & "'"
         ds = New DataSet
         'データアクセス処理
         sqlCn.SelectSql(sql, ds)
@@ -167,7 +168,8 @@ Partial Public Class ObberexDBAccess
         Dim sql As String
         Dim ds As DataSet
 
-        sql = "SELECT * FROM TBL_MST_GROUP where GROUP_NAME='" & name & "'"
+        Dim u As New Util
+        sql = "SELECT * FROM TBL_MST_GROUP where GROUP_NAME='" & u.CheckTextEscape(name) & "'"
         ds = New DataSet
         'データアクセス処理
         sqlCn.SelectSql(sql, ds)
