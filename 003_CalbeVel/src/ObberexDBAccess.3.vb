@@ -79,7 +79,7 @@ Partial Public Class ObberexDBAccess
                             keyMap(csvKey) = keyMap(csvKey) & "|" & (idx + 1).ToString
                         End If
                         '電話番号+名前が顧客マスタにて重複している場合
-                        sqlText = " SELECT CUSTOMER_CD FROM TBL_CUSTOMER WHERE PHONE='" & tel & "' AND NAME = '" & nm & "'"
+                        sqlText = " SELECT CUSTOMER_CD FROM TBL_CUSTOMER WHERE PHONE='" & util.CheckTextEscape(tel) & "' AND NAME = '" & util.CheckTextEscape(nm) & "'"
                         ds = New DataSet
                         sqlCn.SelectSql(sqlText, ds)
                         If ds.Tables(0).Rows.Count > 1 Then
