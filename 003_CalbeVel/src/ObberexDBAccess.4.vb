@@ -445,7 +445,7 @@ Partial Public Class ObberexDBAccess
                             Dim marginRate As String = "0"                  '粗利率
                             margin = (CInt(est_money) - CInt(cost_money)).ToString
 
-                            If margin <> "0" Then
+                            If margin <> "0" AndAlso CDbl(est_money) <> 0 Then
                                 marginRate = (objUtil.ToRoundDown(CDbl(margin) / CDbl(est_money), 3) * 100).ToString
                             End If
 
@@ -638,7 +638,7 @@ Partial Public Class ObberexDBAccess
                         Dim marginRate As String = "0"                  '粗利率
                         margin = (CInt(est_money) - CInt(cost_money)).ToString
 
-                        If margin <> "0" Then
+                        If margin <> "0" AndAlso CDbl(est_money) <> 0 Then
                             marginRate = (objUtil.ToRoundDown(CDbl(margin) / CDbl(est_money), 3) * 100).ToString
                         End If
 
