@@ -404,7 +404,7 @@ Partial Public Class ObberexDBAccess
 
                         sqlCn.ExecSql(sb.ToString())
 
-                        checkPersonAndGroupExist(sqlCn, u.CheckTextEscape(csvRecords(i)(18)).Trim(""""c), u.CheckTextEscape(csvRecords(i)(19)).Trim(""""c), personCd, personCd)
+                        checkPersonAndGroupExist(sqlCn, u.CheckTextEscape(csvRecords(i)(18)).Trim(""""c), u.CheckTextEscape(csvRecords(i)(19)).Trim(""""c), personCd, personGroupCd)
                         sb = New StringBuilder()
                         sb.Append(" UPDATE TBL_ESTIMATE ")
                         sb.Append(" SET ")
@@ -578,6 +578,7 @@ Partial Public Class ObberexDBAccess
                         End If
 
                         strLastOrderMoney = u.CheckTextEscape(csvRecords(i)(40).ToString.Trim(""""c))
+                        insertGrossMargin = (strLastOrderMoney <> "")
 
                         If strLastOrderMoney <> "" Then
                             sb.Append(", LAST_ORDER_MONEY = '" & strLastOrderMoney & "'")
@@ -587,6 +588,7 @@ Partial Public Class ObberexDBAccess
                         End If
 
                         strCost = u.CheckTextEscape(csvRecords(i)(41).ToString.Trim(""""c))
+                        insertGrossMargin = insertGrossMargin And (strCost <> "")
 
                         If strCost <> "" Then
                             sb.Append(", COST = '" & strCost & "'")
@@ -605,7 +607,7 @@ Partial Public Class ObberexDBAccess
                             strGrossMarginRate = calc.ToString
                         End If
 
-                        If (strLastOrderMoney <> "") And (strCost <> "") Then
+                        If insertGrossMargin Then
                             sb.Append(", GROSS_MARGIN_MONEY = '" & strGrossMargin & "' ")
                             sb.Append(", GROSS_MARGIN_RATE = '" & strGrossMarginRate & "'")
                         Else
