@@ -448,7 +448,7 @@ Partial Public Class ObberexDBAccess
                         Dim grossMargin As String = ""
                         Dim grossMarginRate As String = "0"
                         grossMargin = CStr(CInt(estimateMoney) - CInt(cost))
-                        If grossMargin <> "0" Then
+                        If grossMargin <> "0" AndAlso CInt(estimateMoney) <> 0 Then
                             grossMarginRate = (oUtil.ToRoundDown((grossMargin / estimateMoney), 3) * 100).ToString
                         End If
 
@@ -643,7 +643,7 @@ Partial Public Class ObberexDBAccess
                     Dim grossMargin As String = ""
                     Dim grossMarginRate As String = "0"
                     grossMargin = CStr(CInt(estimateMoney) - CInt(cost))
-                    If grossMargin <> "0" Then
+                    If grossMargin <> "0" AndAlso CInt(estimateMoney) <> 0 Then
                         grossMarginRate = (oUtil.ToRoundDown((grossMargin / estimateMoney), 3) * 100).ToString
                     End If
 
