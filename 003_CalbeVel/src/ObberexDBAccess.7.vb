@@ -70,6 +70,7 @@ Partial Public Class ObberexDBAccess
             '項目数チェックエラーの場合の処理
             If csvRecords(ii).Length <> DefForImportCsv.eColumns.TBL_APPLIANCE Then
                 objLog.writeLog(dirPath, "●器具情報：CSVファイルは正しくありません。登録をスキップしました。[" & (ii + 1).ToString & "](" & TimeString & ")")
+                delCsvKey.Add(CStr(ii + 1))
                 Continue For
             End If
             'CSVファイルのバリデーションチェック
@@ -78,6 +79,7 @@ Partial Public Class ObberexDBAccess
             errUtil.CheckLengthAppliance(csvRecords(ii), objLog, dirPath, ii, bl8)
             errUtil.CheckFormatAppliance(csvRecords(ii), objLog, dirPath, ii, bl8)
             If bl8 = False Then
+                delCsvKey.Add(CStr(ii + 1))
                 Continue For
             End If
             If import_proc_type = PROC_TYPE_SCHEDULE Then
