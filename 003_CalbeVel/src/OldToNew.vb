@@ -1798,7 +1798,7 @@ Public Class OldToNew
             selstr = "SELECT MAX(SEQ) as MAX FROM TBL_NAME WHERE NAME='" & u.CheckTextEscape(div) & "'"
             wds = New DataSet
             sqlCn.SelectSql(selstr, wds)
-            tmp = Left(wds.Tables(0).Rows(0)("MAX"), 2)
+            tmp = Left(u.ConvertNullToString(wds.Tables(0).Rows(0), "MAX"), 2)
             seq = tmp & "01"
         End If
         Return seq
