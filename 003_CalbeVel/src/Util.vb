@@ -6,11 +6,12 @@ Public Class Util
         If Not IO.File.Exists("tcmsdata") Then _
             Throw New ApplicationException("パスワードがありません。")
 
-        Dim myFile As New IO.StreamReader("tcmsdata", System.Text.Encoding.Unicode)
+        Using myFile As New IO.StreamReader("tcmsdata", System.Text.Encoding.Unicode)
 
-        Dim xPass As String = myFile.ReadLine
+            Dim xPass As String = myFile.ReadLine
 
-        Return xPass
+            Return xPass
+        End Using
     End Function
     ''' <summary>
     ''' 指定された桁で切り捨てを行う
