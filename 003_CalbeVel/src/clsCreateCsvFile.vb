@@ -60,6 +60,7 @@ Public Class clsCreateCsvFile
             ' With append set to False, an existing file of the same name in the output folder
             ' is overwritten, not extended.
             objWriter = New StreamWriter(csv_file_full_path, False, e)
+            Try
 
             ' Titles are passed with an empty column name, so none of the placeholder rules in
             ' getWriteString apply to them. Each title is still wrapped in double quotes.
@@ -105,7 +106,9 @@ Public Class clsCreateCsvFile
             Next
             ' Closing here flushes the CSV to disk before the logo or folder copies start, so
             ' the file is complete even if a later step throws.
-            objWriter.Close()
+            Finally
+                objWriter.Close()
+            End Try
 
             'ロゴファイル(自社マスタ)コピー
             If proc_type = "chk_tbl_mst_company" Then
@@ -748,7 +751,7 @@ Public Class clsCreateCsvFile
                 sql = " SELECT "
                 sql = sql & " B.NAME, "
                 sql = sql & " B.PHONE, "
-                sql = sql & " C.PHONE AS Expr1, "
+                sql = sql & " C.PHONE AS HOUSE_PHONE, "
                 sql = sql & " D.CONSTRUCTION_NAME, "
                 sql = sql & " E.INPUT_DATE, "
                 sql = sql & " E.MEMO, "
