@@ -45,9 +45,11 @@ Partial Public Class Custom
             Dim currentAssembly As Assembly = Assembly.GetExecutingAssembly
             ' The resource name is the assembly name plus the file name, so "sql1.txt" in an
             ' assembly named A is looked up as "A.sql1.txt".
-            Dim stream As IO.Stream = currentAssembly.GetManifestResourceStream(String.Format("{0}.{1}", currentAssembly.GetName.Name, Name))
-            Dim streamReader As New IO.StreamReader(stream)
-            Return streamReader.ReadToEnd
+            Using stream As IO.Stream = currentAssembly.GetManifestResourceStream(String.Format("{0}.{1}", currentAssembly.GetName.Name, Name))
+                Using streamReader As New IO.StreamReader(stream)
+                    Return streamReader.ReadToEnd
+                End Using
+            End Using
         Catch ex As Exception
             Throw ex
         End Try
@@ -60,8 +62,8 @@ Partial Public Class Custom
         masterConnection.ConnectionString = MASTER_CONN_STRING
         With sqlCommand
             .Connection.Open()
-            .Connection.ChangeDatabase(DatabaseName)
             Try
+                .Connection.ChangeDatabase(DatabaseName)
                 .ExecuteNonQuery()
             Finally
                 ' Closing in Finally lets the next call reopen this shared connection even if the
@@ -76,8 +78,8 @@ Partial Public Class Custom
         sqlConnection1.ConnectionString = OBBEREX_CONN_STRING
         With sqlCommand
             .Connection.Open()
-            .Connection.ChangeDatabase(DatabaseName)
             Try
+                .Connection.ChangeDatabase(DatabaseName)
                 .ExecuteNonQuery()
             Finally
                 .Connection.Close()

@@ -979,8 +979,8 @@ Public Class Custom
         ' ConnectionString is assigned before opening because the command only holds a reference
         ' to sqlConnection1. Errors propagate up to Install, which fails the installation.
         command.Connection.Open()
-        command.Connection.ChangeDatabase(DatabaseName)
         Try
+            command.Connection.ChangeDatabase(DatabaseName)
             command.ExecuteNonQuery()
         Catch ex As Exception
             Throw ex
@@ -1113,8 +1113,8 @@ Public Class Custom
         ' Uses Windows authentication, not the garribex login.
         masterConnection.ConnectionString = Custom.MASTER_CONN_STRING
         command.Connection.Open()
-        command.Connection.ChangeDatabase(DatabaseName)
         Try
+            command.Connection.ChangeDatabase(DatabaseName)
             command.ExecuteNonQuery()
         Finally
             command.Connection.Close()
