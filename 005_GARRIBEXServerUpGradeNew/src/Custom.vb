@@ -1133,8 +1133,9 @@ Public Class Custom
             ' The resource name is the assembly name, a dot, then the file name. If no such
             ' resource exists, the stream is Nothing and the StreamReader constructor throws.
             Dim stream As IO.Stream = assembly.GetManifestResourceStream(assembly.GetName().Name + "." + Name)
-            Dim reader As New IO.StreamReader(stream)
-            Return reader.ReadToEnd()
+            Using reader As New IO.StreamReader(stream)
+                Return reader.ReadToEnd()
+            End Using
         Catch ex As Exception
             Throw ex
         End Try
@@ -1157,7 +1158,6 @@ Public Class Custom
                 ' When index 0 yields this product code, a second lookup at index 1 replaces sb.
                 ' If that lookup fails, the step stops.
                 If sb.ToString = "{9A929CF8-592E-4149-98A6-D7275ECF5123}" Then
-                    code = ""
                     ret = MsiEnumRelatedProducts(code, 0, 1, sb)                                                        ' 成りすましプロダクトIDの取得
                     If ret <> 0 Then
                         Return
@@ -1219,6 +1219,9 @@ Public Class Custom
             ' The value is set to "1" before the script starts, so its first poll lets the
             ' uninstall go ahead about 3 seconds after launch.
             sarGARRIBEX.SetValue("Upgrade", "1")
+            sarGARRIBEX.Close()
+            sarOBBEREX.Close()
+            sarSW.Close()
             Dim psi As New ProcessStartInfo(filePath)
             ' With the .NET Framework defaults, the shell opens the .vbs through its file
             ' association. This call returns without waiting for the script.
