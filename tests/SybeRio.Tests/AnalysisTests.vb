@@ -427,6 +427,18 @@ Public Class AnalysisTests
         main.Dispose()
     End Sub
 
+    ''' <summary>Booked and provisional sales of the same amount in one month are both counted.</summary>
+    <Fact>
+    Public Sub MonthlySales_BookedEqualToProvisional_BothCounted()
+        Exec("DELETE FROM TBL_BUSINESS WHERE BUSINESS_CD = 9819")
+        Exec("INSERT INTO TBL_BUSINESS (BUSINESS_CD, CUSTOMER_CD, HOUSE_CD, STATUS, RECEPTIONIST_DATE, SALESMAN_CD, SALESMAN_NAME, RANK) VALUES (9819, ?, 1, 3, ?, ?, ?, 'B')",
+             CUS1, #1/10/2030#, PERSON, SALESMAN)
+        Exec("INSERT INTO TBL_ORDER (BUSINESS_CD, ORDER_DATE, LAST_ORDER_MONEY) VALUES (9819, ?, 600000)", #2/10/2030#)
+        AddProvisional(9819, "分析十郎", "分析塀", #2/5/2030#, #3/1/2030#)
+        Dim t = mdl_businessSQL.selectMonthlyOrderMoneyEx("2030", "02", "2030", "02").Tables(0)
+        Assert.Equal(1200000D, CDec(t.Rows(0)("money")))
+    End Sub
+
     <Fact>
     Public Sub AnalysisScreen_ReversedPeriodOrNoSalesman_SaysSoAndWritesNothing()
         Dim main = StartMainWindow()
