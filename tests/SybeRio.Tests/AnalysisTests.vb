@@ -439,6 +439,14 @@ Public Class AnalysisTests
         Assert.Equal(1200000D, CDec(t.Rows(0)("money")))
     End Sub
 
+    ''' <summary>A salesman with a target but no orders in the period still shows his target.</summary>
+    <Fact>
+    Public Sub SalesByPerson_TargetWithoutOrders_ShowsTarget()
+        Exec("INSERT INTO TBL_MST_PERSONS_TARGET (GROUP_CD, PERSON_CD, TARGET_YEAR, SALES_5) VALUES (1, ?, 2026, 500000)", PERSON)
+        Dim row = mdl_businessSQL.selectPersonOrderMoney("2026", "05", "2026", "05").Tables(0).Select("NAME = '" & SALESMAN & "'")(0)
+        Assert.Equal({500000D, 0D}, {CDec(row(1)), CDec(row(2))})
+    End Sub
+
     <Fact>
     Public Sub AnalysisScreen_ReversedPeriodOrNoSalesman_SaysSoAndWritesNothing()
         Dim main = StartMainWindow()
