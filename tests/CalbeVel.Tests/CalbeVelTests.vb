@@ -169,6 +169,18 @@ Public Class CalbeVelTests
     End Sub
 
     <Fact>
+    Public Sub Export_MemoHousePhoneStoredAsDoubleDash_IsWrittenEmpty()
+        ImportAllLayouts()
+        ' an empty phone as SybeRio stores it
+        Dim q As New BaseQuery("garribex_db", form.txtInstance.Text, New Util().GetPassword())
+        q.Open()
+        q.ExecSql("UPDATE TBL_HOUSE SET PHONE = '--'")
+        q.Close()
+        Dim memo As String() = IO.File.ReadAllLines(Path.Combine(ExportAll(Path.Combine(work, "out")), "商談メモ情報.csv"), Sjis)
+        Assert.Equal(R("山田太郎", "03-1234-5678", "", "外壁塗装"), String.Join(",", memo(1).Split(","c).Take(4)))
+    End Sub
+
+    <Fact>
     Public Sub BackupThenRestore_BringsBackTheBackedUpDatabase()
         Import("rb_tbl_mst_group", WriteCsv("g1", {R("営業部")}))
         form.txtSaveDist.Text = work
