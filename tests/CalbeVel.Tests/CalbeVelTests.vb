@@ -251,4 +251,12 @@ Public Class CalbeVelTests
         Assert.False(ok)
         Assert.Equal(4, LogText().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length)
     End Sub
+
+    <Fact>
+    Public Sub Import_OverwriteOfARankKeepsItsDisplayOrder()
+        ' the initialised database holds ranks A to D with display order 1 to 4
+        Assert.Equal(1, Import("rb_tbl_mst_rank", WriteCsv("r", {R("4", "", "B", "優良", "2")}), "2"))
+        Assert.Equal("優良", Scalar("SELECT EXPLANATION FROM TBL_MST_RANK WHERE RANK_NAME = 'B'"))
+        Assert.Equal(2, Scalar("SELECT ORD FROM TBL_MST_RANK WHERE RANK_NAME = 'B'"))
+    End Sub
 End Class
