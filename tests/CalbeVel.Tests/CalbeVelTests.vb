@@ -259,4 +259,13 @@ Public Class CalbeVelTests
         Assert.Equal("優良", Scalar("SELECT EXPLANATION FROM TBL_MST_RANK WHERE RANK_NAME = 'B'"))
         Assert.Equal(2, Scalar("SELECT ORD FROM TBL_MST_RANK WHERE RANK_NAME = 'B'"))
     End Sub
+
+    <Fact>
+    Public Sub Import_InquiryWithZeroEstimateIsRegistered()
+        Import("rb_cus_house", WriteCsv("h", Layouts.First(Function(l) l(0) = "rb_cus_house")(2)))
+        Dim f As String() = Biz.ToArray()
+        f(22) = "0"
+        Assert.Equal(1, Import("rb_tbl_business1", WriteCsv("b", {R(f)})))
+        Assert.Equal(0.0, CDbl(Scalar("SELECT GROSS_MARGIN_RATE FROM TBL_ESTIMATE")))
+    End Sub
 End Class
