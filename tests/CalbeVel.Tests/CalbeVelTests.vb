@@ -268,4 +268,15 @@ Public Class CalbeVelTests
         Assert.Equal(1, Import("rb_tbl_business1", WriteCsv("b", {R(f)})))
         Assert.Equal(0.0, CDbl(Scalar("SELECT GROSS_MARGIN_RATE FROM TBL_ESTIMATE")))
     End Sub
+
+    <Fact>
+    Public Sub Import_ApplianceRowWithTooFewColumnsIsSkipped()
+        Dim l As Object() = Layouts.First(Function(x) x(0) = "rb_tbl_business2")
+        Import("rb_cus_house", WriteCsv("h", Layouts.First(Function(x) x(0) = "rb_cus_house")(2)))
+        Import(l(0), WriteCsv("o", l(2)))
+        Dim row As String = Layouts.First(Function(x) x(0) = "rb_tbl_appliance")(2)(0)
+        Assert.Equal(1, Import("rb_tbl_appliance", WriteCsv("a", {R("山田太郎", "03-1234-5678", "03-1234-0001", "浴室改修"), row})))
+        Assert.Contains("[1]", LogText())
+        Assert.Equal(1, Scalar("SELECT COUNT(*) FROM TBL_APPLIANCE"))
+    End Sub
 End Class
