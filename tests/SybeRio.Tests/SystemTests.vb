@@ -360,6 +360,31 @@ Public Class SystemTests
     End Sub
 
     <Fact>
+    Public Sub CustomerAttributeWithApostropheIsASearchItem()
+        Dim main = SysStart()
+        Dim old = Query("SELECT ATTRIBUTE_NAME FROM TBL_MST_ATTRIBUTE WHERE ATTRIBUTE_KEY='3'").Rows(0)(0).ToString()
+        Try
+            SysOpen(main, Function(m) m.btn_rank)
+            main.frmRankManager.btn_edit3.PerformClick()
+            main.frmRankManager.txt_attribute3.Text = "SYS5's"
+            main.frmRankManager.btn_modify3.PerformClick()
+            ' the conditional search offers the attribute and shows its input
+            Using answer As New ModalAnswerer()
+                main.Event_検索メニューへ()
+                main.MdiChildren.OfType(Of frm_SearchMenu)().First().Button2.PerformClick()
+                Dim sc = main.frmSearchCondition
+                sc.cmb_Common1.SelectedItem = "SYS5's"
+                GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(sc.cmb_Common1, {EventArgs.Empty})
+                Assert.True(sc.cmb_attribute2_1.Visible)
+            End Using
+        Finally
+            Call New clsSQL().SQLExec("UPDATE TBL_MST_ATTRIBUTE SET ATTRIBUTE_NAME='" & old & "' WHERE ATTRIBUTE_KEY='3'")
+            SysEnd(main)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub NameMasterAddsNameAndSecondName()
         Dim main = SysStart()
         Try
