@@ -485,6 +485,8 @@ Public Class SystemTests
             okinawa.Checked = True
             Using answer As New ModalAnswerer()
                 frm.btn_delete.PerformClick()
+                ' a delete that worked (-1 from the library) shows no error
+                Assert.DoesNotContain("住所・郵便番号削除エラー", answer.Messages)
             End Using
             Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_ADDRESS WHERE TODOUFUKEN='沖縄県'"))
             Assert.False(okinawa.Enabled)
