@@ -3,6 +3,7 @@ Imports System.Text.Encoding
 Imports System.Text
 
 Public Class zip_code_search
+    Implements IDisposable
 
     ''SQL Executor
     Private cSql As clsSQLEX
@@ -113,7 +114,10 @@ Public Class zip_code_search
             If i = 0 Then
                 ' Deleting inside the transaction keeps the old rows unless the commit runs.
                 sql = "DELETE TBL_MST_ADDRESS WHERE TODOUFUKEN='" & escapeSql(OMT.都道府県) & "'"
-                cSql.SQLExec(sql)
+                If cSql.SQLExec(sql) = False Then
+                    cSql.RollbackTransaction()
+                    Return False
+                End If
             End If
             sql = "INSERT INTO TBL_MST_ADDRESS (ZIP_CODE,TODOUFUKEN,SIKUCYOUSON,CHIMEI) VALUES("
             sql &= "'" & escapeSql(OMT.郵便番号) & "'" & ",'" & escapeSql(OMT.都道府県) & "','" & escapeSql(OMT.市区町村) & "','" & escapeSql(OMT.地名) & "'"
@@ -177,5 +181,9 @@ Public Class zip_code_search
             Return RETURN_ERR_DB
         End Try
     End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        cSql.Dispose()
+    End Sub
 
 End Class

@@ -169,6 +169,18 @@ Public Class CalbeVelTests
     End Sub
 
     <Fact>
+    Public Sub Export_MemoHousePhoneStoredAsDoubleDash_IsWrittenEmpty()
+        ImportAllLayouts()
+        ' an empty phone as SybeRio stores it
+        Dim q As New BaseQuery("garribex_db", form.txtInstance.Text, New Util().GetPassword())
+        q.Open()
+        q.ExecSql("UPDATE TBL_HOUSE SET PHONE = '--'")
+        q.Close()
+        Dim memo As String() = IO.File.ReadAllLines(Path.Combine(ExportAll(Path.Combine(work, "out")), "商談メモ情報.csv"), Sjis)
+        Assert.Equal(R("山田太郎", "03-1234-5678", "", "外壁塗装"), String.Join(",", memo(1).Split(","c).Take(4)))
+    End Sub
+
+    <Fact>
     Public Sub BackupThenRestore_BringsBackTheBackedUpDatabase()
         Import("rb_tbl_mst_group", WriteCsv("g1", {R("営業部")}))
         form.txtSaveDist.Text = work
@@ -238,5 +250,33 @@ Public Class CalbeVelTests
         c.CheckFormatCustomerHouse(row, New Log(), work, 0, ok)
         Assert.False(ok)
         Assert.Equal(4, LogText().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length)
+    End Sub
+
+    <Fact>
+    Public Sub Import_OverwriteOfARankKeepsItsDisplayOrder()
+        ' the initialised database holds ranks A to D with display order 1 to 4
+        Assert.Equal(1, Import("rb_tbl_mst_rank", WriteCsv("r", {R("4", "", "B", "優良", "2")}), "2"))
+        Assert.Equal("優良", Scalar("SELECT EXPLANATION FROM TBL_MST_RANK WHERE RANK_NAME = 'B'"))
+        Assert.Equal(2, Scalar("SELECT ORD FROM TBL_MST_RANK WHERE RANK_NAME = 'B'"))
+    End Sub
+
+    <Fact>
+    Public Sub Import_InquiryWithZeroEstimateIsRegistered()
+        Import("rb_cus_house", WriteCsv("h", Layouts.First(Function(l) l(0) = "rb_cus_house")(2)))
+        Dim f As String() = Biz.ToArray()
+        f(22) = "0"
+        Assert.Equal(1, Import("rb_tbl_business1", WriteCsv("b", {R(f)})))
+        Assert.Equal(0.0, CDbl(Scalar("SELECT GROSS_MARGIN_RATE FROM TBL_ESTIMATE")))
+    End Sub
+
+    <Fact>
+    Public Sub Import_ApplianceRowWithTooFewColumnsIsSkipped()
+        Dim l As Object() = Layouts.First(Function(x) x(0) = "rb_tbl_business2")
+        Import("rb_cus_house", WriteCsv("h", Layouts.First(Function(x) x(0) = "rb_cus_house")(2)))
+        Import(l(0), WriteCsv("o", l(2)))
+        Dim row As String = Layouts.First(Function(x) x(0) = "rb_tbl_appliance")(2)(0)
+        Assert.Equal(1, Import("rb_tbl_appliance", WriteCsv("a", {R("山田太郎", "03-1234-5678", "03-1234-0001", "浴室改修"), row})))
+        Assert.Contains("[1]", LogText())
+        Assert.Equal(1, Scalar("SELECT COUNT(*) FROM TBL_APPLIANCE"))
     End Sub
 End Class
