@@ -1,7 +1,7 @@
 Partial Public Class frm_search_condition
     Inherits System.Windows.Forms.Form
 
-#Region "検索条件設定：工事🐟"
+#Region "検索条件設定：工事"
 
     ''' <summary>
     ''' 検索条件設定処理（工事）
