@@ -8,7 +8,6 @@ Partial Public Class frm_search_condition
     ''' <param name="itemNumber">項目番号</param>
     Private Sub setCustomerItems(ByVal itemNumber As Integer, ByVal selectindex As Integer)
         Dim condCombo As ComboBox
-        Dim autide_int As Integer
 
         ' Any exception in this routine is logged, shown as message 90001, and then End stops the
         ' whole application, not just this screen.
@@ -292,7 +291,6 @@ Partial Public Class frm_search_condition
                 'フリー属性
 
                 Dim attributeNm As String
-                Dim idxAAA As Integer
                 Dim idxBBB As Integer
 
                 attributeNm = grp_customer.Controls("cmb_Common" & itemNumber).Text
