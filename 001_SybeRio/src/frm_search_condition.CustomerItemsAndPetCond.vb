@@ -291,15 +291,15 @@ Partial Public Class frm_search_condition
                 'フリー属性
 
                 Dim attributeNm As String
-                Dim idxBBB As Integer
+                Dim attributeIndex As Integer
 
                 attributeNm = grp_customer.Controls("cmb_Common" & itemNumber).Text
                 ' The attribute's position is looked up by the name shown in cmb_Common. Only 1, 2
                 ' and 3 show an input; any other result leaves the row with no visible input.
-                idxBBB = mdl_systemSQL.selectCustomerAttributeIndexByAttributeName(attributeNm)
+                attributeIndex = mdl_systemSQL.selectCustomerAttributeIndexByAttributeName(attributeNm)
 
 
-                Select Case idxBBB
+                Select Case attributeIndex
                     Case 1
                         topP.X = 126
                         topP.Y = 16 + top
