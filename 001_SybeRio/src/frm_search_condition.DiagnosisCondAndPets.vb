@@ -17,7 +17,7 @@ Partial Public Class frm_search_condition
     Private Function setDiagnosisCond(ByVal itemNumber As Integer, ByVal selectindex As Integer, ByVal conditionindex As String, ByRef inputValue As String, ByRef searchSQL As String) As String
 
         Try
-            Dim esult As String = ""
+            Dim result As String = ""
 
             Dim strYEAR As String       '年
             Dim strMonth As String      '月
@@ -181,7 +181,7 @@ Partial Public Class frm_search_condition
 
             ' Callers get the clause and the display text through the ByRef parameters. This
             ' return is always an empty string.
-            Return esult
+            Return result
 
         Catch ex As Exception
             ' Any error is logged and shown, and End then stops the whole application, so no
