@@ -19,7 +19,7 @@ Partial Public Class frm_search_condition
         Dim phone_first3, mobile_first5, fax_first3 As String
         Dim mail_string As String
         '検索種別
-        Dim searchStub As Integer
+        Dim searchType As Integer
         '誕生日　年
         Dim strBirthYear As String
         '誕生日　月
@@ -291,10 +291,10 @@ Partial Public Class frm_search_condition
                 strBirthMonth = grp_customer.Controls("cmb_month_" & CStr(itemNumber)).Text
                 strBirthDay = grp_customer.Controls("cmb_day_" & CStr(itemNumber)).Text
 
-                searchStub = getSearchType(strBirthYear, strBirthMonth, strBirthDay, inputValue)
+                searchType = getSearchType(strBirthYear, strBirthMonth, strBirthDay, inputValue)
                 If conditionindex = 0 Then
 
-                    Select Case searchStub
+                    Select Case searchType
                         Case 6        '「年月日」で検索する
                             searchSQL = " AND cus.BIRTHDAY = '" & Replace(inputValue, "'", "''") & "'"
                         Case 4          '「年月」で検索する
@@ -309,7 +309,7 @@ Partial Public Class frm_search_condition
                             searchSQL = " AND DAY(CUS.BIRTHDAY) = '" & CStr(CInt(inputValue)) & "' "
                     End Select
                 ElseIf conditionindex = 1 Then
-                    Select Case searchStub
+                    Select Case searchType
                         Case 6        '「年月日」で検索する
                             searchSQL = " AND cus.BIRTHDAY <> '" & Replace(inputValue, "'", "''") & "'"
                         Case 4          '「年月」で検索する
@@ -324,7 +324,7 @@ Partial Public Class frm_search_condition
                             searchSQL = " AND DAY(CUS.BIRTHDAY) <> '" & CStr(CInt(inputValue)) & "' "
                     End Select
                 ElseIf conditionindex = 2 Then
-                    Select Case searchStub
+                    Select Case searchType
                         Case 6        '「年月日」で検索する
                             searchSQL = " AND cus.BIRTHDAY < '" & Replace(inputValue, "'", "''") & "'"
                         Case 4          '「年月」で検索する
@@ -333,7 +333,7 @@ Partial Public Class frm_search_condition
                             searchSQL = " AND YEAR(CUS.BIRTHDAY) < '" & Replace(inputValue, "'", "''") & "' "
                     End Select
                 ElseIf conditionindex = 3 Then
-                    Select Case searchStub
+                    Select Case searchType
                         Case 6        '「年月日」で検索する
                             searchSQL = " AND cus.BIRTHDAY > '" & Replace(inputValue, "'", "''") & "'"
                         Case 4          '「年月」で検索する
@@ -343,7 +343,7 @@ Partial Public Class frm_search_condition
                     End Select
                 End If
 
-                Select Case searchStub
+                Select Case searchType
                     Case 6        '「年月日」で検索する
                         inputValue = strBirthYear & "年" & strBirthMonth & "月" & strBirthDay & "日"
                     Case 4          '「年月」で検索する
