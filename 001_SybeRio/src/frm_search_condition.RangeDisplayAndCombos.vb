@@ -26,7 +26,7 @@ Partial Public Class frm_search_condition
         ' Index 0 of every array is unused; the two conditions sit at 1 and 2.
         Dim ymd(2) As String
         Dim str As String
-        Dim ooi(2) As String
+        Dim dateText(2) As String
         Dim fg As Boolean
 
         str = ""
@@ -82,21 +82,21 @@ Partial Public Class frm_search_condition
             Dim DispDate2 As Integer
             ymd(1) = ""
             ymd(2) = ""
-            ooi(1) = ""
-            ooi(2) = ""
+            dateText(1) = ""
+            dateText(2) = ""
 
             '条件1のデータを所定の形に整形する
             '例： 年月日 → 2005/02/28　年月  → 2005/02/01　年 → 2005/01/01
             If con(1) <> -1 Then
-                ' A missing month or day becomes "01" only for ordering. The shown text in ooi
+                ' A missing month or day becomes "01" only for ordering. The shown text in dateText
                 ' leaves them out, so year 2005 alone orders as "2005/01/01" but shows "2005年".
                 ymd(1) = ymd(1) & item1(1) & "/"
                 ymd(1) = ymd(1) & IIf(item2(1) = "", "01", item2(1)) & "/"
                 ymd(1) = ymd(1) & IIf(item3(1) = "", "01", item3(1))
 
-                ooi(1) = ooi(1) & item1(1) & "年"
-                ooi(1) = ooi(1) & IIf(item2(1) = "", "", item2(1) & "月")
-                ooi(1) = ooi(1) & IIf(item3(1) = "", "", item3(1) & "日")
+                dateText(1) = dateText(1) & item1(1) & "年"
+                dateText(1) = dateText(1) & IIf(item2(1) = "", "", item2(1) & "月")
+                dateText(1) = dateText(1) & IIf(item3(1) = "", "", item3(1) & "日")
             End If
 
             '条件2のデータを所定の形に整形する
@@ -106,9 +106,9 @@ Partial Public Class frm_search_condition
                 ymd(2) = ymd(2) & IIf(item2(2) = "", "01", item2(2)) & "/"
                 ymd(2) = ymd(2) & IIf(item3(2) = "", "01", item3(2))
 
-                ooi(2) = ooi(2) & item1(2) & "年"
-                ooi(2) = ooi(2) & IIf(item2(2) = "", "", item2(2) & "月")
-                ooi(2) = ooi(2) & IIf(item3(2) = "", "", item3(2) & "日")
+                dateText(2) = dateText(2) & item1(2) & "年"
+                dateText(2) = dateText(2) & IIf(item2(2) = "", "", item2(2) & "月")
+                dateText(2) = dateText(2) & IIf(item3(2) = "", "", item3(2) & "日")
             End If
 
 
@@ -160,7 +160,7 @@ Partial Public Class frm_search_condition
             End If
 
             ' With a single condition, 以前 puts "～" before the date and 以降 puts it after, e.g. "～
-            ' 2005年2月" or "2005年2月 ～" after Trim. When both sides are unchosen, ooi(2) is empty
+            ' 2005年2月" or "2005年2月 ～" after Trim. When both sides are unchosen, dateText(2) is empty
             ' and the result is "".
             If con(1) = -1 Or con(2) = -1 Then
                 'いずれかのコンボが「-------」の場合
@@ -168,7 +168,7 @@ Partial Public Class frm_search_condition
                     str = str & " ～ "
                 End If
 
-                str = str & IIf(con(1) = -1, ooi(2), ooi(1))
+                str = str & IIf(con(1) = -1, dateText(2), dateText(1))
 
                 If con(DispDate1) = 3 Then
                     str = str & " ～ "
@@ -178,11 +178,11 @@ Partial Public Class frm_search_condition
                 '2つのコンボに選択項目が格納されている場合
                 If con(1) = 2 And con(2) = 2 Then
                     '2つの条件が共に「が以前」の場合
-                    str = str & " ～ " & ooi(DispDate2) & ""
+                    str = str & " ～ " & dateText(DispDate2) & ""
 
                 ElseIf con(1) = 3 And con(2) = 3 Then
                     '2つの条件が共に「が以降」の場合
-                    str = str & ooi(DispDate1) & " ～ "
+                    str = str & dateText(DispDate1) & " ～ "
 
                 Else
                     '2つの条件の「が以降」と「が以前」の組み合わせの場合
@@ -194,7 +194,7 @@ Partial Public Class frm_search_condition
                     ' With 以降 2005年 as condition 1 and 以前 2005年12月31日 as condition 2, the pieces
                     ' give "2005年 ～  ～ 2005年12月31日". The Replace turns this into "2005年 ～
                     ' 2005年12月31日".
-                    str = str & ooi(DispDate1)
+                    str = str & dateText(DispDate1)
 
                     If con(DispDate1) = 3 Then
                         '日付大 - (条件優先順位高)が以降	
@@ -209,7 +209,7 @@ Partial Public Class frm_search_condition
                     End If
 
                     '日付小 - (条件優先順位低)が以前	
-                    str = str & " " & ooi(DispDate2)
+                    str = str & " " & dateText(DispDate2)
 
                     If con(DispDate2) = 3 Then
                         '日付大より大きい
