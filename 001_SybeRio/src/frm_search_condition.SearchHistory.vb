@@ -205,19 +205,19 @@ Partial Public Class frm_search_condition
                             If NOTflg = True Then
                                 'WHERE部がNOTの時は、チェックした結果、見つかったIDリストの該当レコードを削除する。
                                 '該当顧客一覧から、除外するIDのリストを作成する。
-                                Dim aname As DataSet = select_search_condition(whereString, mCustomerIdList, False)
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, mCustomerIdList, False)
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = True Then
                                         mCustomerIdList.Remove(CStr(row("CUSTOMER_CD")))
                                     End If
                                 Next
                             Else
                                 '顧客コードリストを再取得する。
-                                Dim aname As DataSet = select_search_condition(whereString, mCustomerIdList, False)
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, mCustomerIdList, False)
                                 mCustomerIdList.Clear()
                                 '顧客コードリストの一覧から、再検索時に当てはまらないIDを
                                 '検索候補のリストから除外する。
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = False Then
                                         mCustomerIdList.Add(CStr(row("CUSTOMER_CD")))
                                     End If
@@ -229,18 +229,18 @@ Partial Public Class frm_search_condition
                             If NOTflg = True Then
                                 '全顧客コードリストを再取得した上で、除外するIDのリストを作成する。
                                 mCustomerIdList = GetAllCustomerIdList()
-                                Dim aname As DataSet = select_search_condition(whereString, Nothing, False)
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, Nothing, False)
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = True Then
                                         mCustomerIdList.Remove(CStr(row("CUSTOMER_CD")))
                                     End If
                                 Next
                             Else
                                 '顧客コードリストを再取得する。
-                                Dim aname As DataSet = select_search_condition(whereString, Nothing, False)
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, Nothing, False)
                                 '顧客コードリストの一覧から、再検索時に当てはまらないIDを
                                 '検索候補のリストから除外する。
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = False Then
                                         mCustomerIdList.Add(CStr(row("CUSTOMER_CD")))
                                     End If
@@ -284,8 +284,8 @@ Partial Public Class frm_search_condition
                         If list_jp.Length > 3 Then
                             If NOTflg = True Then
                                 Dim oldList As ArrayList = GetAllCustomerIdList()
-                                Dim aname As DataSet = select_search_condition(whereString, Nothing, False)
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, Nothing, False)
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If oldList.Contains(CStr(row("CUSTOMER_CD"))) = True Then
                                         oldList.Remove(CStr(row("CUSTOMER_CD")))
                                     End If
@@ -298,8 +298,8 @@ Partial Public Class frm_search_condition
                                 Next
 
                             Else
-                                Dim aname As DataSet = select_search_condition(whereString, Nothing, False)
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, Nothing, False)
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = False Then
                                         mCustomerIdList.Add(CStr(row("CUSTOMER_CD")))
                                     End If
@@ -309,15 +309,15 @@ Partial Public Class frm_search_condition
                         Else
                             If NOTflg = True Then
                                 mCustomerIdList = GetAllCustomerIdList()
-                                Dim aname As DataSet = select_search_condition(whereString, Nothing, False)
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, Nothing, False)
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = True Then
                                         mCustomerIdList.Remove(CStr(row("CUSTOMER_CD")))
                                     End If
                                 Next
                             Else
-                                Dim aname As DataSet = select_search_condition(whereString, Nothing, False)
-                                For Each row As DataRow In aname.Tables(0).Rows
+                                Dim dstSearchResult As DataSet = select_search_condition(whereString, Nothing, False)
+                                For Each row As DataRow In dstSearchResult.Tables(0).Rows
                                     If mCustomerIdList.Contains(CStr(row("CUSTOMER_CD"))) = False Then
                                         mCustomerIdList.Add(CStr(row("CUSTOMER_CD")))
                                     End If
