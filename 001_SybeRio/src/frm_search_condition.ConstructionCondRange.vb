@@ -133,9 +133,9 @@ Partial Public Class frm_search_condition
                 Case 3 '受注最終日付
 
                     For CheckDate = 1 To 2
-                        year = CStr(Me.grp_construction.Controls.Item("cmb_year_" & CStr(CheckDate + 50)).Text)
-                        month = CStr(Me.grp_construction.Controls.Item("cmb_month_" & CStr(CheckDate + 50)).Text)
-                        day = CStr(Me.grp_construction.Controls.Item("cmb_day_" & CStr(CheckDate + 50)).Text)
+                        year = Me.grp_construction.Controls.Item("cmb_year_" & CStr(CheckDate + 50)).Text
+                        month = Me.grp_construction.Controls.Item("cmb_month_" & CStr(CheckDate + 50)).Text
+                        day = Me.grp_construction.Controls.Item("cmb_day_" & CStr(CheckDate + 50)).Text
 
                         ' This runs for both rows even when no condition is picked. It sets
                         ' inputValue to the value the date predicates compare against.
@@ -246,9 +246,9 @@ Partial Public Class frm_search_condition
 
                     For CheckDate = 1 To 2
 
-                        year = CStr(Me.grp_construction.Controls.Item("cmb_year_" & CStr(CheckDate + 50)).Text)
-                        month = CStr(Me.grp_construction.Controls.Item("cmb_month_" & CStr(CheckDate + 50)).Text)
-                        day = CStr(Me.grp_construction.Controls.Item("cmb_day_" & CStr(CheckDate + 50)).Text)
+                        year = Me.grp_construction.Controls.Item("cmb_year_" & CStr(CheckDate + 50)).Text
+                        month = Me.grp_construction.Controls.Item("cmb_month_" & CStr(CheckDate + 50)).Text
+                        day = Me.grp_construction.Controls.Item("cmb_day_" & CStr(CheckDate + 50)).Text
 
                         searchTypeCd = getSearchType(year, month, day, inputValue)
 
