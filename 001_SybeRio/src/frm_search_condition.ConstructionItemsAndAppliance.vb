@@ -229,7 +229,7 @@ Partial Public Class frm_search_condition
                 ' This reads cmb_construction1 rather than selectindex. Subtracting 1 maps field
                 ' indexes 1, 2, 3 and 8 to cases 0, 1, 2 and 7; for example 受注日 at index 3 gives
                 ' case 2.
-                Select Case CInt(cmb_construction1.SelectedIndex) - 1
+                Select Case cmb_construction1.SelectedIndex - 1
 
                     ' mDataKbn tells the range dialog what it edits: 1 for an amount, 0 for a
                     ' date.
@@ -317,7 +317,7 @@ Partial Public Class frm_search_condition
                     '金額指定、日付指定されている場合
 
                     '選択された数値をメインフォームに転送
-                    Select Case CInt(cmb_construction1.SelectedIndex) - 1
+                    Select Case cmb_construction1.SelectedIndex - 1
                         ' The second argument to SetHiddenCombo matches mDataKbn: 1 here for
                         ' amounts, 0 for dates below.
                         Case 0, 1

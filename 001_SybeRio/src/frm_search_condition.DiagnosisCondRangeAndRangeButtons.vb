@@ -216,7 +216,7 @@ Partial Public Class frm_search_condition
         ' On cancel, the display text and hidden controls stay unchanged.
         If dlg_search_range.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim dataKbn As Integer
-            dataKbn = CType(cmb_Common1.SelectedIndex, Integer)
+            dataKbn = cmb_Common1.SelectedIndex
 
             Select Case dataKbn
                 Case 9
@@ -295,7 +295,7 @@ Partial Public Class frm_search_condition
 
         If dlg_search_range.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            searchDataIndex = CType(cmb_Family1.SelectedIndex, Integer)
+            searchDataIndex = cmb_Family1.SelectedIndex
 
             Select Case searchDataIndex
                 Case 3

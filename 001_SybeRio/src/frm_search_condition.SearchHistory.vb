@@ -65,7 +65,7 @@ Partial Public Class frm_search_condition
                 mf.frmCustomerSearch.dg_search.DataSource = ds.Tables(0)
                 mf.frmCustomerSearch.lbl_search_num.Text = ds.Tables(0).Rows.Count
             End If
-            If CInt(ds.Tables(0).Rows.Count) > 0 Then
+            If ds.Tables(0).Rows.Count > 0 Then
                 mf.frmCustomerSearch.btn_csv.Enabled = True
                 mf.frmCustomerSearch.btn_print.Enabled = True
                 mf.frmCustomerSearch.btn_check.Enabled = True
