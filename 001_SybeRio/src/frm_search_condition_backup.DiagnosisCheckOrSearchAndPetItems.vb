@@ -83,18 +83,18 @@ Partial Public Class frm_search_condition_backup
         Try
             Dim error_message As String = ""
 
-            Dim test As String
+            Dim inputText As String
 
             If selectindex = 0 Then
-                test = grp_pet.Controls("txt_pet_kind_" & itemNumber.ToString).Text
+                inputText = grp_pet.Controls("txt_pet_kind_" & itemNumber.ToString).Text
 
-                If test = "" Then
+                If inputText = "" Then
                     error_message = error_message & "種類が入力されていません。" & vbCrLf
                 End If
             ElseIf selectindex = 1 Then
-                test = grp_pet.Controls("txt_pet_memo_" & itemNumber.ToString).Text
+                inputText = grp_pet.Controls("txt_pet_memo_" & itemNumber.ToString).Text
 
-                If test = "" Then
+                If inputText = "" Then
                     error_message = error_message & "メモが入力されていません。" & vbCrLf
                 End If
             End If
