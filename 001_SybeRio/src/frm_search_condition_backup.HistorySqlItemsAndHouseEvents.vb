@@ -191,51 +191,51 @@ Partial Public Class frm_search_condition_backup
         ' for the chosen search type. The matching inputs start empty, or at today's date.
         Try
 
-            Dim ComboBox1 As ComboBox
-            Dim itemNumberStr As Integer
+            Dim cmbCondition As ComboBox
+            Dim rowOffsetY As Integer
             Dim Buttonposition As Point = New Point()
             Dim itemPosY As Integer
             '項目番号による表示位置のずれ
             If itemNumber = 1 Then
                 ' Each row is shifted down by 20 pixels, so item 3 gets Y = 16 + 40 = 56. An item
                 ' number outside 1 to 3 keeps offset 0 and lands on row 1.
-                itemNumberStr = 0
+                rowOffsetY = 0
             ElseIf itemNumber = 2 Then
-                itemNumberStr = 20
+                rowOffsetY = 20
             ElseIf itemNumber = 3 Then
-                itemNumberStr = 40
+                rowOffsetY = 40
             End If
             ' The condition list is rebuilt from scratch on each call, so the previously selected
             ' condition index is lost and reset to 0 below.
-            ComboBox1 = grp_history.Controls("cmb_history_Condition" & itemNumber)
-            ComboBox1.Items.Clear()
+            cmbCondition = grp_history.Controls("cmb_history_Condition" & itemNumber)
+            cmbCondition.Items.Clear()
 
             If selectindex = 0 Then
-                ComboBox1.Items.Add("である")
-                ComboBox1.Items.Add("でない")
-                ComboBox1.Items.Add("より前")
-                ComboBox1.Items.Add("より後")
+                cmbCondition.Items.Add("である")
+                cmbCondition.Items.Add("でない")
+                cmbCondition.Items.Add("より前")
+                cmbCondition.Items.Add("より後")
             End If
 
             If selectindex = 1 Then
-                ComboBox1.Items.Add("である")
-                ComboBox1.Items.Add("でない")
+                cmbCondition.Items.Add("である")
+                cmbCondition.Items.Add("でない")
             End If
 
             If selectindex = 2 Or selectindex = 3 Then
-                ComboBox1.Items.Add("を含む")
-                ComboBox1.Items.Add("を含まない")
-                ComboBox1.Items.Add("である")
-                ComboBox1.Items.Add("でない")
-                ComboBox1.Items.Add("で始まる")
-                ComboBox1.Items.Add("で始まらない")
-                ComboBox1.Items.Add("で終わる")
-                ComboBox1.Items.Add("で終わらない")
+                cmbCondition.Items.Add("を含む")
+                cmbCondition.Items.Add("を含まない")
+                cmbCondition.Items.Add("である")
+                cmbCondition.Items.Add("でない")
+                cmbCondition.Items.Add("で始まる")
+                cmbCondition.Items.Add("で始まらない")
+                cmbCondition.Items.Add("で終わる")
+                cmbCondition.Items.Add("で終わらない")
             End If
 
             ' Each branch above adds at least two items. Any other selectindex leaves the list
             ' empty, and this line then throws and ends the application.
-            ComboBox1.SelectedIndex = 0
+            cmbCondition.SelectedIndex = 0
 
             setHistoryItemVisible(itemNumber, False)
 
@@ -243,14 +243,14 @@ Partial Public Class frm_search_condition_backup
                 '経過履歴の場合
 
                 Buttonposition.X = 126
-                Buttonposition.Y = 16 + itemNumberStr
+                Buttonposition.Y = 16 + rowOffsetY
                 grp_history.Controls("cmb_history_year_" & itemNumber).Location = Buttonposition
                 ' The date inputs default to today, so the check in checkHistory passes without
                 ' any edit.
                 grp_history.Controls("cmb_history_year_" & itemNumber).Text = Now.Year
                 grp_history.Controls("cmb_history_year_" & itemNumber).Visible = True
 
-                itemPosY = 16 + itemNumberStr
+                itemPosY = 16 + rowOffsetY
 
                 Buttonposition.X = 178
                 Buttonposition.Y = itemPosY
@@ -283,7 +283,7 @@ Partial Public Class frm_search_condition_backup
                 '販促種類の場合
 
                 Buttonposition.X = 126
-                Buttonposition.Y = 16 + itemNumberStr
+                Buttonposition.Y = 16 + rowOffsetY
                 grp_history.Controls("cmb_histoy_kind_" & itemNumber).Location = Buttonposition
                 grp_history.Controls("cmb_histoy_kind_" & itemNumber).Text = ""
                 grp_history.Controls("cmb_histoy_kind_" & itemNumber).Visible = True
@@ -292,7 +292,7 @@ Partial Public Class frm_search_condition_backup
                 '件名の場合
 
                 Buttonposition.X = 126
-                Buttonposition.Y = 16 + itemNumberStr
+                Buttonposition.Y = 16 + rowOffsetY
                 grp_history.Controls("txt_history_subject_" & itemNumber).Location = Buttonposition
                 grp_history.Controls("txt_history_subject_" & itemNumber).Text = ""
                 grp_history.Controls("txt_history_subject_" & itemNumber).Visible = True
@@ -301,7 +301,7 @@ Partial Public Class frm_search_condition_backup
                 '担当者の場合
 
                 Buttonposition.X = 126
-                Buttonposition.Y = 16 + itemNumberStr
+                Buttonposition.Y = 16 + rowOffsetY
                 grp_history.Controls("cmb_history_salesman_" & itemNumber).Location = Buttonposition
                 grp_history.Controls("cmb_history_salesman_" & itemNumber).Text = ""
                 grp_history.Controls("cmb_history_salesman_" & itemNumber).Visible = True
