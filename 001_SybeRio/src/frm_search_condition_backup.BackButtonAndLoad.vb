@@ -50,7 +50,7 @@ Partial Public Class frm_search_condition_backup
 
         Try
             Dim cls_construction As clsCommonName
-            Dim cmb_load_flg As ComboBox
+            Dim cmb_target As ComboBox
             Dim cls_com_name As clsCommonName
             Dim dt As DataSet
             Dim i As Integer
@@ -131,9 +131,9 @@ Partial Public Class frm_search_condition_backup
                 ' therefore sit directly in grp_customer, and grp_customer directly on the form. A
                 ' name that is not found yields Nothing, and the DataSource line then throws.
                 ' Despite the txt_ prefix, the control must be a ComboBox for CType to succeed.
-                cmb_load_flg = CType(Me.Controls("grp_customer").Controls("txt_salesman_name_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy()
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_customer").Controls("txt_salesman_name_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy()
+                cmb_target.DisplayMember = "NAME"
             Next
             '家族情報　続柄
             cls_com_name = New clsCommonName
@@ -267,35 +267,35 @@ Partial Public Class frm_search_condition_backup
             ' Six property rows are filled. The names cmb_house_Possession_1 to _6 must exist
             ' directly inside grp_house, and changing the loop bound needs matching controls.
             For i = 1 To 6
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_Possession_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_Possession_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             '保有物件情報　建物形態
             dt = cls_com_name.getBuildingForm()
             For i = 1 To 6
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_building_type_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_building_type_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             '++++++++++++++++++++++2012.05.14 add start ++++++++++++++++++++++++++++++++++++++
             'メーカー
             dt = cls_com_name.getHouseMaker()
             For i = 1 To 6
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_maker_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_maker_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
             '++++++++++++++++++++++++++++++ add end++++++++++++++++++++++++++++++++++++++++++
 
             '保有物件情報
             dt = cls_com_name.getBuildingStructure()
             For i = 1 To 6
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_building_structure_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_building_structure_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             '保有物件情報　建築年
@@ -323,9 +323,9 @@ Partial Public Class frm_search_condition_backup
             '間取(cmb_house_layout)
             dt = cls_com_name.getLayout()
             For i = 1 To 6
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_layout_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_layout_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             ' The same unit table feeds both the building-unit and land-unit combos of all six
@@ -334,12 +334,12 @@ Partial Public Class frm_search_condition_backup
 
             '単位　評　ｍ
             For i = 1 To 6
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_building_unit_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
-                cmb_load_flg = CType(Me.Controls("grp_house").Controls("cmb_house_land_unit_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_building_unit_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_house").Controls("cmb_house_land_unit_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             ' As with the other selector combos, cmb_House1 to cmb_House6 must already hold items,
@@ -401,22 +401,22 @@ Partial Public Class frm_search_condition_backup
             '進捗
             dt = getStatus()
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_construction").Controls("cmb_status_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "STATUS_NAME"
+                cmb_target = CType(Me.Controls("grp_construction").Controls("cmb_status_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "STATUS_NAME"
                 ' SelectedValue here gives STATUS_CD, while the list shows STATUS_NAME.
-                cmb_load_flg.ValueMember = "STATUS_CD"
+                cmb_target.ValueMember = "STATUS_CD"
             Next
 
             '施工形態
             cls_construction = New clsCommonName
             dt = cls_construction.getConstruction(False)
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_construction").Controls("cmb_construction_form_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_construction").Controls("cmb_construction_form_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
                 ' SelectedValue here gives SEQ rather than the shown name.
-                cmb_load_flg.ValueMember = "SEQ"
+                cmb_target.ValueMember = "SEQ"
             Next
 
             '担当テーブル
@@ -424,23 +424,23 @@ Partial Public Class frm_search_condition_backup
 
             '見積担当 (構文与える　省略)
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_construction").Controls("cmb_estimator_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_construction").Controls("cmb_estimator_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             ' 営業担当 (構文与える　省略)
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_construction").Controls("cmb_eigyo_tanto_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_construction").Controls("cmb_eigyo_tanto_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             ' 施工担当 (構文与える　省略)
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_construction").Controls("cmb_uke_tanto_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_construction").Controls("cmb_uke_tanto_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             cmb_construction1.SelectedIndex = 0
@@ -463,27 +463,27 @@ Partial Public Class frm_search_condition_backup
             dt = cls_com_name.getPart()
 
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_appliance").Controls("cmb_appliance_part_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_appliance").Controls("cmb_appliance_part_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             'メーカー
             dt = cls_com_name.getMaker()
 
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_appliance").Controls("cmb_appliance_maker_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_appliance").Controls("cmb_appliance_maker_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             '型番
             dt = cls_com_name.getAppliance()
 
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_appliance").Controls("cmb_appliance_appliance_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_appliance").Controls("cmb_appliance_appliance_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             cmb_appliance1.SelectedIndex = 0
@@ -505,17 +505,17 @@ Partial Public Class frm_search_condition_backup
             '業種
             dt = cls_com_name.getTypeOfIndustry()
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_subcontractor").Controls("cmb_subcontractor_gyousyu_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_subcontractor").Controls("cmb_subcontractor_gyousyu_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             '取引先（一部が流用で承い合わせ）
             dt = selectSubcontractorList("")
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_subcontractor").Controls("cmb_subcontractor_trader_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_subcontractor").Controls("cmb_subcontractor_trader_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             cmb_subcontractor1.SelectedIndex = 0
@@ -551,20 +551,20 @@ Partial Public Class frm_search_condition_backup
             ' 担当
             dt = getPersonListForCondition()
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_diagnosis").Controls("cmb_diagnosis_person_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_diagnosis").Controls("cmb_diagnosis_person_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
             Next
 
             '区分(一番目 cls_com_name.getWaterDiagnosis)
 
             dt = cls_com_name.getWaterDiagnosis()
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_diagnosis").Controls("cmb_diagnosis_div1_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
+                cmb_target = CType(Me.Controls("grp_diagnosis").Controls("cmb_diagnosis_div1_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
                 ' The SEQ chosen here is the value that getWaterAppliance is called with below.
-                cmb_load_flg.ValueMember = "SEQ"
+                cmb_target.ValueMember = "SEQ"
             Next
 
             ' This must stay after the div1 loop. Binding has by then left cmb_diagnosis_div1_1 on
@@ -575,10 +575,10 @@ Partial Public Class frm_search_condition_backup
             '（二番目）
 
             For i = 1 To 4
-                cmb_load_flg = CType(Me.Controls("grp_diagnosis").Controls("cmb_diagnosis_div2_" & i), ComboBox)
-                cmb_load_flg.DataSource = dt.Tables(0).Copy
-                cmb_load_flg.DisplayMember = "NAME"
-                cmb_load_flg.ValueMember = "SEQ"
+                cmb_target = CType(Me.Controls("grp_diagnosis").Controls("cmb_diagnosis_div2_" & i), ComboBox)
+                cmb_target.DataSource = dt.Tables(0).Copy
+                cmb_target.DisplayMember = "NAME"
+                cmb_target.ValueMember = "SEQ"
             Next
 
             cmb_diagnosis1.SelectedIndex = 0
