@@ -82,9 +82,9 @@ Partial Public Class clsOutput_Order
                 For col As Integer = 0 To ds.Tables(0).Columns.Count - 1
                     excelObject = objWorkSheet.Cells(myRow, col + myIndex)
                     If ds.Tables(0).Columns(col).ColumnName = "RANK_R" Or ds.Tables(0).Columns(col).ColumnName = "RANK_F" Or ds.Tables(0).Columns(col).ColumnName = "RANK_M" Then
-                        Dim vv As String = CType(ds.Tables(0).Rows(i).Item(col), String)
+                        Dim rank As String = CType(ds.Tables(0).Rows(i).Item(col), String)
                         ' A rank of "0" is written as an empty cell instead of 0.
-                        excelObject.value = IIf(vv = "0", "", vv)
+                        excelObject.value = IIf(rank = "0", "", rank)
                     Else
                         excelObject.value = ds.Tables(0).Rows(i).Item(col)
                     End If
