@@ -157,7 +157,7 @@ Partial Public Class clsOutput_Order
 						
                         ' Years y to endYear fill rows 9 downward. The span is at most fifteen
                         ' years, so the last row used is at most 9 + 14 = 23, which is nEndRow.
-                        objCell = objSheet.Cells(nStartRow + CInt(intCount), nCol)
+                        objCell = objSheet.Cells(nStartRow + intCount, nCol)
                         intDetailCount = dRowDetail.Length
                         objCell.value = intDetailCount
 						
