@@ -360,7 +360,7 @@ Partial Public Class frm_customer_info
                         ' At most one digit is allowed after the point. "123.45": length 6, point
                         ' at index 3, 6 - 4 = 2 > 1, so it is rejected. "123.4": 5 - 4 = 1, so it
                         ' is accepted.
-                        If Len(txt_land_area.Text) - (txt_land_area.Text.ToString().IndexOf(".") + 1) > 1 Then
+                        If Len(txt_land_area.Text) - (txt_land_area.Text.IndexOf(".") + 1) > 1 Then
                             strerr = strerr & "土地面積が正しくありません。" & vbCrLf
                         End If
                     End If
@@ -372,7 +372,7 @@ Partial Public Class frm_customer_info
                     strerr = strerr & "建物面積が正しくありません。" & vbCrLf
                 Else
                     If txt_building_area.Text.IndexOf(".") <> -1 Then
-                        If Len(txt_building_area.Text) - (txt_building_area.Text.ToString().IndexOf(".") + 1) > 1 Then
+                        If Len(txt_building_area.Text) - (txt_building_area.Text.IndexOf(".") + 1) > 1 Then
                             strerr = strerr & "建物面積が正しくありません。" & vbCrLf
                         End If
                     End If
