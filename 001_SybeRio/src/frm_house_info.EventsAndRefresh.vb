@@ -118,7 +118,7 @@ Partial Public Class frm_house_info
                         ' Only one digit may follow the decimal point. For "12.34" the length is 5
                         ' and the point is at index 2, so 5 - 3 = 2 and the value is rejected.
                         ' "12.3" gives 4 - 3 = 1 and passes. Only the first "." is located.
-                        If ((Len(txt_land_area.Text) - (txt_land_area.Text.ToString().IndexOf(".") + 1)) > 1) Then
+                        If ((Len(txt_land_area.Text) - (txt_land_area.Text.IndexOf(".") + 1)) > 1) Then
                             err_msg = err_msg & "土地面積が正しくありません。" & vbCrLf
                         End If
                     End If
@@ -133,7 +133,7 @@ Partial Public Class frm_house_info
                     err_msg = err_msg & "建物面積が正しくありません。" & vbCrLf
                 Else
                     If Not (txt_building_area.Text.IndexOf(".") = -1) Then
-                        If ((Len(txt_building_area.Text) - (txt_building_area.Text.ToString().IndexOf(".") + 1)) > 1) Then
+                        If ((Len(txt_building_area.Text) - (txt_building_area.Text.IndexOf(".") + 1)) > 1) Then
                             err_msg = err_msg & "建物面積が正しくありません。" & vbCrLf
                         End If
                     End If
@@ -383,7 +383,7 @@ Partial Public Class frm_house_info
                     If Not (txt_land_area.Text.IndexOf(".") = -1) Then
                         ' This is the same one-decimal-place rule as in the modify handler.
                         ' "100.25" gives 6 - 4 = 2 and is rejected.
-                        If ((Len(txt_land_area.Text) - (txt_land_area.Text.ToString().IndexOf(".") + 1)) > 1) Then
+                        If ((Len(txt_land_area.Text) - (txt_land_area.Text.IndexOf(".") + 1)) > 1) Then
                             err_msg = err_msg & "土地面積が正しくありません。" & vbCrLf
                         End If
                     End If
@@ -398,7 +398,7 @@ Partial Public Class frm_house_info
                     err_msg = err_msg & "建物面積が正しくありません。" & vbCrLf
                 Else
                     If Not (txt_building_area.Text.IndexOf(".") = -1) Then
-                        If ((Len(txt_building_area.Text) - (txt_building_area.Text.ToString().IndexOf(".") + 1)) > 1) Then
+                        If ((Len(txt_building_area.Text) - (txt_building_area.Text.IndexOf(".") + 1)) > 1) Then
                             err_msg = err_msg & "建物面積が正しくありません。" & vbCrLf
                         End If
                     End If
