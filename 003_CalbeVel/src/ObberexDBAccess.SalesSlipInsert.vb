@@ -72,40 +72,40 @@ Partial Public Class ObberexDBAccess
             If import_proc_type = "2" Then
 
                 'CSVにおける重複チェック用キー取得
-                Dim str1 As String = oUtil.CheckTextEscape((csvRecords(i)(1)).ToString.Trim(CChar("""")))
-                Dim str2 As String = oUtil.CheckTextEscape((csvRecords(i)(0)).ToString.Trim(CChar("""")))
-                Dim str3 As String = oUtil.CheckTextEscape((csvRecords(i)(2)).ToString.Trim(CChar("""")))
-                Dim str4 As String = oUtil.CheckTextEscape(csvRecords(i)(4)).Trim(CChar(""""))
-                Dim str5 As String = oUtil.CheckTextEscape(csvRecords(i)(5)).Trim(CChar(""""))
-                Dim str11 As String = oUtil.CheckTextEscape(csvRecords(i)(6)).Trim(CChar(""""))
-                Dim str6 As String = oUtil.CheckTextEscape(csvRecords(i)(7)).Trim(CChar(""""))
-                Dim str8 As String = oUtil.CheckTextEscape((csvRecords(i)(3)).ToString.Trim(CChar("""")))
-                Dim str10 As Date = CDate(str8)
-                str8 = str10.ToString("yyyy/MM/dd")
-                Dim str17 As String = oUtil.CheckTextEscape(csvRecords(i)(8)).Trim(CChar(""""))
-                Dim str18 As String = oUtil.CheckTextEscape(csvRecords(i)(22)).Trim(CChar(""""))
-                Dim str19 As String = oUtil.CheckTextEscape(csvRecords(i)(23)).Trim(CChar(""""))
-                Dim str15 As String = oUtil.CheckTextEscape(csvRecords(i)(10)).Trim(CChar(""""))
-                Dim str16 As String = oUtil.CheckTextEscape(csvRecords(i)(27)).Trim(CChar(""""))
-                Dim str9 As String = oUtil.CheckTextEscape(csvRecords(i)(28)).Trim(CChar(""""))
+                Dim customerPhone As String = oUtil.CheckTextEscape((csvRecords(i)(1)).ToString.Trim(CChar("""")))
+                Dim customerName As String = oUtil.CheckTextEscape((csvRecords(i)(0)).ToString.Trim(CChar("""")))
+                Dim housePhone As String = oUtil.CheckTextEscape((csvRecords(i)(2)).ToString.Trim(CChar("""")))
+                Dim receptionistName As String = oUtil.CheckTextEscape(csvRecords(i)(4)).Trim(CChar(""""))
+                Dim receptionistGroupName As String = oUtil.CheckTextEscape(csvRecords(i)(5)).Trim(CChar(""""))
+                Dim salesmanName As String = oUtil.CheckTextEscape(csvRecords(i)(6)).Trim(CChar(""""))
+                Dim salesmanGroupName As String = oUtil.CheckTextEscape(csvRecords(i)(7)).Trim(CChar(""""))
+                Dim receptionistDate As String = oUtil.CheckTextEscape((csvRecords(i)(3)).ToString.Trim(CChar("""")))
+                Dim parsedReceptionistDate As Date = CDate(receptionistDate)
+                receptionistDate = parsedReceptionistDate.ToString("yyyy/MM/dd")
+                Dim inquiryDiv As String = oUtil.CheckTextEscape(csvRecords(i)(8)).Trim(CChar(""""))
+                Dim estimateMoney As String = oUtil.CheckTextEscape(csvRecords(i)(22)).Trim(CChar(""""))
+                Dim estimateCost As String = oUtil.CheckTextEscape(csvRecords(i)(23)).Trim(CChar(""""))
+                Dim constructionForm As String = oUtil.CheckTextEscape(csvRecords(i)(10)).Trim(CChar(""""))
+                Dim cancelKind As String = oUtil.CheckTextEscape(csvRecords(i)(27)).Trim(CChar(""""))
+                Dim cancelDate As String = oUtil.CheckTextEscape(csvRecords(i)(28)).Trim(CChar(""""))
 
                 Dim dbKey As String
 
                 dbKey = "CSV"
-                dbKey = dbKey & CSV_KEY_SEPERATE & str2
-                dbKey = dbKey & CSV_KEY_SEPERATE & str1
-                dbKey = dbKey & CSV_KEY_SEPERATE & str3
-                dbKey = dbKey & CSV_KEY_SEPERATE & str5
-                dbKey = dbKey & CSV_KEY_SEPERATE & str4
-                dbKey = dbKey & CSV_KEY_SEPERATE & str6
-                dbKey = dbKey & CSV_KEY_SEPERATE & str11
-                dbKey = dbKey & CSV_KEY_SEPERATE & str8
-                dbKey = dbKey & CSV_KEY_SEPERATE & str17
-                dbKey = dbKey & CSV_KEY_SEPERATE & str15
-                dbKey = dbKey & CSV_KEY_SEPERATE & str18
-                dbKey = dbKey & CSV_KEY_SEPERATE & str19
-                dbKey = dbKey & CSV_KEY_SEPERATE & str16
-                dbKey = dbKey & CSV_KEY_SEPERATE & str9
+                dbKey = dbKey & CSV_KEY_SEPERATE & customerName
+                dbKey = dbKey & CSV_KEY_SEPERATE & customerPhone
+                dbKey = dbKey & CSV_KEY_SEPERATE & housePhone
+                dbKey = dbKey & CSV_KEY_SEPERATE & receptionistGroupName
+                dbKey = dbKey & CSV_KEY_SEPERATE & receptionistName
+                dbKey = dbKey & CSV_KEY_SEPERATE & salesmanGroupName
+                dbKey = dbKey & CSV_KEY_SEPERATE & salesmanName
+                dbKey = dbKey & CSV_KEY_SEPERATE & receptionistDate
+                dbKey = dbKey & CSV_KEY_SEPERATE & inquiryDiv
+                dbKey = dbKey & CSV_KEY_SEPERATE & constructionForm
+                dbKey = dbKey & CSV_KEY_SEPERATE & estimateMoney
+                dbKey = dbKey & CSV_KEY_SEPERATE & estimateCost
+                dbKey = dbKey & CSV_KEY_SEPERATE & cancelKind
+                dbKey = dbKey & CSV_KEY_SEPERATE & cancelDate
 
                 If Not (keytable.ContainsKey(dbKey)) Then
                     keytable.Add(dbKey, CStr(i + 1))
@@ -116,36 +116,36 @@ Partial Public Class ObberexDBAccess
                 'DATABASEにおける重複チェック用キー取得(顧客)
 
                 dbKeyCus = "DB_CUS"
-                dbKeyCus = dbKeyCus & CSV_KEY_SEPERATE & str2
-                dbKeyCus = dbKeyCus & CSV_KEY_SEPERATE & str1
+                dbKeyCus = dbKeyCus & CSV_KEY_SEPERATE & customerName
+                dbKeyCus = dbKeyCus & CSV_KEY_SEPERATE & customerPhone
 
                 'DATABASEにおける重複チェック用キー取得(物件)
 
                 dbKeyHouse = "DB_HOUSE"
-                dbKeyHouse = dbKeyHouse & CSV_KEY_SEPERATE & str2
-                dbKeyHouse = dbKeyHouse & CSV_KEY_SEPERATE & str1
-                dbKeyHouse = dbKeyHouse & CSV_KEY_SEPERATE & str3
+                dbKeyHouse = dbKeyHouse & CSV_KEY_SEPERATE & customerName
+                dbKeyHouse = dbKeyHouse & CSV_KEY_SEPERATE & customerPhone
+                dbKeyHouse = dbKeyHouse & CSV_KEY_SEPERATE & housePhone
 
                 'DATABASEにおける重複チェック用キー取得(逸注)
 
                 dbKeySalesSlip = "DB_SALES"
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str2
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str1
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str3
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str5
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str4
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str6
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str11
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str8
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str17
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str15
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str18
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str19
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str16
-                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & str9
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & customerName
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & customerPhone
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & housePhone
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & receptionistGroupName
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & receptionistName
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & salesmanGroupName
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & salesmanName
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & receptionistDate
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & inquiryDiv
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & constructionForm
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & estimateMoney
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & estimateCost
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & cancelKind
+                dbKeySalesSlip = dbKeySalesSlip & CSV_KEY_SEPERATE & cancelDate
 
                 '顧客情報が同じなら
-                strSql = " SELECT CUSTOMER_CD FROM TBL_CUSTOMER WHERE PHONE='" & str1 & "' AND NAME = '" & str2 & "'"
+                strSql = " SELECT CUSTOMER_CD FROM TBL_CUSTOMER WHERE PHONE='" & customerPhone & "' AND NAME = '" & customerName & "'"
                 obberexCustomers = New System.Data.DataSet
                 sqlCn.SelectSql(strSql, obberexCustomers)
 
@@ -172,7 +172,7 @@ Partial Public Class ObberexDBAccess
                     strSql += " TBL_HOUSE "
                     strSql += " WHERE "
                     strSql += " CUSTOMER_CD ='" & strCustomerCd & "'"
-                    strSql += " AND PHONE = '" & str3 & "' "
+                    strSql += " AND PHONE = '" & housePhone & "' "
                     obberexCustomers = New System.Data.DataSet
                     sqlCn.SelectSql(strSql, obberexCustomers)
 
@@ -198,17 +198,17 @@ Partial Public Class ObberexDBAccess
                         strSql += " AND A.BUSINESS_CD=C.BUSINESS_CD "
                         strSql += " AND A.CUSTOMER_CD='" & strCustomerCd & "' "
                         strSql += " AND A.HOUSE_CD='" & strHouseCd & "' "
-                        strSql += " AND A.RECEPTIONIST_DATE='" & str8 & "' "
-                        strSql += " AND A.RECEPTIONIST_GROUP_NAME = '" & str5 & "' "
-                        strSql += " AND A.RECEPTIONIST_NAME = '" & str4 & "' "
-                        strSql += " AND A.SALESMAN_GROUP_NAME = '" & str6 & "' "
-                        strSql += " AND A.SALESMAN_NAME = '" & str11 & "' "
-                        strSql += " AND A.INQUIRY_DIV='" & str17 & "' "
-                        strSql += " AND A.CONSTRUCTION_FORM='" & str15 & "' "
-                        strSql += " AND B.ESTIMATE_MONEY='" & str18 & "' "
-                        strSql += " AND B.COST='" & str19 & "' "
-                        strSql += " AND C.CANCEL_KIND='" & str16 & "' "
-                        strSql += " AND C.CANCEL_DATE='" & str9 & "' "
+                        strSql += " AND A.RECEPTIONIST_DATE='" & receptionistDate & "' "
+                        strSql += " AND A.RECEPTIONIST_GROUP_NAME = '" & receptionistGroupName & "' "
+                        strSql += " AND A.RECEPTIONIST_NAME = '" & receptionistName & "' "
+                        strSql += " AND A.SALESMAN_GROUP_NAME = '" & salesmanGroupName & "' "
+                        strSql += " AND A.SALESMAN_NAME = '" & salesmanName & "' "
+                        strSql += " AND A.INQUIRY_DIV='" & inquiryDiv & "' "
+                        strSql += " AND A.CONSTRUCTION_FORM='" & constructionForm & "' "
+                        strSql += " AND B.ESTIMATE_MONEY='" & estimateMoney & "' "
+                        strSql += " AND B.COST='" & estimateCost & "' "
+                        strSql += " AND C.CANCEL_KIND='" & cancelKind & "' "
+                        strSql += " AND C.CANCEL_DATE='" & cancelDate & "' "
 
                         obberexCustomers = New System.Data.DataSet
                         sqlCn.SelectSql(strSql, obberexCustomers)
@@ -287,14 +287,14 @@ Partial Public Class ObberexDBAccess
                 Continue For
             End If
 
-            Dim str1 As String = oUtil.CheckTextEscape((csvRecords(i)(1)).ToString.Trim(CChar("""")))
-            Dim str2 As String = oUtil.CheckTextEscape((csvRecords(i)(0)).ToString.Trim(CChar("""")))
-            Dim str3 As String = oUtil.CheckTextEscape((csvRecords(i)(2)).ToString.Trim(CChar("""")))
+            Dim customerPhone As String = oUtil.CheckTextEscape((csvRecords(i)(1)).ToString.Trim(CChar("""")))
+            Dim customerName As String = oUtil.CheckTextEscape((csvRecords(i)(0)).ToString.Trim(CChar("""")))
+            Dim housePhone As String = oUtil.CheckTextEscape((csvRecords(i)(2)).ToString.Trim(CChar("""")))
 
             '顧客コード取得 
-            Dim customerCd As String = GetCustomerCd(sqlCn, str1, str2)
+            Dim customerCd As String = GetCustomerCd(sqlCn, customerPhone, customerName)
             '物件コード取得 
-            Dim houseCd As String = GetHouseCd(sqlCn, str3, customerCd)
+            Dim houseCd As String = GetHouseCd(sqlCn, housePhone, customerCd)
 
             Dim tantousha As String = oUtil.CheckTextEscape(csvRecords(i)(4)).Trim(CChar(""""))
             Dim tantouGroup As String = oUtil.CheckTextEscape(csvRecords(i)(5)).Trim(CChar(""""))
