@@ -74,11 +74,11 @@ Partial Public Class ObberexDBAccess
                 Continue For
             End If
             'CSVファイルのバリデーションチェック
-            Dim bl8 As Boolean = True
-            errUtil.CheckMstAppliance(csvRecords(ii), objLog, dirPath, ii, bl8)
-            errUtil.CheckLengthAppliance(csvRecords(ii), objLog, dirPath, ii, bl8)
-            errUtil.CheckFormatAppliance(csvRecords(ii), objLog, dirPath, ii, bl8)
-            If bl8 = False Then
+            Dim enableData As Boolean = True
+            errUtil.CheckMstAppliance(csvRecords(ii), objLog, dirPath, ii, enableData)
+            errUtil.CheckLengthAppliance(csvRecords(ii), objLog, dirPath, ii, enableData)
+            errUtil.CheckFormatAppliance(csvRecords(ii), objLog, dirPath, ii, enableData)
+            If enableData = False Then
                 delCsvKey.Add(CStr(ii + 1))
                 Continue For
             End If
