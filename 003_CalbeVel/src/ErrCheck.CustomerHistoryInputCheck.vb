@@ -258,12 +258,12 @@ Partial Public Class ErrCheck
                         If IsDate(CustomerHistoryCdDr("BUSINESS_DATE")) = False Then
                             Continue For
                         End If
-                        Dim csd As Date = CustomerHistoryCdDr("BUSINESS_DATE")
-                        Dim csd1 As String = csd.ToString("yyyy/MM/dd")
+                        Dim db_date As Date = CustomerHistoryCdDr("BUSINESS_DATE")
+                        Dim db_date_text As String = db_date.ToString("yyyy/MM/dd")
 
                         Dim csv_date As Date = result_BusinessDay
 
-                        If csd1 = csv_date.ToString("yyyy/MM/dd") And CustomerHistoryCdDr("BUSINESS_KIND") = result_BusinessKind And CustomerHistoryCdDr("SUBJECT") = result_Subject Then
+                        If db_date_text = csv_date.ToString("yyyy/MM/dd") And CustomerHistoryCdDr("BUSINESS_KIND") = result_BusinessKind And CustomerHistoryCdDr("SUBJECT") = result_Subject Then
 
 
                             If import_proc_type = "2" Then
