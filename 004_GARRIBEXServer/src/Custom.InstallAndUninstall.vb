@@ -314,7 +314,7 @@ err:
             End If
             files = dirInfo.GetFiles()
             For i = 0 To files.Length - 1
-                fileItem = CType(files(i), FileInfo)
+                fileItem = files(i)
                 If (CInt(fileItem.Attributes) And FileAttributes.ReadOnly) > 0 Then
                     fileItem.Attributes = FileAttributes.Normal
                 End If
@@ -322,7 +322,7 @@ err:
 
             dirs = dirInfo.GetDirectories()
             For i = 0 To dirs.Length - 1
-                subDir = CType(dirs(i), DirectoryInfo)
+                subDir = dirs(i)
                 ' The first failing subfolder stops the walk and makes the whole result False.
                 If RemoveReadonlyAttribute(subDir) = False Then
                     Return False
