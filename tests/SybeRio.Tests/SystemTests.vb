@@ -1,4 +1,4 @@
-' Log in, the menus, the system masters and the postal-code dictionary (issue 5). Own data carries "SYS5".
+' Log in, the menus, the system masters and the postal-code dictionary. Own data carries "SYST".
 Friend Module SysTestUtil
     ''' <summary>Main window with the login screen, tcmsdata (keyword) beside the program as the installer leaves it.</summary>
     Friend Function SysStart() As MainWindow
@@ -73,14 +73,14 @@ Public Class SystemTests
             SysOpen(main, Function(m) m.btn_group)
             Dim frm = main.frmGroupManager
             Dim cd = getGroupCd().ToString()
-            frm.txt_group_name.Text = "SYS5グループ"
+            frm.txt_group_name.Text = "SYSTグループ"
             frm.btn_regist.PerformClick()
-            Assert.Equal("SYS5グループ", Query("SELECT GROUP_NAME FROM TBL_MST_GROUP WHERE GROUP_CD=" & cd).Rows(0)(0))
+            Assert.Equal("SYSTグループ", Query("SELECT GROUP_NAME FROM TBL_MST_GROUP WHERE GROUP_CD=" & cd).Rows(0)(0))
 
             SysClickCell(frm.dg_list, "col_edit", "col_group_cd", cd)
-            frm.txt_group_name.Text = "SYS5グループ改"
+            frm.txt_group_name.Text = "SYSTグループ改"
             frm.btn_update.PerformClick()
-            Assert.Equal("SYS5グループ改", Query("SELECT GROUP_NAME FROM TBL_MST_GROUP WHERE GROUP_CD=" & cd).Rows(0)(0))
+            Assert.Equal("SYSTグループ改", Query("SELECT GROUP_NAME FROM TBL_MST_GROUP WHERE GROUP_CD=" & cd).Rows(0)(0))
 
             Using answer As New ModalAnswerer()
                 SysClickCell(frm.dg_list, "col_del", "col_group_cd", cd)
@@ -95,7 +95,7 @@ Public Class SystemTests
     <InlineData("", "kokyaku", Nothing, "ログインIDを入力してください。")>
     <InlineData("kokyaku", "", Nothing, "パスワードを入力してください。")>
     <InlineData("kokyaku", "wrong", Nothing, "ログインID、またはパスワードが不正です。")>
-    <InlineData("kokyaku", "kokyaku", "nosuchserver-sys5", "サーバーが見つかりません。")>
+    <InlineData("kokyaku", "kokyaku", "nosuchserver-syst", "サーバーが見つかりません。")>
     Public Sub LoginErrorsStayOnLoginScreen(id As String, pw As String, server As String, message As String)
         Dim main = SysStart()
         Try
@@ -160,12 +160,12 @@ Public Class SystemTests
             SysOpen(main, Function(m) m.btn_person)
             Dim frm = main.frmCharge_info
             Dim cd = getPersonCd().ToString()
-            frm.txt_name.Text = "試験　五郎SYS5"
+            frm.txt_name.Text = "試験　五郎SYST"
             frm.txt_name_kana.Text = "シケン　ゴロウ"
             frm.cmb_group.SelectedIndex = 0
             frm.btn_regist.PerformClick()
             Dim row = Query("SELECT * FROM TBL_MST_PERSON WHERE PERSON_CD=" & cd).Rows(0)
-            Assert.Equal("試験　五郎SYS5", row("NAME"))
+            Assert.Equal("試験　五郎SYST", row("NAME"))
             Assert.Equal(0, CInt(row("RETIREMENT_FLG")))
             Using answer As New ModalAnswerer()
                 SysClickCell(frm.dg_list, "col_del", "col_person_cd", cd)
@@ -183,18 +183,18 @@ Public Class SystemTests
             SysOpen(main, Function(m) m.btn_subcontractor)
             Using answer As New ModalAnswerer(onDialog:=Sub(f)
                                                              Dim d = DirectCast(f, frm_subcontractor_regist)
-                                                             d.txt_name.Text = "SYS5設備"
+                                                             d.txt_name.Text = "SYST設備"
                                                              d.txt_name_kana.Text = "シス"
                                                              d.btn_regist.PerformClick()
                                                          End Sub)
                 main.frmSubcontractor.btn_regist.PerformClick()
             End Using
-            Assert.Equal(1, SysCount("SELECT COUNT(*) FROM TBL_MST_SUBCONTRACTOR WHERE NAME='SYS5設備'"))
-            Dim cd = Query("SELECT SUBCONTRACTOR_CD FROM TBL_MST_SUBCONTRACTOR WHERE NAME='SYS5設備'").Rows(0)(0).ToString()
+            Assert.Equal(1, SysCount("SELECT COUNT(*) FROM TBL_MST_SUBCONTRACTOR WHERE NAME='SYST設備'"))
+            Dim cd = Query("SELECT SUBCONTRACTOR_CD FROM TBL_MST_SUBCONTRACTOR WHERE NAME='SYST設備'").Rows(0)(0).ToString()
             Using answer As New ModalAnswerer()
                 SysClickCell(main.frmSubcontractor.dg_subcontractor, "col_del", "col_subcontractor_cd", cd)
             End Using
-            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_SUBCONTRACTOR WHERE NAME='SYS5設備'"))
+            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_SUBCONTRACTOR WHERE NAME='SYST設備'"))
         Finally
             SysEnd(main)
         End Try
@@ -207,18 +207,18 @@ Public Class SystemTests
             SysOpen(main, Function(m) m.btn_user)
             Using answer As New ModalAnswerer(onDialog:=Sub(f)
                                                              Dim d = DirectCast(f, frm_user_regist)
-                                                             d.txt_login_id.Text = "sys5user"
-                                                             d.txt_password.Text = "sys5pass"
-                                                             d.txt_user_name.Text = "SYS5利用者"
+                                                             d.txt_login_id.Text = "systuser"
+                                                             d.txt_password.Text = "systpass"
+                                                             d.txt_user_name.Text = "SYST利用者"
                                                              d.btn_regist.PerformClick()
                                                          End Sub)
                 main.frmUserManager.btn_new.PerformClick()
             End Using
-            Assert.Equal(1, SysCount("SELECT COUNT(*) FROM TBL_MST_USER WHERE USER_ID='sys5user' AND PASSWORD='sys5pass'"))
+            Assert.Equal(1, SysCount("SELECT COUNT(*) FROM TBL_MST_USER WHERE USER_ID='systuser' AND PASSWORD='systpass'"))
             Using answer As New ModalAnswerer()
-                SysClickCell(main.frmUserManager.dg_list, "col_del", "col_login_id", "sys5user")
+                SysClickCell(main.frmUserManager.dg_list, "col_del", "col_login_id", "systuser")
             End Using
-            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_USER WHERE USER_ID='sys5user'"))
+            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_USER WHERE USER_ID='systuser'"))
         Finally
             SysEnd(main)
         End Try
@@ -228,7 +228,7 @@ Public Class SystemTests
     Public Sub StaffTargetRegistersThroughDialog()
         Dim main = SysStart()
         Dim cd = getPersonCd().ToString()
-        insertPerson("目標　SYS5", "1", "営業部", "", "モクヒョウ", 0)
+        insertPerson("目標　SYST", "1", "営業部", "", "モクヒョウ", 0)
         Try
             SysOpen(main, Function(m) m.btn_target)
             Using answer As New ModalAnswerer(onDialog:=Sub(f)
@@ -264,29 +264,29 @@ Public Class SystemTests
         Try
             SysOpen(main, Function(m) m.btn_product)
             Dim frm = main.frmProductManager
-            frm.cmb_edit_maker.Text = "SYS5メーカー"
+            frm.cmb_edit_maker.Text = "SYSTメーカー"
             frm.cmb_edit_area.Text = "子供室"
-            frm.txt_edit_product_num.Text = "SYS5-001"
+            frm.txt_edit_product_num.Text = "SYST-001"
             frm.txt_edit_product_name.Text = "試験水栓"
             frm.txt_edit_price.Text = "12000"
             frm.btn_regist.PerformClick()
-            Assert.Equal("12000", Query("SELECT PRICE FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYS5-001'").Rows(0)(0))
-            Assert.Equal(1, selectChofukuNameCnt("SYS5メーカー"))
+            Assert.Equal("12000", Query("SELECT PRICE FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYST-001'").Rows(0)(0))
+            Assert.Equal(1, selectChofukuNameCnt("SYSTメーカー"))
 
-            frm.cmb_maker_name.Text = "SYS5メーカー"
+            frm.cmb_maker_name.Text = "SYSTメーカー"
             frm.cmb_area.Text = "子供室"
-            frm.txt_product_num.Text = "5-0"
+            frm.txt_product_num.Text = "T-0"
             frm.txt_product_name.Text = "水栓"
             frm.btn_search.PerformClick()
             Assert.Equal(1, frm.dg_list.Rows.Count)
             Assert.Equal("1件／" & getProductCount() & "件中", frm.lbl_count.Text)
 
             Using answer As New ModalAnswerer()
-                SysClickCell(frm.dg_list, "col_del", "col_product_number", "SYS5-001")
+                SysClickCell(frm.dg_list, "col_del", "col_product_number", "SYST-001")
             End Using
-            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYS5-001'"))
+            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYST-001'"))
         Finally
-            Call New clsSQL().SQLExec("DELETE FROM TBL_NAME WHERE NAME_DIV='MKA' AND NAME='SYS5メーカー'")
+            Call New clsSQL().SQLExec("DELETE FROM TBL_NAME WHERE NAME_DIV='MKA' AND NAME='SYSTメーカー'")
             SysEnd(main)
         End Try
     End Sub
@@ -294,20 +294,20 @@ Public Class SystemTests
     <Fact>
     Public Sub ProductCsvImportRegistersAndLogsBadRows()
         UseTestDatabase()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "sys5_import")
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "syst_import")
         IO.Directory.CreateDirectory(dir)
         Dim csv = IO.Path.Combine(dir, "products.csv")
-        IO.File.WriteAllText(csv, "ＴＯＴＯ,SYS5便器,SYS5-CSV1,説明,小,30000,トイレ,便器,0" & vbCrLf &
-                                  "ＴＯＴＯ,SYS5便座,SYS5-CSV2,説明,小,高い,トイレ,便器,0" & vbCrLf, Text.Encoding.GetEncoding(932))
+        IO.File.WriteAllText(csv, "ＴＯＴＯ,SYST便器,SYST-CSV1,説明,小,30000,トイレ,便器,0" & vbCrLf &
+                                  "ＴＯＴＯ,SYST便座,SYST-CSV2,説明,小,高い,トイレ,便器,0" & vbCrLf, Text.Encoding.GetEncoding(932))
         Try
             Dim proc, all As Integer
             Assert.Equal(1, importProduct(New clsSQLEX, csv, proc, all))
             Assert.Equal({1, 2}, {proc, all})
-            Assert.Equal("30000", Query("SELECT PRICE FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYS5-CSV1'").Rows(0)(0))
-            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYS5-CSV2'"))
+            Assert.Equal("30000", Query("SELECT PRICE FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYST-CSV1'").Rows(0)(0))
+            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER='SYST-CSV2'"))
             Assert.Contains("価格のフォーマットに不備", IO.File.ReadAllText(IO.Path.Combine(dir, Now.ToString("yyyyMMdd") & ".txt"), Text.Encoding.GetEncoding(932)))
         Finally
-            Call New clsSQL().SQLExec("DELETE FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER LIKE 'SYS5-CSV%'")
+            Call New clsSQL().SQLExec("DELETE FROM TBL_MST_PRODUCT WHERE PRODUCT_NUMBER LIKE 'SYST-CSV%'")
             IO.Directory.Delete(dir, True)
         End Try
     End Sub
@@ -319,7 +319,7 @@ Public Class SystemTests
             SysOpen(main, Function(m) m.btn_rank)
             Dim frm = main.frmRankManager
             Dim cd = getCustomerRankCd().ToString()
-            frm.txt_customer_rank_name.Text = "SYS5"
+            frm.txt_customer_rank_name.Text = "SYST"
             frm.btn_customer_regist.PerformClick()
             Dim last = frm.dg_customerRank.Rows.Count - 1
             Dim prevCd = CStr(frm.dg_customerRank.Rows(last - 1).Cells("col_customer_rank_cd").Value)
@@ -349,9 +349,9 @@ Public Class SystemTests
             Dim frm = main.frmRankManager
             Assert.Equal(old, frm.txt_attribute3.Text)
             frm.btn_edit3.PerformClick()
-            frm.txt_attribute3.Text = "SYS5属性"
+            frm.txt_attribute3.Text = "SYST属性"
             frm.btn_modify3.PerformClick()
-            Assert.Equal("SYS5属性", Query("SELECT ATTRIBUTE_NAME FROM TBL_MST_ATTRIBUTE WHERE ATTRIBUTE_KEY='3'").Rows(0)(0))
+            Assert.Equal("SYST属性", Query("SELECT ATTRIBUTE_NAME FROM TBL_MST_ATTRIBUTE WHERE ATTRIBUTE_KEY='3'").Rows(0)(0))
             Assert.False(frm.txt_attribute3.Enabled)
         Finally
             Call New clsSQL().SQLExec("UPDATE TBL_MST_ATTRIBUTE SET ATTRIBUTE_NAME='" & old & "' WHERE ATTRIBUTE_KEY='3'")
@@ -366,14 +366,14 @@ Public Class SystemTests
         Try
             SysOpen(main, Function(m) m.btn_rank)
             main.frmRankManager.btn_edit3.PerformClick()
-            main.frmRankManager.txt_attribute3.Text = "SYS5's"
+            main.frmRankManager.txt_attribute3.Text = "SYST's"
             main.frmRankManager.btn_modify3.PerformClick()
             ' the conditional search offers the attribute and shows its input
             Using answer As New ModalAnswerer()
                 main.Event_検索メニューへ()
                 main.MdiChildren.OfType(Of frm_SearchMenu)().First().Button2.PerformClick()
                 Dim sc = main.frmSearchCondition
-                sc.cmb_Common1.SelectedItem = "SYS5's"
+                sc.cmb_Common1.SelectedItem = "SYST's"
                 GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
                     .Invoke(sc.cmb_Common1, {EventArgs.Empty})
                 Assert.True(sc.cmb_attribute2_1.Visible)
@@ -393,19 +393,19 @@ Public Class SystemTests
             frm.cb_name.SelectedValue = "SMD"
             Assert.True(frm.dg_list.Columns("col_select_2nd").Visible)
             Dim seq = getNameSeq("SMD", "").ToString()
-            frm.txt_name.Text = "SYS5診断"
+            frm.txt_name.Text = "SYST診断"
             frm.btn_regist.PerformClick()
-            Assert.Equal("SYS5診断", Query("SELECT NAME FROM TBL_NAME WHERE NAME_DIV='SMD' AND SEQ=" & seq).Rows(0)(0))
+            Assert.Equal("SYST診断", Query("SELECT NAME FROM TBL_NAME WHERE NAME_DIV='SMD' AND SEQ=" & seq).Rows(0)(0))
 
             SysClickCell(frm.dg_list, "col_select_2nd", "col_seq", seq)
-            frm.txt_second_name.Text = "SYS5部位"
+            frm.txt_second_name.Text = "SYST部位"
             frm.btn_second_regist.PerformClick()
-            Assert.Equal("SYS5部位", Query("SELECT NAME FROM TBL_NAME WHERE NAME_DIV='SMS' AND SEQ=" & seq & "01").Rows(0)(0))
+            Assert.Equal("SYST部位", Query("SELECT NAME FROM TBL_NAME WHERE NAME_DIV='SMS' AND SEQ=" & seq & "01").Rows(0)(0))
 
             Using answer As New ModalAnswerer()
                 SysClickCell(frm.dg_list, "col_del", "col_seq", seq)
             End Using
-            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_NAME WHERE NAME LIKE 'SYS5%'"))
+            Assert.Equal(0, SysCount("SELECT COUNT(*) FROM TBL_NAME WHERE NAME LIKE 'SYST%'"))
         Finally
             SysEnd(main)
         End Try
@@ -415,10 +415,10 @@ Public Class SystemTests
     Public Sub JournalListsAndClearsLog()
         Dim main = SysStart()
         Try
-            outLog("sys5", "ログイン", "")
+            outLog("syst", "ログイン", "")
             SysOpen(main, Function(m) m.btn_journal)
             Dim frm = main.frmJournalManager
-            Assert.Equal("sys5", CStr(frm.dg_list.Rows(0).Cells("col_login_id").Value))
+            Assert.Equal("syst", CStr(frm.dg_list.Rows(0).Cells("col_login_id").Value))
             Using answer As New ModalAnswerer()
                 frm.btn_clear_log.PerformClick()
             End Using
@@ -433,7 +433,7 @@ Public Class SystemTests
     Public Sub OwnCompanyEditSavesNameAndLogo()
         Dim main = SysStart()
         Dim old = Query("SELECT COMPANY_NAME FROM TBL_MST_COMPANY").Rows(0)(0).ToString()
-        Dim png = IO.Path.Combine(IO.Path.GetTempPath(), "sys5_logo.png")
+        Dim png = IO.Path.Combine(IO.Path.GetTempPath(), "syst_logo.png")
         Using bmp As New Drawing.Bitmap(8, 8)
             bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
@@ -442,13 +442,13 @@ Public Class SystemTests
             Dim frm = main.frmOwnCompany
             Assert.Equal(old, frm.txt_company.Text)
             frm.btn_edit.PerformClick()
-            frm.txt_company.Text = "SYS5工務店"
+            frm.txt_company.Text = "SYST工務店"
             frm.src_logo_file_name = png
             frm.btn_modify.PerformClick()
             Dim row = Query("SELECT * FROM TBL_MST_COMPANY").Rows(0)
-            Assert.Equal("SYS5工務店", row("COMPANY_NAME"))
-            Assert.Equal("sys5_logo.png", row("ROGO_FILE_NAME"))
-            Assert.True(IO.File.Exists("\\" & SERVER_NAME & "\SybeRio\MyCompany\sys5_logo.png"))
+            Assert.Equal("SYST工務店", row("COMPANY_NAME"))
+            Assert.Equal("syst_logo.png", row("ROGO_FILE_NAME"))
+            Assert.True(IO.File.Exists("\\" & SERVER_NAME & "\SybeRio\MyCompany\syst_logo.png"))
             Assert.False(frm.txt_company.Enabled)
         Finally
             Call New clsSQL().SQLExec("UPDATE TBL_MST_COMPANY SET COMPANY_NAME='" & old & "', ROGO_FILE_NAME=''")
@@ -460,7 +460,7 @@ Public Class SystemTests
     <Fact>
     Public Sub ZipDictionaryImportsLooksUpAndDeletesPrefecture()
         Dim main = SysStart()
-        Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "sys5_ken.csv")
+        Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "syst_ken.csv")
         IO.File.WriteAllText(csv, "47999,""907  "",""9079991"",""ｵｷﾅﾜｹﾝ"",""ｼｹﾝｼ"",""ｲｶﾆｹｲｻｲｶﾞﾅｲﾊﾞｱｲ"",""沖縄県"",""試験市"",""以下に掲載がない場合"",0,0,0,0,0,0" & vbCrLf &
                                   "47999,""907  "",""9079992"",""ｵｷﾅﾜｹﾝ"",""ｼｹﾝｼ"",""ｺｳ"",""沖縄県"",""試験市"",""甲町"",0,0,0,0,0,0" & vbCrLf, Text.Encoding.GetEncoding(932))
         Try
