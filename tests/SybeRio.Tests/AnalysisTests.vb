@@ -1,5 +1,5 @@
 ''' <summary>
-''' Sales analysis (B19–B25, J40–J42) through the screens as the business menu joins them: the analysis screen's
+''' Sales analysis through the screens as the business menu joins them: the analysis screen's
 ''' outputs, CPO, RFM, the layer samples and the provisional data. Made-up cases in fiscal years 2024 and 2025:
 ''' 分析一郎 (two delivered orders, 2024/06 and 2025/06) and 分析二郎 (one case in negotiation), salesman 分析次郎.
 ''' </summary>
@@ -100,7 +100,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub AnalysisScreen_MakesEachOutput_B19()
+    Public Sub AnalysisScreen_MakesEachOutput()
         Dim main = StartMainWindow()
         Dim name As String = ""
         Using answer As New ModalAnswerer(onDialog:=Sub(f) Once(f, Sub() AnswerFile(f, name)))
@@ -125,7 +125,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub Cpo_ListAddEditDeleteAndYearlyReport_B20()
+    Public Sub Cpo_ListAddEditDeleteAndYearlyReport()
         Exec("DELETE FROM TBL_ANALYSIS_CPO WHERE MEMO LIKE '分析%'")
         Dim main = StartMainWindow()
         Dim cpo As frm_analtsis_cpo = Nothing, regist As New Queue(Of String())
@@ -171,7 +171,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub Rfm_SetConditionsAndReport_J40()
+    Public Sub Rfm_SetConditionsAndReport()
         Dim main = StartMainWindow()
         Dim rfm As frm_output_rfm = Nothing
         Using answer As New ModalAnswerer(onDialog:=
@@ -208,7 +208,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub LayerSample_ListCustomersCsvAndExcel_J41J42()
+    Public Sub LayerSample_ListCustomersCsvAndExcel()
         Dim main = StartMainWindow()
         Dim name As String = ""
         Using answer As New ModalAnswerer(onDialog:=
@@ -264,7 +264,7 @@ Public Class AnalysisTests
     End Function
 
     <Fact>
-    Public Sub Provisional_SingleEntryAndEdit_B22()
+    Public Sub Provisional_SingleEntryAndEdit()
         Dim main = StartMainWindow()
         Dim shown As New List(Of Form)
         Using answer As New ModalAnswerer(onDialog:=
@@ -307,7 +307,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub Provisional_CsvUploadInTemplateFormat_B23()
+    Public Sub Provisional_CsvUploadInTemplateFormat()
         Dim main = StartMainWindow()
         Dim template As String = Path.Combine(Dir, "template.csv")
         Dim shown As New List(Of Form)
@@ -347,7 +347,7 @@ Public Class AnalysisTests
     Private Shared ReadOnly Enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
 
     <Fact>
-    Public Sub Provisional_DeleteChecked_B21()
+    Public Sub Provisional_DeleteChecked()
         AddProvisional(9816, "分析六郎", "分析門扉", #4/2/2025#, #5/2/2025#)
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
@@ -362,7 +362,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub Provisional_BulkFinalRegistration_B24()
+    Public Sub Provisional_BulkFinalRegistration()
         AddProvisional(9817, "分析七郎", "分析台所", #3/10/2025#, #3/25/2025#)
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
@@ -382,7 +382,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub Provisional_SingleFinalRegistration_B25()
+    Public Sub Provisional_SingleFinalRegistration()
         AddProvisional(9818, "分析八郎", "分析玄関", #2/3/2026#, #2/20/2026#)
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()

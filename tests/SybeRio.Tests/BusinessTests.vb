@@ -1,5 +1,5 @@
 ''' <summary>
-''' Business cases (B1–B17) through the screens as the program joins them: the business list, the new inquiry,
+''' Business cases through the screens as the program joins them: the business list, the new inquiry,
 ''' new work from a property, each status screen and the way back. Made-up customers 営業試験一郎 (9721) and
 ''' 営業試験二郎 (9722), each with the house 営業試験邸; case 9721 is in negotiation, case 9722 in order.
 ''' </summary>
@@ -83,7 +83,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub List_SearchPagingRankAndClear_B1B2B17()
+    Public Sub List_SearchPagingRankAndClear()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             Dim l = OpenList(main)
@@ -122,7 +122,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub List_DeleteCase_RemovesCaseAndChildren_B16()
+    Public Sub List_DeleteCase_RemovesCaseAndChildren()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             Dim l = OpenList(main)
@@ -134,7 +134,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub NewInquiry_CustomerByName_HouseFound_Registers_B3()
+    Public Sub NewInquiry_CustomerByName_HouseFound_Registers()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             OpenList(main).btn_business.PerformClick()
@@ -158,7 +158,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub NewInquiry_KanaSeveralHits_IntroducerByCode_CopyClearTop_B3()
+    Public Sub NewInquiry_KanaSeveralHits_IntroducerByCode_CopyClearTop()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Once(Of frm_selectCustomer)(Sub(s)
                                                                                     s.dg_list.CurrentCell = s.dg_list.Rows(RowOf(s.dg_list, "col_customer_cd", C2)).Cells(1)
@@ -186,7 +186,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub NewInquiry_SecondCustomerWithoutFax_NoEarlierFaxDigitsSaved_B3()
+    Public Sub NewInquiry_SecondCustomerWithoutFax_NoEarlierFaxDigitsSaved()
         Exec("UPDATE TBL_CUSTOMER SET FAX = '03-1111-2222' WHERE CUSTOMER_CD = ?", C1)
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
@@ -209,7 +209,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub HouseInfo_NewWork_RegistersCaseAndHandsCodeOn_B3b()
+    Public Sub HouseInfo_NewWork_RegistersCaseAndHandsCodeOn()
         Dim main = StartMainWindow()
         Dim handedOn As String = Nothing
         Using answer As New ModalAnswerer(onDialog:=Handlers(
@@ -225,7 +225,7 @@ Public Class BusinessTests
                                                 ci.cmb_status.Text = "折衝中"
                                                 ci.btn_regist.PerformClick()
                                             End Sub)))
-            ' search menu → one-shot search by name → customer detail → house (customer area, J7/J16/J28)
+            ' search menu → one-shot search by name → customer detail → house, as in the customer area
             main.Event_検索メニューへ()
             main.MdiChildren.OfType(Of frm_SearchMenu)().First().Button1.PerformClick()
             Dim s As frm_customer_search = main.frmCustomerSearch
@@ -244,7 +244,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_InvestigationAndOrder_ThenBackRemovesOrder_B4B5()
+    Public Sub Negotiating_InvestigationAndOrder_ThenBackRemovesOrder()
         Exec("INSERT INTO TBL_ORDER (BUSINESS_CD, ORDER_DATE, LAST_ORDER_MONEY) VALUES (?, '2025/05/02', 1)", NEGO)
         EditNego(Sub(ed)
                      ed.cmb_investigation_year.Text = "2025" : ed.cmb_investigation_month.Text = "04" : ed.cmb_investigation_day.Text = "20"
@@ -302,7 +302,7 @@ Public Class BusinessTests
     <InlineData("逸注", 4, "TBL_CANCEL")>
     <InlineData("中止", 5, "TBL_STOP")>
     <InlineData("延期", 6, "TBL_POSTPONEMENT")>
-    Public Sub Negotiating_ToStatusAndBack_RowAddedThenRemoved_B13B14B15(ByVal name As String, ByVal code As Integer, ByVal table As String)
+    Public Sub Negotiating_ToStatusAndBack_RowAddedThenRemoved(ByVal name As String, ByVal code As Integer, ByVal table As String)
         Dim back As Boolean = False
         Dim regist As Action(Of Form) = Sub(f)
                                             If back Then f.Controls.Find("cmb_status", True)(0).Text = "折衝中" Else f.Controls.Find("txt_reason", True)(0).Text = "営業試験の理由"
@@ -327,7 +327,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Order_ToDeliveryAndBack_B12()
+    Public Sub Order_ToDeliveryAndBack()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Handlers(
             Once(Of frm_order)(Sub(o)
@@ -354,7 +354,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Order_InquiryView_ShowsCase_B11()
+    Public Sub Order_InquiryView_ShowsCase()
         Dim seen As String = Nothing
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Handlers(
@@ -374,7 +374,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_EstimateAndMemo_B6B8()
+    Public Sub Negotiating_EstimateAndMemo()
         Dim shown As String = "", memoRows As Integer = 0
         EditNego(Sub(ed)
                      ed.btn_estimate.PerformClick()
@@ -400,7 +400,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_MemoEditWithImpossibleDate_MessageAndMemoKept_B8()
+    Public Sub Negotiating_MemoEditWithImpossibleDate_MessageAndMemoKept()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             answer.OnDialog = Handlers(Once(Of frm_inquiry_edit)(Sub(ed)
@@ -425,7 +425,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_ApplianceAndSubcontractorByKana_B9B10()
+    Public Sub Negotiating_ApplianceAndSubcontractorByKana()
         EditNego(Sub(ed)
                      ed.btn_appliance.PerformClick()
                      ed.btn_trader.PerformClick()

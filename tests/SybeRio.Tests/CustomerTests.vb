@@ -1,5 +1,5 @@
 ''' <summary>
-''' Customer area (issue 6, J4–J38): registration, zip lookup, one-shot / saved / conditional searches, the
+''' Customer area: registration, zip lookup, one-shot / saved / conditional searches, the
 ''' result list, customer detail and house info, run through MainWindow and its screens. Made-up customers
 ''' 顧客試験太郎 (9601, two cases) and 顧客試験花子 (9602, one case) are put in the database for every test.
 ''' </summary>
@@ -46,7 +46,7 @@ Public Class CustomerTests
         Return main.MdiChildren.OfType(Of frm_SearchMenu)().First()
     End Function
 
-    ''' <summary>Search menu → one-shot search for "顧客試験" by name (J7 button 1).</summary>
+    ''' <summary>Search menu → one-shot search for "顧客試験" by name (Button1).</summary>
     Private Shared Function SearchByName(ByVal main As MainWindow) As frm_customer_search
         main.Event_検索メニューへ()
         SearchMenu(main).Button1.PerformClick()
@@ -57,7 +57,7 @@ Public Class CustomerTests
         Return s
     End Function
 
-    ''' <summary>Result list → detail of one customer (J16, col_edit).</summary>
+    ''' <summary>Result list → detail of one customer (col_edit).</summary>
     Private Shared Function OpenDetail(ByVal main As MainWindow, ByVal code As Integer) As frm_customer_info
         Dim s As frm_customer_search = SearchByName(main)
         ClickCell(s, s.dg_search, "col_edit", RowOf(s.dg_search, "col_customer_cd", code))
@@ -65,7 +65,7 @@ Public Class CustomerTests
     End Function
 
     <Fact>
-    Public Sub RegisterCustomer_ConfirmSavesCustomerAndJob_J4J5()
+    Public Sub RegisterCustomer_ConfirmSavesCustomerAndJob()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             main.Event_顧客情報管理()
@@ -108,7 +108,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub ZipButton_SeveralAddresses_ChoiceFillsAddress_J6()
+    Public Sub ZipButton_SeveralAddresses_ChoiceFillsAddress()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
                                                         Dim sel = TryCast(f, frm_select_address)
@@ -130,7 +130,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub OneShotSearch_ByNameAndKana_ListsMadeUpCustomers_J7()
+    Public Sub OneShotSearch_ByNameAndKana_ListsMadeUpCustomers()
         Dim main = StartMainWindow()
         Dim s = SearchByName(main)
         Assert.Equal(2, s.dg_search.RowCount)
@@ -142,9 +142,9 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
-    ''' <summary>Conditional search (name contains 顧客試験, AND) → results → save to a slot (J36, J37, J9) → run and delete the slot (J8).</summary>
+    ''' <summary>Conditional search (name contains 顧客試験, AND) → results → save to a slot → run and delete the slot.</summary>
     <Fact>
-    Public Sub ConditionalSearch_SaveRunAndDeleteSlot_J36J37J9J8()
+    Public Sub ConditionalSearch_SaveRunAndDeleteSlot()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
                                                         Dim c = TryCast(f, frm_condition_regist)
@@ -206,7 +206,7 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
-    ''' <summary>Search history (J37/J38): each search records its own conditions with their NOT flags.</summary>
+    ''' <summary>Search history: each search records its own conditions with their NOT flags.</summary>
     <Fact>
     Public Sub ConditionalSearch_HistoryNotFlagFollowsEachSearch()
         Exec("DELETE FROM TBL_NEW_SEARCH_CONDITION WHERE USER_ID = 'admin'")
@@ -304,7 +304,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub ResultList_CsvOfCheckedRows_J10()
+    Public Sub ResultList_CsvOfCheckedRows()
         Dim main = StartMainWindow()
         Dim file As String = Path.Combine(Path.GetTempPath(), "customer-test.csv")
         IO.File.Delete(file)
@@ -327,7 +327,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub ResultList_TotalOrderAmount_J14()
+    Public Sub ResultList_TotalOrderAmount()
         Dim main = StartMainWindow()
         Dim s = SearchByName(main)
         s.btn_total.PerformClick()
@@ -336,7 +336,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub ResultList_BulkRankChange_J15()
+    Public Sub ResultList_BulkRankChange()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             Dim s = SearchByName(main)
@@ -349,9 +349,9 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
-    ''' <summary>Several cases open frm_business_history with the customer's cases; one case opens its status dialog (J18).</summary>
+    ''' <summary>Several cases open frm_business_history with the customer's cases; one case opens its status dialog.</summary>
     <Fact>
-    Public Sub ResultList_ConstructionHistory_J18()
+    Public Sub ResultList_ConstructionHistory()
         Dim main = StartMainWindow()
         Dim seen As New List(Of String)
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
@@ -368,7 +368,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub ResultList_DeleteCustomer_RemovesCustomerAndChildren_J17()
+    Public Sub ResultList_DeleteCustomer_RemovesCustomerAndChildren()
         Exec("INSERT INTO TBL_CUSTOMER_FAMILY (CUSTOMER_CD, FAMILY_CD, NAME) VALUES (?, 1, '顧客試験子')", C2)
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
@@ -385,7 +385,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub ResultList_DeletePage_CustomerWithoutJob_ShowsNoEarlierJob_J17()
+    Public Sub ResultList_DeletePage_CustomerWithoutJob_ShowsNoEarlierJob()
         Exec("UPDATE TBL_JOB SET COMPANY_NAME = '試験商事' WHERE CUSTOMER_CD = ?", C1)
         Exec("DELETE FROM TBL_JOB WHERE CUSTOMER_CD = ?", C2)
         Dim main = StartMainWindow()
@@ -400,9 +400,9 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
-    ''' <summary>House delete on the detail screen removes the house with its cases, then shows the remaining houses (J25).</summary>
+    ''' <summary>House delete on the detail screen removes the house with its cases, then shows the remaining houses.</summary>
     <Fact>
-    Public Sub Detail_HouseDelete_RemovesHouseAndItsCases_J25()
+    Public Sub Detail_HouseDelete_RemovesHouseAndItsCases()
         Exec("INSERT INTO TBL_HOUSE (CUSTOMER_CD, HOUSE_CD, HOUSE_NAME) VALUES (?, 2, '別宅')", C1)
         Exec("UPDATE TBL_BUSINESS SET HOUSE_CD = 2 WHERE BUSINESS_CD = 9602")
         Dim main = StartMainWindow()
@@ -420,7 +420,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub Detail_FamilyAddAndEdit_J21()
+    Public Sub Detail_FamilyAddAndEdit()
         Dim main = StartMainWindow()
         Dim step1 As Boolean = False
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
@@ -480,7 +480,7 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub Detail_SalesHistoryAddEditFilter_J24()
+    Public Sub Detail_SalesHistoryAddEditFilter()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
                                                         Dim h = TryCast(f, frm_customer_history)
@@ -502,9 +502,9 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
-    ''' <summary>Introducer dialog: the name lookup finds both made-up customers and asks through frm_selectCustomer (J23).</summary>
+    ''' <summary>Introducer dialog: the name lookup finds both made-up customers and asks through frm_selectCustomer.</summary>
     <Fact>
-    Public Sub Detail_IntroducerNameLookup_ChoosesCustomer_J23()
+    Public Sub Detail_IntroducerNameLookup_ChoosesCustomer()
         Dim main = StartMainWindow()
         Dim listed As Integer = -1, started As Boolean = False
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
@@ -585,9 +585,9 @@ Public Class CustomerTests
         sel.Dispose()
     End Sub
 
-    ''' <summary>House info of 本宅: add an appliance to a case (J32) and a subcontractor found by kana through frm_select_subcontractor (J33).</summary>
+    ''' <summary>House info of 本宅: add an appliance to a case and a subcontractor found by kana through frm_select_subcontractor.</summary>
     <Fact>
-    Public Sub HouseInfo_ApplianceAndSubcontractor_J32J33()
+    Public Sub HouseInfo_ApplianceAndSubcontractor()
         Dim main = StartMainWindow()
         Dim started As Boolean = False
         Using answer As New ModalAnswerer(onDialog:=Sub(f)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Excel outputs (J11, J27, J39, J40, J42, B18–B20 and the analysis outputs): a customer with a case in
+''' The Excel outputs of the customer, business and analysis areas: a customer with a case in
 ''' negotiation and a delivered case are put in the database, each clsOutput_* call writes its workbook
 ''' through the Excel stand-in (stubs/Excel) from the templates, and the saved file's cells are read back.
 ''' </summary>
@@ -46,7 +46,7 @@ Public Class ExcelOutputTests
     End Property
 
     <Fact>
-    Public Sub CustomerList_J11()
+    Public Sub CustomerList()
         Dim dt As DataTable = mdl_CunstomerSQL.selectCustomer_from_name(NAME).Tables(0)
         Dim f As String = OutFile("customerlist")
         Assert.Equal(0, New clsOutput_CustomerInfo().outputCustomerlist(dt, f, "氏名：" & NAME, New ArrayList From {CStr(CUS)}))
@@ -61,7 +61,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub CustomerSheet_J27()
+    Public Sub CustomerSheet()
         Dim f As String = OutFile("customerinfo")
         Assert.Equal(0, New clsOutput_CustomerInfo().outputCustomerinfo(CStr(CUS), f))
         Dim s = Sheet(f)
@@ -73,7 +73,7 @@ Public Class ExcelOutputTests
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
-    Public Sub BusinessList_J39(ByVal memo As Boolean)
+    Public Sub BusinessList(ByVal memo As Boolean)
         Dim dt As DataTable = mdl_businessSQL.selectNegotiations(" AND busi.BUSINESS_CD = " & NEGO, 0).Tables(0)
         Dim f As String = OutFile("businesslist" & memo)
         Assert.Equal(0, New clsOutput_Business().outputBusinesslist(dt, f, "", memo, "", New ArrayList From {CStr(NEGO)}))
@@ -87,7 +87,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub RfmReport_J40()
+    Public Sub RfmReport()
         Exec("DELETE FROM TBL_ANALYSIS_CONDITION")
         For Each t As String In {"R", "F", "M"}
             For i As Integer = 1 To 5
@@ -106,7 +106,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub LayerSampleList_J42()
+    Public Sub LayerSampleList()
         Dim dt As DataTable = mdl_CunstomerSQL.SelectLayerSampleCustomer(1, 0, 1, 1, 0, 1, 1, 1).Tables(0)
         Dim f As String = OutFile("layersample")
         Assert.Equal(0, New clsOutput_LayerSample().outputLayerSampleList(dt, f, 5, 1, 1, "優良顧客"))
@@ -116,7 +116,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub YearlyObRate_B19()
+    Public Sub YearlyObRate()
         Dim f As String = OutFile("ob")
         Assert.Equal(0, New clsOutput_Order().outputOBReport(f, 4))
         Dim s = Sheet(f)
@@ -127,7 +127,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub YearlyRepeatRate_B19()
+    Public Sub YearlyRepeatRate()
         Dim f As String = OutFile("repeat")
         Assert.Equal(0, New clsOutput_Order().outputAllRepetReport(f, 4))
         Dim s = Sheet(f)
@@ -136,7 +136,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub YearlyCpo_B20()
+    Public Sub YearlyCpo()
         Exec("DELETE FROM TBL_ANALYSIS_CPO WHERE MEMO = ?", "チラシ")
         Exec("INSERT INTO TBL_ANALYSIS_CPO (CPO_YEAR, MEMO, NEW_MONEY, OB_MONEY, TOTAL_MONEY) VALUES (?, ?, 30000, 20000, 50000)", Delivered.Year, "チラシ")
         Dim f As String = OutFile("cpo")
@@ -151,7 +151,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub OrderMoneyGraph_B19()
+    Public Sub OrderMoneyGraph()
         Dim y As Integer = Delivered.Year, m As Integer = Delivered.Month
         Dim ds As DataSet = mdl_businessSQL.selectMonthlyOrderMoneyEx(CStr(y), m.ToString("00"), CStr(y), m.ToString("00"))
         Dim f As String = OutFile("ordermoney")
@@ -163,7 +163,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub OrderRatioGraph_B19()
+    Public Sub OrderRatioGraph()
         Dim y As String = Delivered.ToString("yyyy"), m As String = Delivered.ToString("MM")
         Dim f As String = OutFile("orderratio")
         Assert.Equal(0, New clsOutput_Order().outputOrderRatioGraph(3, mdl_businessSQL.selectEstimateMoney(y, m, y, m), mdl_businessSQL.selectOrderRatioEx(y, m, y, m), f, CInt(y), CInt(m), CInt(y), CInt(m)))
@@ -172,7 +172,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub TargetAgainstActualGraph_B19()
+    Public Sub TargetAgainstActualGraph()
         Dim y As String = Delivered.ToString("yyyy"), m As String = Delivered.ToString("MM")
         Dim ds As DataSet = mdl_businessSQL.selectPersonOrderMoney(y, m, y, m)
         Dim f As String = OutFile("target")
@@ -183,7 +183,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub InquiryDivGraph_B19()
+    Public Sub InquiryDivGraph()
         Dim y As String = Delivered.ToString("yyyy"), m As String = Delivered.ToString("MM")
         Dim ds As DataSet = mdl_businessSQL.selectInquiryOrderMoney(y, m, y, m)
         Dim f As String = OutFile("bydiv")
@@ -194,7 +194,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub RepetitionGraph_B19()
+    Public Sub RepetitionGraph()
         Dim ds As DataSet = mdl_businessSQL.selectRepetitionData()
         Dim f As String = OutFile("repetition")
         Assert.Equal(0, New clsOutput_Order().outputRepetitionReport("繰返", ds, 0, f, "繰返"))
@@ -203,7 +203,7 @@ Public Class ExcelOutputTests
     End Sub
 
     <Fact>
-    Public Sub RankList_B19()
+    Public Sub RankList()
         Dim ds As DataSet = mdl_businessSQL.selectRankList("1")
         Dim f As String = OutFile("ranklist")
         Assert.Equal(0, New clsOutput_RankList().outputRanklist({"ランク", "引合日"}, ds, f))

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Address labels and postcards (J12): a person and a company put in the database are found by the name
+''' Address labels and postcards: a person and a company put in the database are found by the name
 ''' search, checked in the search grid and printed through frm_customer_print.print in each layout (through
 ''' the ActiveReports stand-in, stubs/ActiveReports); the PDF's text is read back with pdftotext.
 ''' </summary>
