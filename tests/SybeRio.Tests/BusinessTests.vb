@@ -97,7 +97,7 @@ Public Class BusinessTests
             l.btn_clear.PerformClick()
             Assert.Equal("", l.txt_item_1_value.Text)
         End Using
-        Assert.Equal(2, Query("SELECT COUNT(*) FROM TBL_BUSINESS WHERE RANK = 'C' AND BUSINESS_CD IN (9721, 9722)").Rows(0)(0))
+        Assert.Equal(2, Query("SELECT COUNT(*) FROM TBL_BUSINESS WHERE RANK = 'C' AND BUSINESS_CD IN (" & NEGO & ", " & ORDER & ")").Rows(0)(0))
         main.Dispose()
     End Sub
 
@@ -150,7 +150,7 @@ Public Class BusinessTests
             n.btn_regist.PerformClick()
             Assert.True(main.frmBusinessList.Visible)
         End Using
-        Dim b = Query("SELECT BUSINESS_CD, STATUS, HOUSE_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = 9721 AND BUSINESS_CD <> 9721")
+        Dim b = Query("SELECT BUSINESS_CD, STATUS, HOUSE_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = " & C1 & " AND BUSINESS_CD <> " & NEGO)
         Assert.Equal(1, b.Rows.Count)
         Assert.Equal(1, CInt(b.Rows(0)("STATUS")))
         Assert.Equal("営業試験の初回訪問", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = " & CStr(b.Rows(0)("BUSINESS_CD"))).Rows(0)(0))
@@ -204,7 +204,7 @@ Public Class BusinessTests
             Next
             n.btn_regist.PerformClick()
         End Using
-        Assert.Equal("--", Query("SELECT FAX FROM TBL_CUSTOMER WHERE CUSTOMER_CD = 9722").Rows(0)(0))
+        Assert.Equal("--", Query("SELECT FAX FROM TBL_CUSTOMER WHERE CUSTOMER_CD = " & C2).Rows(0)(0))
         main.Dispose()
     End Sub
 
@@ -236,7 +236,7 @@ Public Class BusinessTests
             main.frmCustomerInfo.btn_house_edit.PerformClick()
             main.frmHouseInfo.btn_construction_new.PerformClick()
         End Using
-        Dim b = Query("SELECT BUSINESS_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = 9721 AND BUSINESS_CD <> 9721")
+        Dim b = Query("SELECT BUSINESS_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = " & C1 & " AND BUSINESS_CD <> " & NEGO)
         Assert.Equal(CStr(b.Rows(0)(0)), handedOn)
         Assert.Equal("物件からの工事", Query("SELECT CONSTRUCTION_NAME FROM TBL_ESTIMATE WHERE BUSINESS_CD = " & handedOn).Rows(0)(0))
         mdl_Common.unLockCustomer()
@@ -254,7 +254,7 @@ Public Class BusinessTests
                      ed.btn_regist.PerformClick()
                  End Sub, Once(Of frm_order)(Sub(o) o.btn_regist.PerformClick()))
         Assert.Equal(2, Status(NEGO))
-        Dim inv = Query("SELECT INVESTIGATION_PERSON, INVESTIGATION_GROUP_NAME, INVESTIGATION_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = 9721").Rows(0)
+        Dim inv = Query("SELECT INVESTIGATION_PERSON, INVESTIGATION_GROUP_NAME, INVESTIGATION_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = " & NEGO).Rows(0)
         Assert.Equal("営業　太郎", inv(0))
         Assert.Equal("営業部", inv(1))
         Assert.Equal("床下点検", inv(2))
@@ -341,7 +341,7 @@ Public Class BusinessTests
             Dim l = OpenList(main)
             ClickCell(l, l.dg_order, "col_order_detail", RowOf(l.dg_order, "col_order_business_cd", ORDER))
             Assert.Equal(3, Status(ORDER))
-            Assert.Equal("営業試験の引渡し", Query("SELECT DELIVERY_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = 9722").Rows(0)(0))
+            Assert.Equal("営業試験の引渡し", Query("SELECT DELIVERY_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = " & ORDER).Rows(0)(0))
             answer.OnDialog = Once(Of frm_delivery)(Sub(d)
                                                        d.cmb_status.Text = "折衝中"
                                                        d.btn_regist.PerformClick()
@@ -395,8 +395,8 @@ Public Class BusinessTests
                                            End Sub))
         Assert.Equal("営業試験の見積", shown)
         Assert.Equal(1, memoRows)
-        Assert.Equal("650000", CStr(Query("SELECT ESTIMATE_MONEY FROM TBL_ESTIMATE WHERE BUSINESS_CD = 9721").Rows(0)(0)))
-        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = 9721").Rows(0)(0))
+        Assert.Equal("650000", CStr(Query("SELECT ESTIMATE_MONEY FROM TBL_ESTIMATE WHERE BUSINESS_CD = " & NEGO).Rows(0)(0)))
+        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = " & NEGO).Rows(0)(0))
     End Sub
 
     <Fact>
@@ -420,7 +420,7 @@ Public Class BusinessTests
             ClickCell(l, l.dg_negotiations, "col_detail", RowOf(l.dg_negotiations, "col_business_cd", NEGO))
             Assert.Contains(answer.Messages, Function(m) m.Contains("日付が正しくありません"))
         End Using
-        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = 9721").Rows(0)(0))
+        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = " & NEGO).Rows(0)(0))
         main.Dispose()
     End Sub
 
@@ -444,8 +444,8 @@ Public Class BusinessTests
                                                   t.Button1.PerformClick()
                                                   t.btn_regist.PerformClick()
                                               End Sub))
-        Assert.Equal("銀", Query("SELECT COLOR FROM TBL_APPLIANCE WHERE BUSINESS_CD = 9721").Rows(0)(0))
-        Dim trader = Query("SELECT SUBCONTRACTOR_NAME, PHONE FROM TBL_SUBCONTRACTOR WHERE BUSINESS_CD = 9721").Rows(0)
+        Assert.Equal("銀", Query("SELECT COLOR FROM TBL_APPLIANCE WHERE BUSINESS_CD = " & NEGO).Rows(0)(0))
+        Dim trader = Query("SELECT SUBCONTRACTOR_NAME, PHONE FROM TBL_SUBCONTRACTOR WHERE BUSINESS_CD = " & NEGO).Rows(0)
         Assert.Equal("営業試験設備", trader(0))
         Assert.Equal("022-222-2222", trader(1))
     End Sub
