@@ -344,7 +344,7 @@ Public Class CustomerTests
             s.btn_upd_rank.PerformClick()
         End Using
         ' every customer of the result list, then the list is searched again
-        Assert.Equal(2, Query("SELECT * FROM TBL_CUSTOMER WHERE CUSTOMER_CD IN (9601, 9602) AND RANK = 'B'").Rows.Count)
+        Assert.Equal(2, Query("SELECT * FROM TBL_CUSTOMER WHERE CUSTOMER_CD IN (" & C1 & ", " & C2 & ") AND RANK = 'B'").Rows.Count)
         Assert.Equal(2, main.frmCustomerSearch.dg_search.RowCount)
         main.Dispose()
     End Sub
@@ -377,10 +377,10 @@ Public Class CustomerTests
             main.frmCustomerDelete.btn_delete.PerformClick()
         End Using
         For Each t As String In {"TBL_CUSTOMER", "TBL_JOB", "TBL_HOUSE", "TBL_CUSTOMER_FAMILY", "TBL_BUSINESS"}
-            Assert.Equal(0, Query("SELECT * FROM " & t & " WHERE CUSTOMER_CD = 9602").Rows.Count)
+            Assert.Equal(0, Query("SELECT * FROM " & t & " WHERE CUSTOMER_CD = " & C2).Rows.Count)
         Next
         Assert.Equal(0, Query("SELECT * FROM TBL_ESTIMATE WHERE BUSINESS_CD = 9603").Rows.Count)
-        Assert.Equal(1, Query("SELECT * FROM TBL_CUSTOMER WHERE CUSTOMER_CD = 9601").Rows.Count)
+        Assert.Equal(1, Query("SELECT * FROM TBL_CUSTOMER WHERE CUSTOMER_CD = " & C1).Rows.Count)
         main.Dispose()
     End Sub
 
@@ -413,16 +413,16 @@ Public Class CustomerTests
             Assert.Equal(1, info.cmb_object_name.Items.Count)
             info.btn_back.PerformClick()
         End Using
-        Assert.Equal(0, Query("SELECT * FROM TBL_HOUSE WHERE CUSTOMER_CD = 9601 AND HOUSE_CD = 2").Rows.Count)
+        Assert.Equal(0, Query("SELECT * FROM TBL_HOUSE WHERE CUSTOMER_CD = " & C1 & " AND HOUSE_CD = 2").Rows.Count)
         Assert.Equal(0, Query("SELECT * FROM TBL_ESTIMATE WHERE BUSINESS_CD = 9602").Rows.Count)
-        Assert.Equal(1, Query("SELECT * FROM TBL_BUSINESS WHERE CUSTOMER_CD = 9601").Rows.Count)
+        Assert.Equal(1, Query("SELECT * FROM TBL_BUSINESS WHERE CUSTOMER_CD = " & C1).Rows.Count)
         main.Dispose()
     End Sub
 
     <Fact>
     Public Sub Detail_FamilyAddAndEdit()
         Dim main = StartMainWindow()
-        Dim step1 As Boolean = False
+        Dim editShowsSaved As Boolean = False
         Using answer As New ModalAnswerer(onDialog:=Sub(f)
                                                         Dim fam = TryCast(f, frm_customer_family)
                                                         If fam Is Nothing Then Return
@@ -432,22 +432,22 @@ Public Class CustomerTests
                                                             fam.txt_corp_name.Text = "試験大学"
                                                         Else
                                                             ' edit: the dialog shows what was saved
-                                                            step1 = fam.txt_name.Text = "顧客試験一郎" AndAlso fam.cmb_generation.SelectedIndex = 3 AndAlso fam.cmb_living.SelectedIndex = 2 AndAlso fam.txt_corp_name.Text = "試験大学"
+                                                            editShowsSaved = fam.txt_name.Text = "顧客試験一郎" AndAlso fam.cmb_generation.SelectedIndex = 3 AndAlso fam.cmb_living.SelectedIndex = 2 AndAlso fam.txt_corp_name.Text = "試験大学"
                                                             fam.txt_family_memo.Text = "修正"
                                                         End If
                                                         fam.btn_regist.PerformClick()
                                                     End Sub)
             Dim info = OpenDetail(main, C1)
             info.btn_family_new.PerformClick()
-            Dim row = Query("SELECT FAMILY_CD, GENERATION, LIVING_DIV FROM TBL_CUSTOMER_FAMILY WHERE CUSTOMER_CD = 9601").Rows(0)
+            Dim row = Query("SELECT FAMILY_CD, GENERATION, LIVING_DIV FROM TBL_CUSTOMER_FAMILY WHERE CUSTOMER_CD = " & C1).Rows(0)
             Assert.Equal(Today.Year - 10, CInt(row("GENERATION")))
             Assert.Equal(1, CInt(row("LIVING_DIV")))
             ClickCell(info, info.dg_family, "col_family_edit", 0)
-            Assert.True(step1)
+            Assert.True(editShowsSaved)
             info.btn_back.PerformClick()
         End Using
-        Assert.Equal("修正", Query("SELECT MEMO FROM TBL_CUSTOMER_FAMILY WHERE CUSTOMER_CD = 9601").Rows(0)(0))
-        Assert.Equal("試験大学", Query("SELECT COMPANY_NAME FROM TBL_JOB WHERE CUSTOMER_CD = 9601 AND FAMILY_CD <> '0'").Rows(0)(0))
+        Assert.Equal("修正", Query("SELECT MEMO FROM TBL_CUSTOMER_FAMILY WHERE CUSTOMER_CD = " & C1).Rows(0)(0))
+        Assert.Equal("試験大学", Query("SELECT COMPANY_NAME FROM TBL_JOB WHERE CUSTOMER_CD = " & C1 & " AND FAMILY_CD <> '0'").Rows(0)(0))
         main.Dispose()
     End Sub
 
@@ -496,7 +496,7 @@ Public Class CustomerTests
             ClickCell(info, info.dg_history, "col_history_edit", 0)
             info.btn_back.PerformClick()
         End Using
-        Dim row = Query("SELECT SUBJECT, BUSINESS_KIND, BUSINESS_DATE FROM TBL_CUSTOMER_HISTORY WHERE CUSTOMER_CD = 9601").Rows(0)
+        Dim row = Query("SELECT SUBJECT, BUSINESS_KIND, BUSINESS_DATE FROM TBL_CUSTOMER_HISTORY WHERE CUSTOMER_CD = " & C1).Rows(0)
         Assert.Equal("初回訪問（修正）", row("SUBJECT"))
         Assert.Equal(Today, CDate(row("BUSINESS_DATE")).Date)
         main.Dispose()
@@ -530,7 +530,7 @@ Public Class CustomerTests
             info.btn_back.PerformClick()
         End Using
         Assert.Equal(2, listed)
-        Dim intro = Query("SELECT i.NAME, i.INTRODUCER_CUSTOMER_CD FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = 9601")
+        Dim intro = Query("SELECT i.NAME, i.INTRODUCER_CUSTOMER_CD FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = " & C1)
         Assert.Equal(N2, intro.Rows(0)("NAME"))
         Assert.Equal(C2, CInt(intro.Rows(0)("INTRODUCER_CUSTOMER_CD")))
         main.Dispose()
@@ -564,7 +564,7 @@ Public Class CustomerTests
             info.btn_back.PerformClick()
             Assert.Empty(answer.Messages)
         End Using
-        Dim intro = Query("SELECT i.NAME, i.PHONE, i.FAX, i.JOB_PHONE FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = 9601")
+        Dim intro = Query("SELECT i.NAME, i.PHONE, i.FAX, i.JOB_PHONE FROM TBL_INTRODUCER i JOIN TBL_REL_INTRODUCER r ON r.INTRODUCER_CD = i.INTRODUCER_CD WHERE r.CUSTOMER_CD = " & C1)
         Assert.Equal(N2, intro.Rows(0)("NAME"))
         Assert.Equal("03-3333-4444", intro.Rows(0)("PHONE"))
         Assert.Equal("--", intro.Rows(0)("FAX"))
