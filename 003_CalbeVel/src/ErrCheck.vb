@@ -71,7 +71,6 @@ Partial Public Class ErrCheck
 
         ' csvRecord must hold at least 36 elements, since the highest index read is 35. A short
         ' row or a Nothing element at a read index throws before the remaining fields are checked.
-        Dim DRLU As New Util()
 
         '■取込レコードの必須チェック 顧客物件情報
         '必須チェックを行い、不正が見つかった場合はログを出力する
