@@ -177,10 +177,10 @@ Public Class frm_customer_regist
             If strErr <> "" Then
                 ErrMsgDialog(strErr)
             Else
-                Dim lp1 As String = ""
+                Dim existingPhone As String = ""
                 '同名チェック
-                If Not checkCustomerName(txt_name.Text, "", lp1) Then
-                    Select Case lp1
+                If Not checkCustomerName(txt_name.Text, "", existingPhone) Then
+                    Select Case existingPhone
                         Case txt_phone_top.Text & "-" & txt_phone_middle.Text & "-" & txt_phone_bottom.Text
                             ret = MsgBox("同じ氏名・電話番号1の顧客が既に登録されています。登録を続けてよろしいでしょうか？", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo, "顧客情報登録確認")
                             ' Answering No returns before the confirmation screen is opened, so
