@@ -10,9 +10,8 @@ Public Class OldToNew
 
 #Region "旧→新へのデータ移行_一覧"
     Public Sub GetOldData(ByRef ds As DataSet, ByRef filePath As String)
-        Dim sf As String = filePath
         Dim str As String = "Provider=Microsoft.Jet.OLEDB.4.0;"
-        str &= "Data Source=" & sf & ";"
+        str &= "Data Source=" & filePath & ";"
 
         Dim cn As New OleDb.OleDbConnection(str)
         Try
