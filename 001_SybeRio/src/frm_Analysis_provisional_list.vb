@@ -541,7 +541,7 @@ Public Class frm_Analysis_provisional_list
 
 
         '納品　＜未納品より＞	登録
-        i = updateInquiryDelivery(regist, strPersonCd, personCd, personCd, convertDBNull(dr("RECEPTIONIST_DATE")), convertDBNull(dr("DELIVERY_DATE")), "", 3)
+        i = updateInquiryDelivery(regist, strPersonCd, personCd, personCd, convertDBNull(dr("RECEPTIONIST_DATE")), convertDBNull(dr("DELIVERY_DATE")), "", STATUS_DELIVERY)
         Select Case i
             Case 1
             Case Else

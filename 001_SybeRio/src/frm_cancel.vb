@@ -237,7 +237,7 @@ Public Class frm_cancel
             If ret <> 1 Then
                 sql.RollbackTransaction()
             Else
-                If statusCd = 1 Then
+                If statusCd = STATUS_NEGOTIATIONS Then
                     ret = deleteCancel(sql, select_business_cd)
                 End If
                 sql.CommitTransaction()

@@ -306,7 +306,7 @@ Public Class frm_stop
             Else
                 ' The stop record for status code 1 is deleted in the same transaction before the
                 ' commit; its result is not checked before the dialog closes with OK.
-                If CDbl(STS) = 1 Then
+                If CDbl(STS) = STATUS_NEGOTIATIONS Then
                     '中止情報を削除
                     Ret = deleteStop(obj_SQLEX, select_business_cd)
                 End If
