@@ -24,7 +24,7 @@ Public Class frm_business_history
             If dg_history.Columns(e.ColumnIndex).Name = "col_history_edit" Then
                 '状態ごとの画面を開く
                 Select Case CInt(dg_history.Rows(e.RowIndex).Cells("col_status").Value)
-                    Case 1
+                    Case STATUS_NEGOTIATIONS
                         Dim frm_inquiry_edit As New frm_inquiry_edit()
                         frm_inquiry_edit.select_business_cd = business_cd
                         frm_inquiry_edit.select_customer_cd = select_customer_cd
@@ -34,27 +34,27 @@ Public Class frm_business_history
                         frm_inquiry_edit.lbl_house_name.Text = convertDBNull(row("HOUSE_NAME"))
                         frm_inquiry_edit.ShowDialog()
                         frm_inquiry_edit.Dispose()
-                    Case 2
+                    Case STATUS_ORDER
                         Dim frm_order As New frm_order()
                         frm_order.select_business_cd = business_cd
                         frm_order.ShowDialog()
                         frm_order.Dispose()
-                    Case 3
+                    Case STATUS_DELIVERY
                         Dim frm_delivery As New frm_delivery()
                         frm_delivery.select_business_cd = business_cd
                         frm_delivery.ShowDialog()
                         frm_delivery.Dispose()
-                    Case 4
+                    Case STATUS_CANCEL
                         Dim frm_cancel As New frm_cancel()
                         frm_cancel.select_business_cd = business_cd
                         frm_cancel.ShowDialog()
                         frm_cancel.Dispose()
-                    Case 5
+                    Case STATUS_STOP
                         Dim frm_stop As New frm_stop()
                         frm_stop.select_business_cd = business_cd
                         frm_stop.ShowDialog()
                         frm_stop.Dispose()
-                    Case 6
+                    Case STATUS_DEFERMENT
                         Dim frm_postponement As New frm_postponement()
                         frm_postponement.select_business_cd = business_cd
                         frm_postponement.ShowDialog()

@@ -148,22 +148,22 @@ Public Class frm_construction_input
                 Dim status As Integer
                 'ステータスを折衝中にする
                 If cmb_status.Text = "折衝中" Then
-                    status = 1
+                    status = STATUS_NEGOTIATIONS
                     'ステータスを受注にする
                 ElseIf cmb_status.Text = "受注" Then
-                    status = 2
+                    status = STATUS_ORDER
                     'ステータスを引渡にする
                 ElseIf cmb_status.Text = "引渡し" Then
-                    status = 3
+                    status = STATUS_DELIVERY
                     'ステータスを逸注にする
                 ElseIf cmb_status.Text = "逸注" Then
-                    status = 4
+                    status = STATUS_CANCEL
                     'ステータスを中止にする
                 ElseIf cmb_status.Text = "中止" Then
-                    status = 5
+                    status = STATUS_STOP
                     'ステータスを延期にする
                 ElseIf cmb_status.Text = "延期" Then
-                    status = 6
+                    status = STATUS_DEFERMENT
                 End If
 
                 'ステータス更新処理

@@ -89,23 +89,23 @@ Module mdl_Common
     Public Function getStatusCode(ByVal status_name As String) As Integer
         Dim status_code As Integer
         If status_name = "折衝中" Then
-            status_code = 1
+            status_code = STATUS_NEGOTIATIONS
         End If
         If status_name = "受注" Then
-            status_code = 2
+            status_code = STATUS_ORDER
         End If
         If status_name = "引渡し" Then
-            status_code = 3
+            status_code = STATUS_DELIVERY
         End If
         If status_name = "逸注" Then
-            status_code = 4
+            status_code = STATUS_CANCEL
         End If
         If status_name = "中止" Then
-            status_code = 5
+            status_code = STATUS_STOP
         End If
         If status_name = "延期" Then
 
-            status_code = 6
+            status_code = STATUS_DEFERMENT
         End If
 
         Return status_code
