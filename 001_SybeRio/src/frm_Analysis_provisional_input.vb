@@ -263,9 +263,9 @@ Public Class frm_Analysis_provisional_input
         ' The designer's fixed year list is replaced: a blank entry first, then the current year
         ' plus five down to 1900. In 2024 that is 2029 to 1900, 130 years. The blank entry is what
         ' the date checks treat as "not entered".
-        sysYear = Now.Year + 5
+        sysYear = Now.Year + ADD_YEAR
 
-        While sysYear >= 1900
+        While sysYear >= START_YEAR
             Me.cmb_receptionist_year.Items.Add(sysYear)
             Me.cmb_delivery_year.Items.Add(sysYear)
 

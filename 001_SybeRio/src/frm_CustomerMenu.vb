@@ -119,7 +119,7 @@ Public Class frm_CustomerMenu
             main.frmCustomerRegist.cmb_year.Text = ""
             ' If the current year is Y, the list runs from Y+5 down to 1900. That gives Y-1894
             ' year entries after the blank one, for example 131 entries when Y is 2025.
-            For int = Now.Year + 5 To 1900 Step -1
+            For int = Now.Year + ADD_YEAR To START_YEAR Step -1
                 main.frmCustomerRegist.cmb_year.Items.Add(int)
             Next
 

@@ -16,7 +16,7 @@ Public Class frm_analtsis_cpo
 
             cmb_year.Items.Clear()
             cmb_year.Items.Add("すべて")
-            For i As Integer = num_year To 1900 Step -1
+            For i As Integer = num_year To START_YEAR Step -1
                 cmb_year.Items.Add(i)
             Next
             cmb_year.SelectedIndex = 0

@@ -266,7 +266,7 @@ Public Class frm_business_coustomer_info
             ' can only show a value that is already in its items. For 2024 the list is a blank
             ' entry followed by 2029 down to 1900, so birth years outside that range cannot be
             ' shown.
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year.Items.Add(i)
             Next
 

@@ -91,7 +91,7 @@ Public Class frm_cancel
             cmb_accepted_year.Items.Clear()
             cmb_cancel_year.Items.Clear()
             ' Years are listed newest first, from five years ahead down to 1900.
-            For i As Integer = DateAndTime.Now.Year + 5 To 1900 Step -1
+            For i As Integer = DateAndTime.Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_accepted_year.Items.Add(i)
                 cmb_cancel_year.Items.Add(i)
             Next

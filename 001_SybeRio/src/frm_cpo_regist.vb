@@ -32,7 +32,7 @@ Public Class frm_cpo_regist
             ' The blank first entry leaves the year unselected for a new entry, which the check on
             ' registration then rejects.
             cmb_year.Items.Add("")
-            For i As Integer = yearStart To 1900 Step -1
+            For i As Integer = yearStart To START_YEAR Step -1
                 cmb_year.Items.Add(i)
             Next
 

@@ -26,7 +26,7 @@ Public Class frm_customer_family
             cmb_input_year.Items.Clear()
             cmb_birthday_year.Items.Add("")
             cmb_input_year.Items.Add("")
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_birthday_year.Items.Add(CStr(i))
                 cmb_input_year.Items.Add(CStr(i))
             Next

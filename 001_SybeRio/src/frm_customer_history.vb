@@ -16,7 +16,7 @@ Public Class frm_customer_history
             Dim comName As New clsCommonName
 
             cmb_year.Items.Clear()
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year.Items.Add(CStr(i))
             Next
             cmb_year.Text = Now.ToString("yyyy")

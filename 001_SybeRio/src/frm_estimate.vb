@@ -57,8 +57,8 @@ Public Class frm_estimate
 
             ' Replaces the designer's fixed year lists with years from the current year plus five
             ' down to 1900, newest first.
-            Dim targetYear As Integer = Now.Year + 5
-            Do Until targetYear < 1900
+            Dim targetYear As Integer = Now.Year + ADD_YEAR
+            Do Until targetYear < START_YEAR
                 Me.cmb_estimate_year.Items.Add(targetYear)
                 Me.cmb_order_year.Items.Add(targetYear)
                 Me.cmb_completion_year.Items.Add(targetYear)

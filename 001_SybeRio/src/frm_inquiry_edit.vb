@@ -16,7 +16,7 @@ Public Class frm_inquiry_edit
             cmb_accepted_year.Items.Clear()
             cmb_investigation_year.Items.Clear()
             cmb_investigation_year.Items.Add("")
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_accepted_year.Items.Add(i)
                 cmb_investigation_year.Items.Add(i)
             Next

@@ -15,7 +15,7 @@ Public Class frm_inquiry_memo
             cmb_year.Items.Clear()
             ' The designer's year list is replaced here by integers from five years ahead down to
             ' 1900, newest first.
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year.Items.Add(i)
             Next
             ' In a DropDownList combo, setting Text only selects an item whose text matches

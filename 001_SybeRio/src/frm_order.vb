@@ -306,7 +306,7 @@ Public Class frm_order
             ' Years run from five ahead of the current year down to 1900, newest first. With
             ' current year Y there are Y − 1894 entries. The items are Integers, so they show
             ' without padding.
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_accepted_year.Items.Add(i)
             Next
 

@@ -242,7 +242,7 @@ Public Class frm_order_info
             cmb_receipt_year_5.Items.Add("")
 
 
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_order_year.Items.Add(i)
                 cmb_construction_year.Items.Add(i)
                 cmb_completion_year.Items.Add(i)

@@ -13,7 +13,7 @@ Public Class frm_output_list
             ' This replaces the designer's year list with years running from five years ahead down
             ' to 1900, newest first. For example, in 2024 it holds 2029 to 1900, which is 130
             ' items.
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
 
                 cmb_date1_year.Items.Add(i)
                 cmb_date2_year.Items.Add(i)

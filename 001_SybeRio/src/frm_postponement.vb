@@ -22,7 +22,7 @@ Public Class frm_postponement
 
             cmb_accepted_year.Items.Clear()
             cmb_postponement_year.Items.Clear()
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_accepted_year.Items.Add(i)
                 cmb_postponement_year.Items.Add(i)
             Next

@@ -113,13 +113,13 @@ Public Class frm_search_condition_range
             cmb_year_1.Items.Add("")
             ' Now.Year + 5 down to 1900 gives Now.Year - 1894 years; in 2024 that is 130 items
             ' plus the blank.
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year_1.Items.Add(i)
             Next
             cmb_year_2.Items.Clear()
             '年コンボボックス設定
             cmb_year_2.Items.Add("")
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year_2.Items.Add(i)
             Next
             '日付条件コンボボックス設定
@@ -153,13 +153,13 @@ Public Class frm_search_condition_range
             cmb_nendo_1.Items.Clear()
             '年コンボボックス設定
             cmb_nendo_1.Items.Add("")
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_nendo_1.Items.Add(i)
             Next
             cmb_nendo_2.Items.Clear()
             '年コンボボックス設定
             cmb_nendo_2.Items.Add("")
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_nendo_2.Items.Add(i)
             Next
             '年度条件コンボボックス設定

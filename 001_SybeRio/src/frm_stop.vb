@@ -117,12 +117,12 @@ Public Class frm_stop
             cmb_accepted_year.Items.Clear()
             ' Years run newest first from five years ahead down to 1900, e.g. 2029 to 1900 in
             ' 2024, which is 130 items.
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_accepted_year.Items.Add(i)
             Next
 
             cmb_stop_year.Items.Clear()
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_stop_year.Items.Add(i)
             Next
 

@@ -18,7 +18,7 @@ Public Class frm_water
             cmb_year.Items.Clear()
             ' The designer's year list is replaced, newest first, from five years ahead down to
             ' 1900.
-            For cnt As Integer = Now.Year + 5 To 1900 Step -1
+            For cnt As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year.Items.Add(cnt)
             Next
             cmb_year.Text = Now.Year '現在年月日をセット

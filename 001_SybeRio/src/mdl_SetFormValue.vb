@@ -295,7 +295,7 @@ Module mdl_SetFormValue
         ' ahead of the current year down to 1900, as Integer items.
         formX.frmCustomerInfo.cmb_year.Items.Add("")
         '誕生年
-        For i = Now.Year + 5 To 1900 Step -1
+        For i = Now.Year + ADD_YEAR To START_YEAR Step -1
             formX.frmCustomerInfo.cmb_year.Items.Add(i)
         Next
 
@@ -752,7 +752,7 @@ Module mdl_SetFormValue
         formX.frmCustomerInfo.cmb_build_years.Items.Clear()
         formX.frmCustomerInfo.cmb_build_years.Items.Add("")
         '築年
-        For i = Now.Year To 1900 Step -1
+        For i = Now.Year To START_YEAR Step -1
             formX.frmCustomerInfo.cmb_build_years.Items.Add(i)
         Next
 
