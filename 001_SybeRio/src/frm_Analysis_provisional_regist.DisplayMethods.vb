@@ -35,7 +35,7 @@ Partial Public Class frm_Analysis_provisional_regist
 
         ' If the current year is Y, each list runs from Y+5 down to 1900, newest first, which is
         ' Y-1894 entries.
-        For i = DateAndTime.Now.Year + 5 To 1900 Step -1
+        For i = DateAndTime.Now.Year + ADD_YEAR To START_YEAR Step -1
             Me.cmb_year.Items.Add(i)
             Me.cmb_fiscal_year.Items.Add(i)
             Me.cmb_reception_year.Items.Add(i)

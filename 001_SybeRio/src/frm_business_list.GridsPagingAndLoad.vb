@@ -658,7 +658,7 @@ Partial Public Class frm_business_list
             cmb_date2_year.Items.Add("")
             ' The newest year comes first. If the current year is Y, the list runs from Y+5 down
             ' to 1900, which is Y-1894 years plus the leading blank entry.
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_date1_year.Items.Add(i)
                 cmb_date2_year.Items.Add(i)
             Next

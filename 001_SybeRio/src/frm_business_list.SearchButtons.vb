@@ -38,7 +38,7 @@ Partial Public Class frm_business_list
             frm.frmInquiryNew.cmb_building_unit.DisplayMember = "NAME"
             '来場年度
             frm.frmInquiryNew.cmb_reception_year.Items.Clear()
-            For i As Integer = Now.Year + 5 To 1900 Step -1
+            For i As Integer = Now.Year + ADD_YEAR To START_YEAR Step -1
                 frm.frmInquiryNew.cmb_year.Items.Add(i)
                 frm.frmInquiryNew.cmb_fiscal_year.Items.Add(i)
                 frm.frmInquiryNew.cmb_reception_year.Items.Add(i)

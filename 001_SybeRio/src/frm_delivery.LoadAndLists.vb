@@ -19,9 +19,9 @@ Partial Public Class frm_delivery
             cmb_accepted_year.Items.Clear()
             cmb_delivery_year.Items.Clear()
             '5年後から
-            Dim nowYear As Integer = Now.Year + 5
+            Dim nowYear As Integer = Now.Year + ADD_YEAR
             '1900年まで
-            Do Until nowYear < 1900
+            Do Until nowYear < START_YEAR
                 cmb_accepted_year.Items.Add(nowYear)
                 cmb_delivery_year.Items.Add(nowYear)
                 '年を1ずつ減らす

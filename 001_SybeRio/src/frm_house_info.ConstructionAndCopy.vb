@@ -37,7 +37,7 @@ Partial Public Class frm_house_info
             frm_construction.cmb_reception_year.Items.Clear()
 
             'コンボボックスに値を設定する
-            For count = Year(Now) + 5 To 1900 Step -1
+            For count = Year(Now) + ADD_YEAR To START_YEAR Step -1
                 frm_construction.cmb_year.Items.Add(count)
                 frm_construction.cmb_fiscal_year.Items.Add(count)
                 frm_construction.cmb_reception_year.Items.Add(count)
@@ -226,7 +226,7 @@ Partial Public Class frm_house_info
                 frm_construction_input.cmb_kei_year.Items.Clear()
                 frm_construction_input.cmb_delivery_year.Items.Clear()
 
-                For count = Now.Year + 5 To 1900 Step -1
+                For count = Now.Year + ADD_YEAR To START_YEAR Step -1
                     frm_construction_input.cmb_est_year.Items.Add(count)
                     frm_construction_input.cmb_kei_year.Items.Add(count)
                     frm_construction_input.cmb_delivery_year.Items.Add(count)

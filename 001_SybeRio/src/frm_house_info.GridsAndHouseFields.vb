@@ -128,7 +128,7 @@ Partial Public Class frm_house_info
             cmb_build_years.Items.Add("")
             ' One blank entry comes first, then years from the current one down to 1900. That
             ' gives Now.Year − 1900 + 2 items, so a current year of 2000 would give 102.
-            For year As Integer = Now.Year To 1900 Step -1
+            For year As Integer = Now.Year To START_YEAR Step -1
                 cmb_build_years.Items.Add(year)
             Next
             cmb_land_unit.DataSource = clsCname.getLandUnit().Tables(0)
@@ -246,7 +246,7 @@ Partial Public Class frm_house_info
                 ' frm_delivery, 4 frm_cancel, 5 frm_stop and 6 frm_postponement. The checks are
                 ' separate Ifs, but a cell holds one value, so at most one form opens. Any other
                 ' status opens none and still reaches the reload below.
-                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = 1 Then
+                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = STATUS_NEGOTIATIONS Then
                     Dim frm_inquiry_edit As New frm_inquiry_edit()
                     ' Only the status 1 form receives the customer and house keys and the header
                     ' labels. The other forms get just the business code.
@@ -263,21 +263,21 @@ Partial Public Class frm_house_info
                     ' each job form is disposed here once it returns.
                     frm_inquiry_edit.Dispose()
                 End If
-                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = 2 Then
+                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = STATUS_ORDER Then
                     Dim frm_order As New frm_order()
                     frm_order.select_business_cd = dg_history.Rows(e.RowIndex).Cells("col_history_business_cd").Value
                     If frm_order.ShowDialog() = DialogResult.OK Then
                     End If
                     frm_order.Dispose()
                 End If
-                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = 3 Then
+                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = STATUS_DELIVERY Then
                     Dim frm_delivery As New frm_delivery()
                     frm_delivery.select_business_cd = dg_history.Rows(e.RowIndex).Cells("col_history_business_cd").Value
                     If frm_delivery.ShowDialog() = DialogResult.OK Then
                     End If
                     frm_delivery.Dispose()
                 End If
-                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = 4 Then
+                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = STATUS_CANCEL Then
                     Dim frm_cancel As New frm_cancel()
                     frm_cancel.select_business_cd = dg_history.Rows(e.RowIndex).Cells("col_history_business_cd").Value
 
@@ -285,14 +285,14 @@ Partial Public Class frm_house_info
                     End If
                     frm_cancel.Dispose()
                 End If
-                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = 5 Then
+                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = STATUS_STOP Then
                     Dim frm_stop As New frm_stop()
                     frm_stop.select_business_cd = dg_history.Rows(e.RowIndex).Cells("col_history_business_cd").Value
                     If frm_stop.ShowDialog() = DialogResult.OK Then
                     End If
                     frm_stop.Dispose()
                 End If
-                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = 6 Then
+                If dg_history.Rows(e.RowIndex).Cells("col_status").Value = STATUS_DEFERMENT Then
                     Dim frm_postponement As New frm_postponement()
                     frm_postponement.select_business_cd = dg_history.Rows(e.RowIndex).Cells("col_history_business_cd").Value
                     If frm_postponement.ShowDialog() = DialogResult.OK Then

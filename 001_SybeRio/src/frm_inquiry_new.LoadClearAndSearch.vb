@@ -35,7 +35,7 @@ Partial Public Class frm_inquiry_new
             'コンボの生成
             Dim i As Integer
             '本年度から５年後までを選択可能とする
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year.Items.Add(i)
                 cmb_fiscal_year.Items.Add(i)
                 cmb_reception_year.Items.Add(i)

@@ -563,14 +563,14 @@ Partial Public Class frm_search_condition
             DirectCast(groupBox(strGroup).Controls(strCtl & CStr(i + intState)), ComboBox).Items.Add("")
 
             '20090728 仕様№162 update start
-            Const intMin As Integer = 1900
+            Const intMin As Integer = START_YEAR
 
             With Microsoft.VisualBasic.Now()
 
                 ' Years run from the current year plus five down to 1900, newest first, after the
                 ' blank entry at index 0. Year N therefore sits at index (current year + 5 − N +
                 ' 1).
-                intmemory_year = .Year + 5
+                intmemory_year = .Year + ADD_YEAR
 
                 For intmemory_minyear = intmemory_year To intMin Step -1
                     DirectCast(groupBox(strGroup).Controls(strCtl & CStr(i + intState)), ComboBox).Items.Add(intmemory_minyear)

@@ -88,7 +88,7 @@ Partial Public Class frm_search_condition_backup
             ' Now.Year − 1893 items in all. For Now.Year = 2024 that is "", 2029, 2028 … 1900, 131
             ' items. The blank is a String and the years are boxed Integers, so code reading
             ' SelectedItem must handle both types.
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_year_1.Items.Add(i)
                 cmb_year_2.Items.Add(i)
                 cmb_year_3.Items.Add(i)
@@ -152,7 +152,7 @@ Partial Public Class frm_search_condition_backup
             cmb_Family_birthday_year_2.Items.Clear()
             cmb_Family_birthday_year_1.Items.Add("")
             cmb_Family_birthday_year_2.Items.Add("")
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_Family_birthday_year_1.Items.Add(i)
                 cmb_Family_birthday_year_2.Items.Add(i)
             Next
@@ -229,7 +229,7 @@ Partial Public Class frm_search_condition_backup
             cmb_history_year_2.Items.Clear()
             cmb_history_year_1.Items.Add("")
             cmb_history_year_2.Items.Add("")
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_history_year_1.Items.Add(i)
                 cmb_history_year_2.Items.Add(i)
             Next
@@ -311,7 +311,7 @@ Partial Public Class frm_search_condition_backup
             cmb_house_build_years_4.Items.Add("")
             cmb_house_build_years_5.Items.Add("")
             cmb_house_build_years_6.Items.Add("")
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_house_build_years_1.Items.Add(i)
                 cmb_house_build_years_2.Items.Add(i)
                 cmb_house_build_years_3.Items.Add(i)
@@ -374,7 +374,7 @@ Partial Public Class frm_search_condition_backup
             cmb_contract_year_2.Items.Add("")
             cmb_contract_year_3.Items.Add("")
             cmb_contract_year_4.Items.Add("")
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_contract_year_1.Items.Add(i)
                 cmb_contract_year_2.Items.Add(i)
                 cmb_contract_year_3.Items.Add(i)
@@ -390,7 +390,7 @@ Partial Public Class frm_search_condition_backup
             cmb_delivery_year_2.Items.Add("")
             cmb_delivery_year_3.Items.Add("")
             cmb_delivery_year_4.Items.Add("")
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_delivery_year_1.Items.Add(i)
                 cmb_delivery_year_2.Items.Add(i)
                 cmb_delivery_year_3.Items.Add(i)
@@ -541,7 +541,7 @@ Partial Public Class frm_search_condition_backup
             cmb_diagnosis_year_2.Items.Add("")
             cmb_diagnosis_year_3.Items.Add("")
             cmb_diagnosis_year_4.Items.Add("")
-            For i = Now.Year + 5 To 1900 Step -1
+            For i = Now.Year + ADD_YEAR To START_YEAR Step -1
                 cmb_diagnosis_year_1.Items.Add(i)
                 cmb_diagnosis_year_2.Items.Add(i)
                 cmb_diagnosis_year_3.Items.Add(i)
