@@ -1,4 +1,0 @@
-Partial Class frm_search_condition_backup
-    Inherits System.Windows.Forms.Form
-
-End Class
