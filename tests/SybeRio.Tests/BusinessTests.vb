@@ -1,5 +1,5 @@
 ''' <summary>
-''' Business cases (B1–B17) through the screens as the program joins them: the business list, the new inquiry,
+''' Business cases through the screens as the program joins them: the business list, the new inquiry,
 ''' new work from a property, each status screen and the way back. Made-up customers 営業試験一郎 (9721) and
 ''' 営業試験二郎 (9722), each with the house 営業試験邸; case 9721 is in negotiation, case 9722 in order.
 ''' </summary>
@@ -83,7 +83,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub List_SearchPagingRankAndClear_B1B2B17()
+    Public Sub List_SearchPagingRankAndClear()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             Dim l = OpenList(main)
@@ -97,7 +97,7 @@ Public Class BusinessTests
             l.btn_clear.PerformClick()
             Assert.Equal("", l.txt_item_1_value.Text)
         End Using
-        Assert.Equal(2, Query("SELECT COUNT(*) FROM TBL_BUSINESS WHERE RANK = 'C' AND BUSINESS_CD IN (9721, 9722)").Rows(0)(0))
+        Assert.Equal(2, Query("SELECT COUNT(*) FROM TBL_BUSINESS WHERE RANK = 'C' AND BUSINESS_CD IN (" & NEGO & ", " & ORDER & ")").Rows(0)(0))
         main.Dispose()
     End Sub
 
@@ -122,7 +122,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub List_DeleteCase_RemovesCaseAndChildren_B16()
+    Public Sub List_DeleteCase_RemovesCaseAndChildren()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             Dim l = OpenList(main)
@@ -134,7 +134,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub NewInquiry_CustomerByName_HouseFound_Registers_B3()
+    Public Sub NewInquiry_CustomerByName_HouseFound_Registers()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             OpenList(main).btn_business.PerformClick()
@@ -150,7 +150,7 @@ Public Class BusinessTests
             n.btn_regist.PerformClick()
             Assert.True(main.frmBusinessList.Visible)
         End Using
-        Dim b = Query("SELECT BUSINESS_CD, STATUS, HOUSE_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = 9721 AND BUSINESS_CD <> 9721")
+        Dim b = Query("SELECT BUSINESS_CD, STATUS, HOUSE_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = " & C1 & " AND BUSINESS_CD <> " & NEGO)
         Assert.Equal(1, b.Rows.Count)
         Assert.Equal(1, CInt(b.Rows(0)("STATUS")))
         Assert.Equal("営業試験の初回訪問", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = " & CStr(b.Rows(0)("BUSINESS_CD"))).Rows(0)(0))
@@ -158,7 +158,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub NewInquiry_KanaSeveralHits_IntroducerByCode_CopyClearTop_B3()
+    Public Sub NewInquiry_KanaSeveralHits_IntroducerByCode_CopyClearTop()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Once(Of frm_selectCustomer)(Sub(s)
                                                                                     s.dg_list.CurrentCell = s.dg_list.Rows(RowOf(s.dg_list, "col_customer_cd", C2)).Cells(1)
@@ -186,7 +186,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub NewInquiry_SecondCustomerWithoutFax_NoEarlierFaxDigitsSaved_B3()
+    Public Sub NewInquiry_SecondCustomerWithoutFax_NoEarlierFaxDigitsSaved()
         Exec("UPDATE TBL_CUSTOMER SET FAX = '03-1111-2222' WHERE CUSTOMER_CD = ?", C1)
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
@@ -204,12 +204,12 @@ Public Class BusinessTests
             Next
             n.btn_regist.PerformClick()
         End Using
-        Assert.Equal("--", Query("SELECT FAX FROM TBL_CUSTOMER WHERE CUSTOMER_CD = 9722").Rows(0)(0))
+        Assert.Equal("--", Query("SELECT FAX FROM TBL_CUSTOMER WHERE CUSTOMER_CD = " & C2).Rows(0)(0))
         main.Dispose()
     End Sub
 
     <Fact>
-    Public Sub HouseInfo_NewWork_RegistersCaseAndHandsCodeOn_B3b()
+    Public Sub HouseInfo_NewWork_RegistersCaseAndHandsCodeOn()
         Dim main = StartMainWindow()
         Dim handedOn As String = Nothing
         Using answer As New ModalAnswerer(onDialog:=Handlers(
@@ -225,7 +225,7 @@ Public Class BusinessTests
                                                 ci.cmb_status.Text = "折衝中"
                                                 ci.btn_regist.PerformClick()
                                             End Sub)))
-            ' search menu → one-shot search by name → customer detail → house (customer area, J7/J16/J28)
+            ' search menu → one-shot search by name → customer detail → house, as in the customer area
             main.Event_検索メニューへ()
             main.MdiChildren.OfType(Of frm_SearchMenu)().First().Button1.PerformClick()
             Dim s As frm_customer_search = main.frmCustomerSearch
@@ -236,7 +236,7 @@ Public Class BusinessTests
             main.frmCustomerInfo.btn_house_edit.PerformClick()
             main.frmHouseInfo.btn_construction_new.PerformClick()
         End Using
-        Dim b = Query("SELECT BUSINESS_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = 9721 AND BUSINESS_CD <> 9721")
+        Dim b = Query("SELECT BUSINESS_CD FROM TBL_BUSINESS WHERE CUSTOMER_CD = " & C1 & " AND BUSINESS_CD <> " & NEGO)
         Assert.Equal(CStr(b.Rows(0)(0)), handedOn)
         Assert.Equal("物件からの工事", Query("SELECT CONSTRUCTION_NAME FROM TBL_ESTIMATE WHERE BUSINESS_CD = " & handedOn).Rows(0)(0))
         mdl_Common.unLockCustomer()
@@ -244,7 +244,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_InvestigationAndOrder_ThenBackRemovesOrder_B4B5()
+    Public Sub Negotiating_InvestigationAndOrder_ThenBackRemovesOrder()
         Exec("INSERT INTO TBL_ORDER (BUSINESS_CD, ORDER_DATE, LAST_ORDER_MONEY) VALUES (?, '2025/05/02', 1)", NEGO)
         EditNego(Sub(ed)
                      ed.cmb_investigation_year.Text = "2025" : ed.cmb_investigation_month.Text = "04" : ed.cmb_investigation_day.Text = "20"
@@ -254,7 +254,7 @@ Public Class BusinessTests
                      ed.btn_regist.PerformClick()
                  End Sub, Once(Of frm_order)(Sub(o) o.btn_regist.PerformClick()))
         Assert.Equal(2, Status(NEGO))
-        Dim inv = Query("SELECT INVESTIGATION_PERSON, INVESTIGATION_GROUP_NAME, INVESTIGATION_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = 9721").Rows(0)
+        Dim inv = Query("SELECT INVESTIGATION_PERSON, INVESTIGATION_GROUP_NAME, INVESTIGATION_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = " & NEGO).Rows(0)
         Assert.Equal("営業　太郎", inv(0))
         Assert.Equal("営業部", inv(1))
         Assert.Equal("床下点検", inv(2))
@@ -302,7 +302,7 @@ Public Class BusinessTests
     <InlineData("逸注", 4, "TBL_CANCEL")>
     <InlineData("中止", 5, "TBL_STOP")>
     <InlineData("延期", 6, "TBL_POSTPONEMENT")>
-    Public Sub Negotiating_ToStatusAndBack_RowAddedThenRemoved_B13B14B15(ByVal name As String, ByVal code As Integer, ByVal table As String)
+    Public Sub Negotiating_ToStatusAndBack_RowAddedThenRemoved(ByVal name As String, ByVal code As Integer, ByVal table As String)
         Dim back As Boolean = False
         Dim regist As Action(Of Form) = Sub(f)
                                             If back Then f.Controls.Find("cmb_status", True)(0).Text = "折衝中" Else f.Controls.Find("txt_reason", True)(0).Text = "営業試験の理由"
@@ -327,7 +327,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Order_ToDeliveryAndBack_B12()
+    Public Sub Order_ToDeliveryAndBack()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Handlers(
             Once(Of frm_order)(Sub(o)
@@ -341,7 +341,7 @@ Public Class BusinessTests
             Dim l = OpenList(main)
             ClickCell(l, l.dg_order, "col_order_detail", RowOf(l.dg_order, "col_order_business_cd", ORDER))
             Assert.Equal(3, Status(ORDER))
-            Assert.Equal("営業試験の引渡し", Query("SELECT DELIVERY_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = 9722").Rows(0)(0))
+            Assert.Equal("営業試験の引渡し", Query("SELECT DELIVERY_MEMO FROM TBL_BUSINESS WHERE BUSINESS_CD = " & ORDER).Rows(0)(0))
             answer.OnDialog = Once(Of frm_delivery)(Sub(d)
                                                        d.cmb_status.Text = "折衝中"
                                                        d.btn_regist.PerformClick()
@@ -354,7 +354,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Order_InquiryView_ShowsCase_B11()
+    Public Sub Order_InquiryView_ShowsCase()
         Dim seen As String = Nothing
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer(onDialog:=Handlers(
@@ -374,7 +374,7 @@ Public Class BusinessTests
     End Sub
 
     <Fact>
-    Public Sub Negotiating_EstimateAndMemo_B6B8()
+    Public Sub Negotiating_EstimateAndMemo()
         Dim shown As String = "", memoRows As Integer = 0
         EditNego(Sub(ed)
                      ed.btn_estimate.PerformClick()
@@ -395,12 +395,12 @@ Public Class BusinessTests
                                            End Sub))
         Assert.Equal("営業試験の見積", shown)
         Assert.Equal(1, memoRows)
-        Assert.Equal("650000", CStr(Query("SELECT ESTIMATE_MONEY FROM TBL_ESTIMATE WHERE BUSINESS_CD = 9721").Rows(0)(0)))
-        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = 9721").Rows(0)(0))
+        Assert.Equal("650000", CStr(Query("SELECT ESTIMATE_MONEY FROM TBL_ESTIMATE WHERE BUSINESS_CD = " & NEGO).Rows(0)(0)))
+        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = " & NEGO).Rows(0)(0))
     End Sub
 
     <Fact>
-    Public Sub Negotiating_MemoEditWithImpossibleDate_MessageAndMemoKept_B8()
+    Public Sub Negotiating_MemoEditWithImpossibleDate_MessageAndMemoKept()
         Dim main = StartMainWindow()
         Using answer As New ModalAnswerer()
             answer.OnDialog = Handlers(Once(Of frm_inquiry_edit)(Sub(ed)
@@ -420,12 +420,12 @@ Public Class BusinessTests
             ClickCell(l, l.dg_negotiations, "col_detail", RowOf(l.dg_negotiations, "col_business_cd", NEGO))
             Assert.Contains(answer.Messages, Function(m) m.Contains("日付が正しくありません"))
         End Using
-        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = 9721").Rows(0)(0))
+        Assert.Equal("営業試験メモ", Query("SELECT MEMO FROM TBL_MEMO WHERE BUSINESS_CD = " & NEGO).Rows(0)(0))
         main.Dispose()
     End Sub
 
     <Fact>
-    Public Sub Negotiating_ApplianceAndSubcontractorByKana_B9B10()
+    Public Sub Negotiating_ApplianceAndSubcontractorByKana()
         EditNego(Sub(ed)
                      ed.btn_appliance.PerformClick()
                      ed.btn_trader.PerformClick()
@@ -444,8 +444,8 @@ Public Class BusinessTests
                                                   t.Button1.PerformClick()
                                                   t.btn_regist.PerformClick()
                                               End Sub))
-        Assert.Equal("銀", Query("SELECT COLOR FROM TBL_APPLIANCE WHERE BUSINESS_CD = 9721").Rows(0)(0))
-        Dim trader = Query("SELECT SUBCONTRACTOR_NAME, PHONE FROM TBL_SUBCONTRACTOR WHERE BUSINESS_CD = 9721").Rows(0)
+        Assert.Equal("銀", Query("SELECT COLOR FROM TBL_APPLIANCE WHERE BUSINESS_CD = " & NEGO).Rows(0)(0))
+        Dim trader = Query("SELECT SUBCONTRACTOR_NAME, PHONE FROM TBL_SUBCONTRACTOR WHERE BUSINESS_CD = " & NEGO).Rows(0)
         Assert.Equal("営業試験設備", trader(0))
         Assert.Equal("022-222-2222", trader(1))
     End Sub

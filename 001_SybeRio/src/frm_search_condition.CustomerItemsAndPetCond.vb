@@ -8,7 +8,6 @@ Partial Public Class frm_search_condition
     ''' <param name="itemNumber">項目番号</param>
     Private Sub setCustomerItems(ByVal itemNumber As Integer, ByVal selectindex As Integer)
         Dim condCombo As ComboBox
-        Dim autide_int As Integer
 
         ' Any exception in this routine is logged, shown as message 90001, and then End stops the
         ' whole application, not just this screen.
@@ -292,16 +291,15 @@ Partial Public Class frm_search_condition
                 'フリー属性
 
                 Dim attributeNm As String
-                Dim idxAAA As Integer
-                Dim idxBBB As Integer
+                Dim attributeIndex As Integer
 
                 attributeNm = grp_customer.Controls("cmb_Common" & itemNumber).Text
                 ' The attribute's position is looked up by the name shown in cmb_Common. Only 1, 2
                 ' and 3 show an input; any other result leaves the row with no visible input.
-                idxBBB = mdl_systemSQL.selectCustomerAttributeIndexByAttributeName(attributeNm)
+                attributeIndex = mdl_systemSQL.selectCustomerAttributeIndexByAttributeName(attributeNm)
 
 
-                Select Case idxBBB
+                Select Case attributeIndex
                     Case 1
                         topP.X = 126
                         topP.Y = 16 + top
