@@ -67,6 +67,22 @@ Public Class ZipCodeSearchTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyFileLeavesTheNextRegistrationWorking()
+        Dim empty = KenAll()
+        Dim file = KenAll({"9990401", "試験県Ｄ", "試験市", "甲町", "0"})
+        Dim found As ArrayList = Nothing
+        Try
+            Assert.Equal(-2, zip.registZipCodeDictionary(empty))
+            Assert.Equal(0, zip.registZipCodeDictionary(file))
+            Assert.Equal(0, Search("9990401", found))
+        Finally
+            zip.deleteAddressFromKenmei("試験県Ｄ")
+            IO.File.Delete(empty)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReturnCodesForBadArguments()
         Dim found As ArrayList = Nothing
         Assert.Equal(-1, zip.registZipCodeDictionary(""))
