@@ -130,11 +130,12 @@ Public Class zip_code_search
 
             End If
         Next
-        ' Commits only when the last insert succeeded.
+        ' Commits only when the last insert succeeded; otherwise, or for an empty list, rolls back.
         If flg = True Then
             cSql.CommitTransaction()
             Return True
         End If
+        cSql.RollbackTransaction()
     End Function
 
 
