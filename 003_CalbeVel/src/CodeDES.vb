@@ -17,7 +17,14 @@ Public Class CodeDES
 
         'パスワードの長さを変更する
         Dim passWord As Byte() = System.Text.Encoding.UTF8.GetBytes(desPassWord)
-        des.Key = ResizeBytesArray(passWord, des.Key.Length)
+        Dim key As Byte() = ResizeBytesArray(passWord, If(passWord.Length <= 8, 16, des.Key.Length))
+        If passWord.Length <= 8 Then
+            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
+            For i As Integer = 8 To 15
+                key(i) = Not key(i - 8)
+            Next
+        End If
+        des.Key = key
         des.IV = ResizeBytesArray(passWord, des.IV.Length)
 
         '暗号化するデータを取得
@@ -59,7 +66,14 @@ Public Class CodeDES
 
         'パスワードの長さを変更する
         Dim passWord As Byte() = System.Text.Encoding.UTF8.GetBytes(desPassWord)
-        des.Key = ResizeBytesArray(passWord, des.Key.Length)
+        Dim key As Byte() = ResizeBytesArray(passWord, If(passWord.Length <= 8, 16, des.Key.Length))
+        If passWord.Length <= 8 Then
+            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
+            For i As Integer = 8 To 15
+                key(i) = Not key(i - 8)
+            Next
+        End If
+        des.Key = key
         des.IV = ResizeBytesArray(passWord, des.IV.Length)
 
         '復号化するデータを取得

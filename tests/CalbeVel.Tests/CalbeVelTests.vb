@@ -279,4 +279,10 @@ Public Class CalbeVelTests
         Assert.Contains("[1]", LogText())
         Assert.Equal(1, Scalar("SELECT COUNT(*) FROM TBL_APPLIANCE"))
     End Sub
+
+    <Fact>
+    Public Sub CodeDES_EightBytePasswordEncodesAndDecodesBack()
+        Dim des As New CodeDES()
+        Assert.Equal("garribex", des.DecodeDES(des.EncodeDES("garribex", "pass0001"), "pass0001"))
+    End Sub
 End Class
