@@ -49,6 +49,8 @@ Public Class LimitTextBox
                     Return
                 End If
             Case &H302  'WM_PASTE
+                Me.OnPaste(EventArgs.Empty)
+                Return
         End Select
 
         MyBase.WndProc(m)
@@ -65,7 +67,7 @@ Public Class LimitTextBox
 
     Protected Overridable Sub OnPaste(ByVal e As System.EventArgs)
 
-        Dim strTemp As String = Clipboard.GetDataObject.GetData(DataFormats.Text).ToString
+        Dim strTemp As String = CStr(Clipboard.GetData(DataFormats.Text))
         If Not strTemp Is Nothing Then
             Me.SelectedText = GetPermitedString(_LmitType, strTemp)
         End If
@@ -75,6 +77,11 @@ Public Class LimitTextBox
     ' 文字制限タイプを判定
     '--------------------------------------------------------------------
     Private Shared Function HasPermitChars(ByVal limitType As Integer, ByVal chTarget As Char) As Boolean
+        If limitType = num_LmitType.NONE Then
+            ' 制限無し のとき
+            Return True
+        End If
+
         If limitType = num_LmitType.NUMERIC Then
             ' 0-9 のとき
             If chTarget >= "0"c And chTarget <= "9"c Then

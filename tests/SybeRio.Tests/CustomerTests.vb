@@ -646,4 +646,34 @@ Public Class CustomerTests
         End Using
         a.Dispose()
     End Sub
+
+    ''' <summary>A LimitTextBox handed window messages as Windows hands them to the box.</summary>
+    Private Class MessagedBox
+        Inherits LimitTextBox
+        Public Sub Send(ByVal msg As Integer, Optional ByVal wParam As Integer = 0)
+            Dim m As Message = Message.Create(Handle, msg, New IntPtr(wParam), IntPtr.Zero)
+            WndProc(m)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub LimitTextBox_NoRestriction_KeepsTypedCharacters()
+        Using box As New MessagedBox()
+            box.Send(&H102, AscW("A"c))
+            box.Send(&H102, AscW("山"c))
+            Assert.Equal("A山", box.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LimitTextBox_Paste_KeepsOnlyPermittedCharacters()
+        Using box As New MessagedBox With {.LmitType = LimitTextBox.num_LmitType.NUMERIC}
+            Clipboard.SetText("03-12ab34")
+            box.Send(&H302)
+            Assert.Equal("031234", box.Text)
+            Clipboard.Clear()
+            box.Send(&H302)
+            Assert.Equal("031234", box.Text)
+        End Using
+    End Sub
 End Class
