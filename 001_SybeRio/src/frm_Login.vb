@@ -282,7 +282,7 @@ Public Class frm_Login
 
     ''' <summary>
     ''' The text is encrypted as UTF-16 with Triple DES, and the cipher bytes are turned into a
-    ''' string with the system default code page.
+    ''' Base64 string.
     ''' </summary>
     Public Function EncryptorStr(ByVal str As String, ByVal key As String) As String
         'Unicodeに変換（UTF-16で処理)
@@ -316,17 +316,16 @@ Public Class frm_Login
         ms.Close()
 
         '文字列にして返す
-        Dim enc As System.Text.Encoding = System.Text.Encoding.Default
-        Return enc.GetString(encBuffer)
+        Return Convert.ToBase64String(encBuffer)
 
     End Function
 
     ''' <summary>
-    ''' The input is taken as UTF-16 bytes, and the decrypted bytes are decoded as UTF-16.
+    ''' The input is taken as the Base64 string of the cipher bytes, and the decrypted bytes are decoded as UTF-16.
     ''' </summary>
     Public Function DecryptStr(ByVal str As String, ByVal key As String) As String
-        'Unicodeに変換（UTF-16で処理)
-        Dim uniByte() As Byte = System.Text.Encoding.Unicode.GetBytes(str)
+        'Base64からバイト配列に戻す
+        Dim uniByte() As Byte = Convert.FromBase64String(str)
 
         'DESの機能を実現しているオブジェクトの作成
         Dim des As New System.Security.Cryptography.TripleDESCryptoServiceProvider()

@@ -13,4 +13,15 @@ Public Class StartTests
             IO.File.Delete(ini)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub LoginDecryptStr_ReadsBackEncryptorStr()
+        Dim main = StartMainWindow()
+        Try
+            Dim text = "お客様情報管理ソフト"
+            Assert.Equal(text, main.frmLogin.DecryptStr(main.frmLogin.EncryptorStr(text, "SybeRioLoginPassKey"), "SybeRioLoginPassKey"))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
 End Class
