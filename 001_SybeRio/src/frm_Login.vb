@@ -295,7 +295,14 @@ Public Class frm_Login
         Dim uniKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
 
         ' 鍵、および初期化ベクトルのサイズを調整（※）
-        des.Key = ResizeBytesArray(uniKey, des.Key.Length)
+        Dim keyBytes As Byte() = ResizeBytesArray(uniKey, If(uniKey.Length <= 8, 16, des.Key.Length))
+        If uniKey.Length <= 8 Then
+            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
+            For i As Integer = 8 To 15
+                keyBytes(i) = Not keyBytes(i - 8)
+            Next
+        End If
+        des.Key = keyBytes
         ' The IV comes from the same key bytes, folded to the IV length instead of the key length.
         des.IV = ResizeBytesArray(uniKey, des.IV.Length)
 
@@ -334,7 +341,14 @@ Public Class frm_Login
         Dim uniKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
 
         ' 鍵、および初期化ベクトルのサイズを調整（※）
-        des.Key = ResizeBytesArray(uniKey, des.Key.Length)
+        Dim keyBytes As Byte() = ResizeBytesArray(uniKey, If(uniKey.Length <= 8, 16, des.Key.Length))
+        If uniKey.Length <= 8 Then
+            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
+            For i As Integer = 8 To 15
+                keyBytes(i) = Not keyBytes(i - 8)
+            Next
+        End If
+        des.Key = keyBytes
         des.IV = ResizeBytesArray(uniKey, des.IV.Length)
 
         '復号化するためのストリームを作成するオブジェクトを作成する

@@ -20,6 +20,8 @@ Public Class StartTests
         Try
             Dim text = "お客様情報管理ソフト"
             Assert.Equal(text, main.frmLogin.DecryptStr(main.frmLogin.EncryptorStr(text, "SybeRioLoginPassKey"), "SybeRioLoginPassKey"))
+            ' a key of up to eight bytes, which zero-padded was a weak Triple DES key
+            Assert.Equal(text, main.frmLogin.DecryptStr(main.frmLogin.EncryptorStr(text, "testkey"), "testkey"))
         Finally
             main.Dispose()
         End Try
