@@ -301,14 +301,15 @@ Partial Public Class frm_delivery
                                         delivery_memo, _
                                         status)
             If cnt = 1 Then
-                ' Status 1 also removes the job's order (in this transaction, before the commit),
-                ' then its appliances and contractors (auto-commit).
+                ' Status 1 also removes the job's order (in this transaction), then its appliances
+                ' and contractors (each committed on its own). The status and the order are
+                ' committed only after those deletes, so a delete that throws leaves them uncommitted.
                 If status = 1 Then cnt = deleteOrder(ses, select_business_cd)
-                ses.CommitTransaction()
                 If status = 1 Then
                     deleteAppliance(select_business_cd, "")
                     deleteTrader(select_business_cd, "")
                 End If
+                ses.CommitTransaction()
 
                 '正常終了
                 Me.DialogResult = DialogResult.OK
