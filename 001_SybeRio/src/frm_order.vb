@@ -501,13 +501,16 @@ ByVal e As System.EventArgs _
                 If result = 1 Then
                     ' Code 1 removes the order, appliance and trader data for this deal. Code 3
                     ' opens the delivery dialog. Any other code only saves the inquiry.
+                    ' For code 1 the inquiry and the order are committed only after the appliance and
+                    ' trader deletes, so a delete that throws leaves them uncommitted.
                     If status_cd = STATUS_NEGOTIATIONS Then result = mdl_businessSQL.deleteOrder(sqlex, select_business_cd)
-                    sqlex.CommitTransaction()
+                    If status_cd <> STATUS_NEGOTIATIONS Then sqlex.CommitTransaction()
                     'ステータスが折衝中の場合
                     If status_cd = STATUS_NEGOTIATIONS Then
                         '受注情報（上でトランザクション内に削除済み）、器具情報、協力業者情報を削除する
                         mdl_CunstomerSQL.deleteAppliance(select_business_cd, "")
                         mdl_CunstomerSQL.deleteTrader(select_business_cd, "")
+                        sqlex.CommitTransaction()
                     ElseIf status_cd = STATUS_DELIVERY Then
                         'ステータスコンボボックスが引渡しならば引渡し情報入力フォームが表示される。
                         Dim frm As New frm_delivery
