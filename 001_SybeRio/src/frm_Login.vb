@@ -282,7 +282,7 @@ Public Class frm_Login
 
     ''' <summary>
     ''' The text is encrypted as UTF-16 with Triple DES, and the cipher bytes are turned into a
-    ''' string with the system default code page.
+    ''' Base64 string.
     ''' </summary>
     Public Function EncryptorStr(ByVal str As String, ByVal key As String) As String
         'Unicodeに変換（UTF-16で処理)
@@ -295,7 +295,14 @@ Public Class frm_Login
         Dim uniKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
 
         ' 鍵、および初期化ベクトルのサイズを調整（※）
-        des.Key = ResizeBytesArray(uniKey, des.Key.Length)
+        Dim keyBytes As Byte() = ResizeBytesArray(uniKey, If(uniKey.Length <= 8, 16, des.Key.Length))
+        If uniKey.Length <= 8 Then
+            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
+            For i As Integer = 8 To 15
+                keyBytes(i) = Not keyBytes(i - 8)
+            Next
+        End If
+        des.Key = keyBytes
         ' The IV comes from the same key bytes, folded to the IV length instead of the key length.
         des.IV = ResizeBytesArray(uniKey, des.IV.Length)
 
@@ -316,17 +323,16 @@ Public Class frm_Login
         ms.Close()
 
         '文字列にして返す
-        Dim enc As System.Text.Encoding = System.Text.Encoding.Default
-        Return enc.GetString(encBuffer)
+        Return Convert.ToBase64String(encBuffer)
 
     End Function
 
     ''' <summary>
-    ''' The input is taken as UTF-16 bytes, and the decrypted bytes are decoded as UTF-16.
+    ''' The input is taken as the Base64 string of the cipher bytes, and the decrypted bytes are decoded as UTF-16.
     ''' </summary>
     Public Function DecryptStr(ByVal str As String, ByVal key As String) As String
-        'Unicodeに変換（UTF-16で処理)
-        Dim uniByte() As Byte = System.Text.Encoding.Unicode.GetBytes(str)
+        'Base64からバイト配列に戻す
+        Dim uniByte() As Byte = Convert.FromBase64String(str)
 
         'DESの機能を実現しているオブジェクトの作成
         Dim des As New System.Security.Cryptography.TripleDESCryptoServiceProvider()
@@ -335,7 +341,14 @@ Public Class frm_Login
         Dim uniKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
 
         ' 鍵、および初期化ベクトルのサイズを調整（※）
-        des.Key = ResizeBytesArray(uniKey, des.Key.Length)
+        Dim keyBytes As Byte() = ResizeBytesArray(uniKey, If(uniKey.Length <= 8, 16, des.Key.Length))
+        If uniKey.Length <= 8 Then
+            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
+            For i As Integer = 8 To 15
+                keyBytes(i) = Not keyBytes(i - 8)
+            Next
+        End If
+        des.Key = keyBytes
         des.IV = ResizeBytesArray(uniKey, des.IV.Length)
 
         '復号化するためのストリームを作成するオブジェクトを作成する

@@ -13,4 +13,17 @@ Public Class StartTests
             IO.File.Delete(ini)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub LoginDecryptStr_ReadsBackEncryptorStr()
+        Dim main = StartMainWindow()
+        Try
+            Dim text = "お客様情報管理ソフト"
+            Assert.Equal(text, main.frmLogin.DecryptStr(main.frmLogin.EncryptorStr(text, "SybeRioLoginPassKey"), "SybeRioLoginPassKey"))
+            ' a key of up to eight bytes, which zero-padded was a weak Triple DES key
+            Assert.Equal(text, main.frmLogin.DecryptStr(main.frmLogin.EncryptorStr(text, "testkey"), "testkey"))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
 End Class
