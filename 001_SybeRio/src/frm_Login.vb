@@ -295,14 +295,7 @@ Public Class frm_Login
         Dim uniKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
 
         ' 鍵、および初期化ベクトルのサイズを調整（※）
-        Dim keyBytes As Byte() = ResizeBytesArray(uniKey, If(uniKey.Length <= 8, 16, des.Key.Length))
-        If uniKey.Length <= 8 Then
-            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
-            For i As Integer = 8 To 15
-                keyBytes(i) = Not keyBytes(i - 8)
-            Next
-        End If
-        des.Key = keyBytes
+        des.Key = DesKeyBytes(uniKey, des.Key.Length)
         ' The IV comes from the same key bytes, folded to the IV length instead of the key length.
         des.IV = ResizeBytesArray(uniKey, des.IV.Length)
 
@@ -341,14 +334,7 @@ Public Class frm_Login
         Dim uniKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
 
         ' 鍵、および初期化ベクトルのサイズを調整（※）
-        Dim keyBytes As Byte() = ResizeBytesArray(uniKey, If(uniKey.Length <= 8, 16, des.Key.Length))
-        If uniKey.Length <= 8 Then
-            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
-            For i As Integer = 8 To 15
-                keyBytes(i) = Not keyBytes(i - 8)
-            Next
-        End If
-        des.Key = keyBytes
+        des.Key = DesKeyBytes(uniKey, des.Key.Length)
         des.IV = ResizeBytesArray(uniKey, des.IV.Length)
 
         '復号化するためのストリームを作成するオブジェクトを作成する
@@ -370,6 +356,21 @@ Public Class frm_Login
         '文字列にして返す
         Return System.Text.Encoding.Unicode.GetString(encBuffer)
 
+    End Function
+
+    ''' <summary>
+    ''' The Triple DES key from the password bytes: resized to keyLength, except that up to 8 bytes,
+    ''' where zero padding would leave K2 and K3 zero (a weak key), it is K1 and K1 with every bit
+    ''' flipped (K3 = K1).
+    ''' </summary>
+    Private Shared Function DesKeyBytes(ByVal bytes As Byte(), ByVal keyLength As Integer) As Byte()
+        Dim key As Byte() = ResizeBytesArray(bytes, If(bytes.Length <= 8, 16, keyLength))
+        If bytes.Length <= 8 Then
+            For i As Integer = 8 To 15
+                key(i) = Not key(i - 8)
+            Next
+        End If
+        Return key
     End Function
 
     ''' <summary>

@@ -17,14 +17,7 @@ Public Class CodeDES
 
         'パスワードの長さを変更する
         Dim passWord As Byte() = System.Text.Encoding.UTF8.GetBytes(desPassWord)
-        Dim key As Byte() = ResizeBytesArray(passWord, If(passWord.Length <= 8, 16, des.Key.Length))
-        If passWord.Length <= 8 Then
-            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
-            For i As Integer = 8 To 15
-                key(i) = Not key(i - 8)
-            Next
-        End If
-        des.Key = key
+        des.Key = DesKeyBytes(passWord, des.Key.Length)
         des.IV = ResizeBytesArray(passWord, des.IV.Length)
 
         '暗号化するデータを取得
@@ -66,14 +59,7 @@ Public Class CodeDES
 
         'パスワードの長さを変更する
         Dim passWord As Byte() = System.Text.Encoding.UTF8.GetBytes(desPassWord)
-        Dim key As Byte() = ResizeBytesArray(passWord, If(passWord.Length <= 8, 16, des.Key.Length))
-        If passWord.Length <= 8 Then
-            ' zero padding would leave K2 and K3 zero, a weak key: up to 8 bytes the key is K1 and K1 with every bit flipped (K3 = K1)
-            For i As Integer = 8 To 15
-                key(i) = Not key(i - 8)
-            Next
-        End If
-        des.Key = key
+        des.Key = DesKeyBytes(passWord, des.Key.Length)
         des.IV = ResizeBytesArray(passWord, des.IV.Length)
 
         '復号化するデータを取得
@@ -96,6 +82,21 @@ Public Class CodeDES
 
         'Unicodeで文字列に変更して結果を返す
         Return System.Text.Encoding.Unicode.GetString(encryptedByte)
+    End Function
+
+    ''' <summary>
+    ''' The Triple DES key from the password bytes: resized to keyLength, except that up to 8 bytes,
+    ''' where zero padding would leave K2 and K3 zero (a weak key), it is K1 and K1 with every bit
+    ''' flipped (K3 = K1).
+    ''' </summary>
+    Private Function DesKeyBytes(ByVal bytes As Byte(), ByVal keyLength As Integer) As Byte()
+        Dim key As Byte() = ResizeBytesArray(bytes, If(bytes.Length <= 8, 16, keyLength))
+        If bytes.Length <= 8 Then
+            For i As Integer = 8 To 15
+                key(i) = Not key(i - 8)
+            Next
+        End If
+        Return key
     End Function
 
     ''' <summary>
